@@ -1,0 +1,5 @@
+''' <summary>
+''' Has no code; its layout prints only a title and rule.
+''' </summary>
+Public Class arLogSummary
+End Class

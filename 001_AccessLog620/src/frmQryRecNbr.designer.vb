@@ -1,0 +1,207 @@
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
+Partial Class frmQryRecNbr
+    Inherits System.Windows.Forms.Form
+
+    'Form overrides dispose to clean up the component list.
+    <System.Diagnostics.DebuggerNonUserCode()> _
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        Try
+            If disposing AndAlso components IsNot Nothing Then
+                components.Dispose()
+            End If
+        Finally
+            MyBase.Dispose(disposing)
+        End Try
+    End Sub
+
+    'Required by the Windows Form Designer
+    Private components As System.ComponentModel.IContainer
+
+    'NOTE: The following procedure is required by the Windows Form Designer
+    'It can be modified using the Windows Form Designer.  
+    'Do not modify it using the code editor.
+    <System.Diagnostics.DebuggerStepThrough()> _
+    Private Sub InitializeComponent()
+        Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(frmQryRecNbr))
+        Me.txtValue2 = New System.Windows.Forms.TextBox()
+        Me.rb4 = New System.Windows.Forms.RadioButton()
+        Me.rb3 = New System.Windows.Forms.RadioButton()
+        Me.txtValue1 = New System.Windows.Forms.TextBox()
+        Me.rb6 = New System.Windows.Forms.RadioButton()
+        Me.rb5 = New System.Windows.Forms.RadioButton()
+        Me.rb2 = New System.Windows.Forms.RadioButton()
+        Me.rb1 = New System.Windows.Forms.RadioButton()
+        Me.Label1 = New System.Windows.Forms.Label()
+        Me.txtError = New System.Windows.Forms.Label()
+        Me.btCancel = New System.Windows.Forms.LinkLabel()
+        Me.btDone = New System.Windows.Forms.LinkLabel()
+        Me.SuspendLayout()
+        '
+        'txtValue2
+        '
+        Me.txtValue2.Location = New System.Drawing.Point(744, 131)
+        Me.txtValue2.Margin = New System.Windows.Forms.Padding(6)
+        Me.txtValue2.Name = "txtValue2"
+        Me.txtValue2.Size = New System.Drawing.Size(156, 31)
+        Me.txtValue2.TabIndex = 7
+        '
+        'rb4
+        '
+        Me.rb4.AutoSize = True
+        Me.rb4.Location = New System.Drawing.Point(282, 175)
+        Me.rb4.Margin = New System.Windows.Forms.Padding(6)
+        Me.rb4.Name = "rb4"
+        Me.rb4.Size = New System.Drawing.Size(144, 29)
+        Me.rb4.TabIndex = 3
+        Me.rb4.Text = "Less Than"
+        Me.rb4.UseVisualStyleBackColor = True
+        '
+        'rb3
+        '
+        Me.rb3.AutoSize = True
+        Me.rb3.Location = New System.Drawing.Point(282, 131)
+        Me.rb3.Margin = New System.Windows.Forms.Padding(6)
+        Me.rb3.Name = "rb3"
+        Me.rb3.Size = New System.Drawing.Size(256, 29)
+        Me.rb3.TabIndex = 2
+        Me.rb3.Text = "Greater Than or Equal"
+        Me.rb3.UseVisualStyleBackColor = True
+        '
+        'txtValue1
+        '
+        Me.txtValue1.Location = New System.Drawing.Point(744, 40)
+        Me.txtValue1.Margin = New System.Windows.Forms.Padding(6)
+        Me.txtValue1.Name = "txtValue1"
+        Me.txtValue1.Size = New System.Drawing.Size(156, 31)
+        Me.txtValue1.TabIndex = 6
+        '
+        'rb6
+        '
+        Me.rb6.AutoSize = True
+        Me.rb6.Location = New System.Drawing.Point(282, 265)
+        Me.rb6.Margin = New System.Windows.Forms.Padding(6)
+        Me.rb6.Name = "rb6"
+        Me.rb6.Size = New System.Drawing.Size(126, 29)
+        Me.rb6.TabIndex = 5
+        Me.rb6.Text = "Between"
+        Me.rb6.UseVisualStyleBackColor = True
+        '
+        'rb5
+        '
+        Me.rb5.AutoSize = True
+        Me.rb5.Location = New System.Drawing.Point(282, 221)
+        Me.rb5.Margin = New System.Windows.Forms.Padding(6)
+        Me.rb5.Name = "rb5"
+        Me.rb5.Size = New System.Drawing.Size(230, 29)
+        Me.rb5.TabIndex = 4
+        Me.rb5.Text = "Less Than or Equal"
+        Me.rb5.UseVisualStyleBackColor = True
+        '
+        'rb2
+        '
+        Me.rb2.AutoSize = True
+        Me.rb2.Location = New System.Drawing.Point(282, 87)
+        Me.rb2.Margin = New System.Windows.Forms.Padding(6)
+        Me.rb2.Name = "rb2"
+        Me.rb2.Size = New System.Drawing.Size(170, 29)
+        Me.rb2.TabIndex = 1
+        Me.rb2.Text = "Greater Than"
+        Me.rb2.UseVisualStyleBackColor = True
+        '
+        'rb1
+        '
+        Me.rb1.AutoSize = True
+        Me.rb1.Checked = True
+        Me.rb1.Location = New System.Drawing.Point(282, 42)
+        Me.rb1.Margin = New System.Windows.Forms.Padding(6)
+        Me.rb1.Name = "rb1"
+        Me.rb1.Size = New System.Drawing.Size(98, 29)
+        Me.rb1.TabIndex = 0
+        Me.rb1.TabStop = True
+        Me.rb1.Text = "Equal"
+        Me.rb1.UseVisualStyleBackColor = True
+        '
+        'Label1
+        '
+        Me.Label1.AutoSize = True
+        Me.Label1.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Label1.Location = New System.Drawing.Point(24, 42)
+        Me.Label1.Margin = New System.Windows.Forms.Padding(6, 0, 6, 0)
+        Me.Label1.Name = "Label1"
+        Me.Label1.Size = New System.Drawing.Size(195, 30)
+        Me.Label1.TabIndex = 14
+        Me.Label1.Text = "Record Number"
+        '
+        'txtError
+        '
+        Me.txtError.AutoSize = True
+        Me.txtError.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.txtError.ForeColor = System.Drawing.Color.Red
+        Me.txtError.Location = New System.Drawing.Point(276, 304)
+        Me.txtError.Margin = New System.Windows.Forms.Padding(6, 0, 6, 0)
+        Me.txtError.Name = "txtError"
+        Me.txtError.Size = New System.Drawing.Size(89, 30)
+        Me.txtError.TabIndex = 24
+        Me.txtError.Text = "Label2"
+        Me.txtError.Visible = False
+        '
+        'btCancel
+        '
+        Me.btCancel.AutoSize = True
+        Me.btCancel.Font = New System.Drawing.Font("Microsoft Sans Serif", 12.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.btCancel.Location = New System.Drawing.Point(22, 422)
+        Me.btCancel.Name = "btCancel"
+        Me.btCancel.Size = New System.Drawing.Size(122, 37)
+        Me.btCancel.TabIndex = 37
+        Me.btCancel.TabStop = True
+        Me.btCancel.Text = "Cancel"
+        '
+        'btDone
+        '
+        Me.btDone.AutoSize = True
+        Me.btDone.Font = New System.Drawing.Font("Microsoft Sans Serif", 12.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.btDone.Location = New System.Drawing.Point(737, 422)
+        Me.btDone.Name = "btDone"
+        Me.btDone.Size = New System.Drawing.Size(97, 37)
+        Me.btDone.TabIndex = 38
+        Me.btDone.TabStop = True
+        Me.btDone.Text = "Done"
+        '
+        'frmQryRecNbr
+        '
+        Me.AutoScaleDimensions = New System.Drawing.SizeF(12.0!, 25.0!)
+        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
+        Me.ClientSize = New System.Drawing.Size(968, 502)
+        Me.Controls.Add(Me.btDone)
+        Me.Controls.Add(Me.btCancel)
+        Me.Controls.Add(Me.txtError)
+        Me.Controls.Add(Me.txtValue2)
+        Me.Controls.Add(Me.rb4)
+        Me.Controls.Add(Me.rb3)
+        Me.Controls.Add(Me.txtValue1)
+        Me.Controls.Add(Me.rb6)
+        Me.Controls.Add(Me.rb5)
+        Me.Controls.Add(Me.rb2)
+        Me.Controls.Add(Me.rb1)
+        Me.Controls.Add(Me.Label1)
+        Me.Icon = CType(resources.GetObject("$this.Icon"), System.Drawing.Icon)
+        Me.Margin = New System.Windows.Forms.Padding(6)
+        Me.Name = "frmQryRecNbr"
+        Me.Text = "Query Record Number"
+        Me.ResumeLayout(False)
+        Me.PerformLayout()
+
+    End Sub
+    Friend WithEvents txtValue2 As TextBox
+    Friend WithEvents rb4 As RadioButton
+    Friend WithEvents rb3 As RadioButton
+    Friend WithEvents txtValue1 As TextBox
+    Friend WithEvents rb6 As RadioButton
+    Friend WithEvents rb5 As RadioButton
+    Friend WithEvents rb2 As RadioButton
+    Friend WithEvents rb1 As RadioButton
+    Friend WithEvents Label1 As Label
+    Friend WithEvents txtError As Label
+    Friend WithEvents btCancel As LinkLabel
+    Friend WithEvents btDone As LinkLabel
+End Class

@@ -1,0 +1,124 @@
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
+Partial Class frmQryUsr
+    Inherits System.Windows.Forms.Form
+
+    'Form overrides dispose to clean up the component list.
+    <System.Diagnostics.DebuggerNonUserCode()> _
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        Try
+            If disposing AndAlso components IsNot Nothing Then
+                components.Dispose()
+            End If
+        Finally
+            MyBase.Dispose(disposing)
+        End Try
+    End Sub
+
+    'Required by the Windows Form Designer
+    Private components As System.ComponentModel.IContainer
+
+    'NOTE: The following procedure is required by the Windows Form Designer
+    'It can be modified using the Windows Form Designer.  
+    'Do not modify it using the code editor.
+    <System.Diagnostics.DebuggerStepThrough()> _
+    Private Sub InitializeComponent()
+        Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(frmQryUsr))
+        Me.txtValue1 = New System.Windows.Forms.TextBox()
+        Me.Label1 = New System.Windows.Forms.Label()
+        Me.Label3 = New System.Windows.Forms.Label()
+        Me.txtError = New System.Windows.Forms.Label()
+        Me.btCancel = New System.Windows.Forms.LinkLabel()
+        Me.btDone = New System.Windows.Forms.LinkLabel()
+        Me.SuspendLayout()
+        '
+        'txtValue1
+        '
+        Me.txtValue1.Location = New System.Drawing.Point(492, 40)
+        Me.txtValue1.Margin = New System.Windows.Forms.Padding(6)
+        Me.txtValue1.Name = "txtValue1"
+        Me.txtValue1.Size = New System.Drawing.Size(358, 31)
+        Me.txtValue1.TabIndex = 0
+        '
+        'Label1
+        '
+        Me.Label1.AutoSize = True
+        Me.Label1.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Label1.Location = New System.Drawing.Point(68, 42)
+        Me.Label1.Margin = New System.Windows.Forms.Padding(6, 0, 6, 0)
+        Me.Label1.Name = "Label1"
+        Me.Label1.Size = New System.Drawing.Size(129, 30)
+        Me.Label1.TabIndex = 14
+        Me.Label1.Text = "UserCode"
+        '
+        'Label3
+        '
+        Me.Label3.AutoSize = True
+        Me.Label3.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Label3.Location = New System.Drawing.Point(274, 42)
+        Me.Label3.Margin = New System.Windows.Forms.Padding(6, 0, 6, 0)
+        Me.Label3.Name = "Label3"
+        Me.Label3.Size = New System.Drawing.Size(78, 30)
+        Me.Label3.TabIndex = 25
+        Me.Label3.Text = "Equal"
+        '
+        'txtError
+        '
+        Me.txtError.AutoSize = True
+        Me.txtError.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.txtError.ForeColor = System.Drawing.Color.Red
+        Me.txtError.Location = New System.Drawing.Point(486, 85)
+        Me.txtError.Margin = New System.Windows.Forms.Padding(6, 0, 6, 0)
+        Me.txtError.Name = "txtError"
+        Me.txtError.Size = New System.Drawing.Size(89, 30)
+        Me.txtError.TabIndex = 27
+        Me.txtError.Text = "Label2"
+        Me.txtError.Visible = False
+        '
+        'btCancel
+        '
+        Me.btCancel.AutoSize = True
+        Me.btCancel.Font = New System.Drawing.Font("Microsoft Sans Serif", 12.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.btCancel.Location = New System.Drawing.Point(272, 425)
+        Me.btCancel.Name = "btCancel"
+        Me.btCancel.Size = New System.Drawing.Size(122, 37)
+        Me.btCancel.TabIndex = 37
+        Me.btCancel.TabStop = True
+        Me.btCancel.Text = "Cancel"
+        '
+        'btDone
+        '
+        Me.btDone.AutoSize = True
+        Me.btDone.Font = New System.Drawing.Font("Microsoft Sans Serif", 12.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.btDone.Location = New System.Drawing.Point(753, 425)
+        Me.btDone.Name = "btDone"
+        Me.btDone.Size = New System.Drawing.Size(97, 37)
+        Me.btDone.TabIndex = 38
+        Me.btDone.TabStop = True
+        Me.btDone.Text = "Done"
+        '
+        'frmQryUsr
+        '
+        Me.AutoScaleDimensions = New System.Drawing.SizeF(12.0!, 25.0!)
+        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
+        Me.ClientSize = New System.Drawing.Size(968, 502)
+        Me.Controls.Add(Me.btDone)
+        Me.Controls.Add(Me.btCancel)
+        Me.Controls.Add(Me.txtError)
+        Me.Controls.Add(Me.Label3)
+        Me.Controls.Add(Me.txtValue1)
+        Me.Controls.Add(Me.Label1)
+        Me.Icon = CType(resources.GetObject("$this.Icon"), System.Drawing.Icon)
+        Me.Margin = New System.Windows.Forms.Padding(6)
+        Me.Name = "frmQryUsr"
+        Me.Text = "Query Usercode and Accesscode"
+        Me.ResumeLayout(False)
+        Me.PerformLayout()
+
+    End Sub
+    Friend WithEvents txtValue1 As Windows.Forms.TextBox
+    Friend WithEvents Label1 As Windows.Forms.Label
+    Friend WithEvents Label3 As Windows.Forms.Label
+    Friend WithEvents txtError As Windows.Forms.Label
+    Friend WithEvents btCancel As Windows.Forms.LinkLabel
+    Friend WithEvents btDone As Windows.Forms.LinkLabel
+End Class

@@ -1,0 +1,528 @@
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> Partial Public Class arSetLimitError
+    Inherits GrapeCity.ActiveReports.SectionReport
+
+    'Form overrides dispose to clean up the component list.
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        If disposing Then
+        End If
+        MyBase.Dispose(disposing)
+    End Sub
+
+    'NOTE: The following procedure is required by the ActiveReports Designer
+    'It can be modified using the ActiveReports Designer.
+    'Do not modify it using the code editor.
+    <System.Diagnostics.DebuggerStepThrough()> _
+    Private Sub InitializeComponent()
+        Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(arSetLimitError))
+        Me.Detail = New GrapeCity.ActiveReports.SectionReportModel.Detail()
+        Me.Field7 = New GrapeCity.ActiveReports.SectionReportModel.TextBox()
+        Me.Field8 = New GrapeCity.ActiveReports.SectionReportModel.TextBox()
+        Me.Field9 = New GrapeCity.ActiveReports.SectionReportModel.TextBox()
+        Me.Field10 = New GrapeCity.ActiveReports.SectionReportModel.TextBox()
+        Me.Field11 = New GrapeCity.ActiveReports.SectionReportModel.TextBox()
+        Me.Field12 = New GrapeCity.ActiveReports.SectionReportModel.TextBox()
+        Me.Field13 = New GrapeCity.ActiveReports.SectionReportModel.TextBox()
+        Me.Field14 = New GrapeCity.ActiveReports.SectionReportModel.TextBox()
+        Me.PageHeader = New GrapeCity.ActiveReports.SectionReportModel.PageHeader()
+        Me.Label1 = New GrapeCity.ActiveReports.SectionReportModel.Label()
+        Me.Label2 = New GrapeCity.ActiveReports.SectionReportModel.Label()
+        Me.txtDBStatusLine = New GrapeCity.ActiveReports.SectionReportModel.TextBox()
+        Me.Label3 = New GrapeCity.ActiveReports.SectionReportModel.Label()
+        Me.Label4 = New GrapeCity.ActiveReports.SectionReportModel.Label()
+        Me.Line5 = New GrapeCity.ActiveReports.SectionReportModel.Line()
+        Me.Label7 = New GrapeCity.ActiveReports.SectionReportModel.Label()
+        Me.Label8 = New GrapeCity.ActiveReports.SectionReportModel.Label()
+        Me.Label9 = New GrapeCity.ActiveReports.SectionReportModel.Label()
+        Me.Label10 = New GrapeCity.ActiveReports.SectionReportModel.Label()
+        Me.Label11 = New GrapeCity.ActiveReports.SectionReportModel.Label()
+        Me.Label12 = New GrapeCity.ActiveReports.SectionReportModel.Label()
+        Me.Line6 = New GrapeCity.ActiveReports.SectionReportModel.Line()
+        Me.Label26 = New GrapeCity.ActiveReports.SectionReportModel.Label()
+        Me.txtNbrDays = New GrapeCity.ActiveReports.SectionReportModel.TextBox()
+        Me.Label27 = New GrapeCity.ActiveReports.SectionReportModel.Label()
+        Me.Line1 = New GrapeCity.ActiveReports.SectionReportModel.Line()
+        Me.PageFooter = New GrapeCity.ActiveReports.SectionReportModel.PageFooter()
+        Me.txtDate = New GrapeCity.ActiveReports.SectionReportModel.TextBox()
+        Me.txtSiteName = New GrapeCity.ActiveReports.SectionReportModel.TextBox()
+        Me.Label25 = New GrapeCity.ActiveReports.SectionReportModel.Label()
+        Me.Line3 = New GrapeCity.ActiveReports.SectionReportModel.Line()
+        Me.Field6 = New GrapeCity.ActiveReports.SectionReportModel.TextBox()
+        CType(Me.Field7, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.Field8, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.Field9, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.Field10, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.Field11, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.Field12, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.Field13, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.Field14, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.Label1, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.Label2, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.txtDBStatusLine, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.Label3, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.Label4, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.Label7, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.Label8, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.Label9, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.Label10, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.Label11, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.Label12, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.Label26, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.txtNbrDays, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.Label27, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.txtDate, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.txtSiteName, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.Label25, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.Field6, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me, System.ComponentModel.ISupportInitialize).BeginInit()
+        '
+        'Detail
+        '
+        Me.Detail.ColumnSpacing = 0!
+        Me.Detail.Controls.AddRange(New GrapeCity.ActiveReports.SectionReportModel.ARControl() {Me.Field7, Me.Field8, Me.Field9, Me.Field10, Me.Field11, Me.Field12, Me.Field13, Me.Field14})
+        Me.Detail.Height = 0.25!
+        Me.Detail.KeepTogether = True
+        Me.Detail.Name = "Detail"
+        '
+        'Field7
+        '
+        Me.Field7.DataField = "Seg_StrNbr"
+        Me.Field7.Height = 0.1875!
+        Me.Field7.Left = 0.0625!
+        Me.Field7.Name = "Field7"
+        Me.Field7.Style = "ddo-char-set: 1; font-size: 9pt; font-family: Times New Roman; "
+        Me.Field7.Text = "Seg_Structure_Number"
+        Me.Field7.Top = 0.0625!
+        Me.Field7.Width = 0.375!
+        '
+        'Field8
+        '
+        Me.Field8.DataField = "Sgs_StrName"
+        Me.Field8.Height = 0.1875!
+        Me.Field8.Left = 0.5!
+        Me.Field8.Name = "Field8"
+        Me.Field8.Style = "ddo-char-set: 1; font-size: 9pt; font-family: Times New Roman; "
+        Me.Field8.Text = "Field8"
+        Me.Field8.Top = 0.0625!
+        Me.Field8.Width = 1.4375!
+        '
+        'Field9
+        '
+        Me.Field9.DataField = "Seg_Allocated_UserAreas"
+        Me.Field9.Height = 0.1875!
+        Me.Field9.Left = 2.0!
+        Me.Field9.Name = "Field9"
+        Me.Field9.OutputFormat = resources.GetString("Field9.OutputFormat")
+        Me.Field9.Style = "ddo-char-set: 1; text-align: right; font-size: 9pt; font-family: Times New Roman" &
+    "; "
+        Me.Field9.Text = "Seg_Allocated_UserAreas"
+        Me.Field9.Top = 0.0625!
+        Me.Field9.Width = 0.8125!
+        '
+        'Field10
+        '
+        Me.Field10.DataField = "Seg_Allocated_SystemAreas"
+        Me.Field10.Height = 0.1875!
+        Me.Field10.Left = 2.8125!
+        Me.Field10.Name = "Field10"
+        Me.Field10.OutputFormat = resources.GetString("Field10.OutputFormat")
+        Me.Field10.Style = "ddo-char-set: 1; text-align: right; font-size: 9pt; font-family: Times New Roman" &
+    "; "
+        Me.Field10.Text = "Seg_Allocated_SystemAreas"
+        Me.Field10.Top = 0.0625!
+        Me.Field10.Width = 0.8125!
+        '
+        'Field11
+        '
+        Me.Field11.Height = 0.1875!
+        Me.Field11.Left = 3.625!
+        Me.Field11.Name = "Field11"
+        Me.Field11.OutputFormat = resources.GetString("Field11.OutputFormat")
+        Me.Field11.Style = "ddo-char-set: 1; text-align: right; font-size: 9pt; font-family: Times New Roman" &
+    "; "
+        Me.Field11.Text = "Field11"
+        Me.Field11.Top = 0.0625!
+        Me.Field11.Width = 0.8125!
+        '
+        'Field12
+        '
+        Me.Field12.Height = 0.1875!
+        Me.Field12.Left = 4.4375!
+        Me.Field12.Name = "Field12"
+        Me.Field12.OutputFormat = resources.GetString("Field12.OutputFormat")
+        Me.Field12.Style = "ddo-char-set: 1; text-align: right; font-size: 9pt; font-family: Times New Roman" &
+    "; "
+        Me.Field12.Text = "Field12"
+        Me.Field12.Top = 0.0625!
+        Me.Field12.Width = 0.8125!
+        '
+        'Field13
+        '
+        Me.Field13.DataField = "Ag_Growth"
+        Me.Field13.Height = 0.1875!
+        Me.Field13.Left = 5.625!
+        Me.Field13.Name = "Field13"
+        Me.Field13.OutputFormat = resources.GetString("Field13.OutputFormat")
+        Me.Field13.Style = "ddo-char-set: 1; text-align: right; font-size: 9pt; font-family: Times New Roman" &
+    "; "
+        Me.Field13.Text = "Ag_Growth"
+        Me.Field13.Top = 0.0625!
+        Me.Field13.Width = 0.8125!
+        '
+        'Field14
+        '
+        Me.Field14.DataField = "Days"
+        Me.Field14.Height = 0.1875!
+        Me.Field14.Left = 6.5625!
+        Me.Field14.Name = "Field14"
+        Me.Field14.OutputFormat = resources.GetString("Field14.OutputFormat")
+        Me.Field14.Style = "ddo-char-set: 1; text-align: right; font-size: 9pt; font-family: Times New Roman" &
+    "; "
+        Me.Field14.Text = "Days"
+        Me.Field14.Top = 0.0625!
+        Me.Field14.Width = 0.8125!
+        '
+        'PageHeader
+        '
+        Me.PageHeader.Controls.AddRange(New GrapeCity.ActiveReports.SectionReportModel.ARControl() {Me.Label1, Me.Label2, Me.txtDBStatusLine, Me.Label3, Me.Label4, Me.Line5, Me.Label7, Me.Label8, Me.Label9, Me.Label10, Me.Label11, Me.Label12, Me.Line6, Me.Label26, Me.txtNbrDays, Me.Label27, Me.Line1})
+        Me.PageHeader.Height = 0.8125!
+        Me.PageHeader.Name = "PageHeader"
+        '
+        'Label1
+        '
+        Me.Label1.Height = 0.1875!
+        Me.Label1.HyperLink = ""
+        Me.Label1.Left = 0.1875!
+        Me.Label1.Name = "Label1"
+        Me.Label1.Style = "ddo-char-set: 1; font-weight: bold; font-size: 12pt; "
+        Me.Label1.Text = "Set LimitError Projection"
+        Me.Label1.Top = 0.0625!
+        Me.Label1.Width = 2.0!
+        '
+        'Label2
+        '
+        Me.Label2.Height = 0.1875!
+        Me.Label2.HyperLink = ""
+        Me.Label2.Left = 2.25!
+        Me.Label2.Name = "Label2"
+        Me.Label2.Style = "ddo-char-set: 1; font-weight: bold; "
+        Me.Label2.Text = "(Sorted by Days, Structname)"
+        Me.Label2.Top = 0.0625!
+        Me.Label2.Width = 2.0625!
+        '
+        'txtDBStatusLine
+        '
+        Me.txtDBStatusLine.Height = 0.1875!
+        Me.txtDBStatusLine.Left = 0.1875!
+        Me.txtDBStatusLine.Name = "txtDBStatusLine"
+        Me.txtDBStatusLine.Style = "ddo-char-set: 1; "
+        Me.txtDBStatusLine.Text = "Field1"
+        Me.txtDBStatusLine.Top = 0.25!
+        Me.txtDBStatusLine.Width = 5.0625!
+        '
+        'Label3
+        '
+        Me.Label3.Height = 0.1875!
+        Me.Label3.HyperLink = ""
+        Me.Label3.Left = 0.0625!
+        Me.Label3.Name = "Label3"
+        Me.Label3.Style = "ddo-char-set: 1; font-family: Times New Roman; "
+        Me.Label3.Text = "Str#"
+        Me.Label3.Top = 0.625!
+        Me.Label3.Width = 0.25!
+        '
+        'Label4
+        '
+        Me.Label4.Height = 0.1875!
+        Me.Label4.HyperLink = ""
+        Me.Label4.Left = 0.5!
+        Me.Label4.Name = "Label4"
+        Me.Label4.Style = "ddo-char-set: 1; font-family: Times New Roman; "
+        Me.Label4.Text = "Structure"
+        Me.Label4.Top = 0.625!
+        Me.Label4.Width = 0.875!
+        '
+        'Line5
+        '
+        Me.Line5.Height = 0.0!
+        Me.Line5.Left = 0.5!
+        Me.Line5.LineWeight = 1.0!
+        Me.Line5.Name = "Line5"
+        Me.Line5.Top = 0.8125!
+        Me.Line5.Width = 7.375!
+        Me.Line5.X1 = 0.5!
+        Me.Line5.X2 = 7.875!
+        Me.Line5.Y1 = 0.8125!
+        Me.Line5.Y2 = 0.8125!
+        '
+        'Label7
+        '
+        Me.Label7.Height = 0.1875!
+        Me.Label7.HyperLink = ""
+        Me.Label7.Left = 3.6875!
+        Me.Label7.Name = "Label7"
+        Me.Label7.Style = "ddo-char-set: 1; text-align: center; font-family: Times New Roman; "
+        Me.Label7.Text = "Areas"
+        Me.Label7.Top = 0.4375!
+        Me.Label7.Width = 0.6875!
+        '
+        'Label8
+        '
+        Me.Label8.Height = 0.1875!
+        Me.Label8.HyperLink = ""
+        Me.Label8.Left = 2.3125!
+        Me.Label8.Name = "Label8"
+        Me.Label8.Style = "ddo-char-set: 1; text-align: right; font-family: Times New Roman; "
+        Me.Label8.Text = "User"
+        Me.Label8.Top = 0.625!
+        Me.Label8.Width = 0.5!
+        '
+        'Label9
+        '
+        Me.Label9.Height = 0.1875!
+        Me.Label9.HyperLink = ""
+        Me.Label9.Left = 3.0!
+        Me.Label9.Name = "Label9"
+        Me.Label9.Style = "ddo-char-set: 1; text-align: right; font-family: Times New Roman; "
+        Me.Label9.Text = "System"
+        Me.Label9.Top = 0.625!
+        Me.Label9.Width = 0.625!
+        '
+        'Label10
+        '
+        Me.Label10.Height = 0.1875!
+        Me.Label10.HyperLink = ""
+        Me.Label10.Left = 3.9375!
+        Me.Label10.Name = "Label10"
+        Me.Label10.Style = "ddo-char-set: 1; text-align: right; font-family: Times New Roman; "
+        Me.Label10.Text = "Total"
+        Me.Label10.Top = 0.625!
+        Me.Label10.Width = 0.5!
+        '
+        'Label11
+        '
+        Me.Label11.Height = 0.1875!
+        Me.Label11.HyperLink = ""
+        Me.Label11.Left = 4.5625!
+        Me.Label11.Name = "Label11"
+        Me.Label11.Style = "ddo-char-set: 1; text-align: right; font-family: Times New Roman; "
+        Me.Label11.Text = "Remaining"
+        Me.Label11.Top = 0.625!
+        Me.Label11.Width = 0.6875!
+        '
+        'Label12
+        '
+        Me.Label12.Height = 0.3125!
+        Me.Label12.HyperLink = ""
+        Me.Label12.Left = 5.75!
+        Me.Label12.Name = "Label12"
+        Me.Label12.Style = "ddo-char-set: 1; text-align: right; font-family: Times New Roman; "
+        Me.Label12.Text = "Avg Daily Growth"
+        Me.Label12.Top = 0.5!
+        Me.Label12.Width = 0.6875!
+        '
+        'Line6
+        '
+        Me.Line6.Height = 0.0!
+        Me.Line6.Left = 2.5!
+        Me.Line6.LineWeight = 1.0!
+        Me.Line6.Name = "Line6"
+        Me.Line6.Top = 0.625!
+        Me.Line6.Width = 2.6875!
+        Me.Line6.X1 = 2.5!
+        Me.Line6.X2 = 5.1875!
+        Me.Line6.Y1 = 0.625!
+        Me.Line6.Y2 = 0.625!
+        '
+        'Label26
+        '
+        Me.Label26.Height = 0.1875!
+        Me.Label26.HyperLink = ""
+        Me.Label26.Left = 5.25!
+        Me.Label26.Name = "Label26"
+        Me.Label26.Style = "ddo-char-set: 1; text-align: right; font-size: 8pt; "
+        Me.Label26.Text = "Number of days used to Project:"
+        Me.Label26.Top = 0.25!
+        Me.Label26.Width = 1.625!
+        '
+        'txtNbrDays
+        '
+        Me.txtNbrDays.Height = 0.125!
+        Me.txtNbrDays.Left = 6.875!
+        Me.txtNbrDays.Name = "txtNbrDays"
+        Me.txtNbrDays.Style = "ddo-char-set: 1; font-size: 8pt; "
+        Me.txtNbrDays.Text = "Field6"
+        Me.txtNbrDays.Top = 0.25!
+        Me.txtNbrDays.Width = 0.5!
+        '
+        'Label27
+        '
+        Me.Label27.Height = 0.3125!
+        Me.Label27.HyperLink = ""
+        Me.Label27.Left = 6.6875!
+        Me.Label27.Name = "Label27"
+        Me.Label27.Style = "ddo-char-set: 1; text-align: right; font-family: Times New Roman; "
+        Me.Label27.Text = "Nbr Days Left"
+        Me.Label27.Top = 0.5!
+        Me.Label27.Width = 0.6875!
+        '
+        'Line1
+        '
+        Me.Line1.Height = 0.0!
+        Me.Line1.Left = 0.0625!
+        Me.Line1.LineWeight = 1.0!
+        Me.Line1.Name = "Line1"
+        Me.Line1.Top = 0.4375!
+        Me.Line1.Width = 7.375!
+        Me.Line1.X1 = 0.0625!
+        Me.Line1.X2 = 7.4375!
+        Me.Line1.Y1 = 0.4375!
+        Me.Line1.Y2 = 0.4375!
+        '
+        'PageFooter
+        '
+        Me.PageFooter.Controls.AddRange(New GrapeCity.ActiveReports.SectionReportModel.ARControl() {Me.txtDate, Me.txtSiteName, Me.Label25, Me.Line3, Me.Field6})
+        Me.PageFooter.Height = 0.25!
+        Me.PageFooter.Name = "PageFooter"
+        '
+        'txtDate
+        '
+        Me.txtDate.Height = 0.125!
+        Me.txtDate.Left = 0.25!
+        Me.txtDate.Name = "txtDate"
+        Me.txtDate.OutputFormat = resources.GetString("txtDate.OutputFormat")
+        Me.txtDate.Style = "ddo-char-set: 1; font-size: 8pt; "
+        Me.txtDate.Text = "Field5"
+        Me.txtDate.Top = 0.0625!
+        Me.txtDate.Width = 1.25!
+        '
+        'txtSiteName
+        '
+        Me.txtSiteName.Height = 0.125!
+        Me.txtSiteName.Left = 1.5625!
+        Me.txtSiteName.Name = "txtSiteName"
+        Me.txtSiteName.OutputFormat = resources.GetString("txtSiteName.OutputFormat")
+        Me.txtSiteName.Style = "ddo-char-set: 1; text-align: center; font-size: 8pt; "
+        Me.txtSiteName.Text = "Field5"
+        Me.txtSiteName.Top = 0.0625!
+        Me.txtSiteName.Width = 4.75!
+        '
+        'Label25
+        '
+        Me.Label25.Height = 0.125!
+        Me.Label25.HyperLink = ""
+        Me.Label25.Left = 6.375!
+        Me.Label25.Name = "Label25"
+        Me.Label25.Style = "ddo-char-set: 1; text-align: right; font-size: 8pt; "
+        Me.Label25.Text = "Page:"
+        Me.Label25.Top = 0.0625!
+        Me.Label25.Width = 0.5625!
+        '
+        'Line3
+        '
+        Me.Line3.Height = 0.0!
+        Me.Line3.Left = 0.0625!
+        Me.Line3.LineWeight = 1.0!
+        Me.Line3.Name = "Line3"
+        Me.Line3.Top = 0.0!
+        Me.Line3.Width = 7.3125!
+        Me.Line3.X1 = 0.0625!
+        Me.Line3.X2 = 7.375!
+        Me.Line3.Y1 = 0.0!
+        Me.Line3.Y2 = 0.0!
+        '
+        'Field6
+        '
+        Me.Field6.Height = 0.125!
+        Me.Field6.Left = 6.9375!
+        Me.Field6.Name = "Field6"
+        Me.Field6.Style = "ddo-char-set: 1; font-size: 8pt; "
+        Me.Field6.SummaryRunning = GrapeCity.ActiveReports.SectionReportModel.SummaryRunning.All
+        Me.Field6.SummaryType = GrapeCity.ActiveReports.SectionReportModel.SummaryType.PageCount
+        Me.Field6.Text = Nothing
+        Me.Field6.Top = 0.0625!
+        Me.Field6.Width = 0.25!
+        '
+        'arSetLimitError
+        '
+        Me.PageSettings.Margins.Bottom = 0.6027778!
+        Me.PageSettings.Margins.Left = 0.5!
+        Me.PageSettings.Margins.Right = 0.5!
+        Me.PageSettings.Margins.Top = 0.5!
+        Me.PageSettings.PaperHeight = 11.0!
+        Me.PageSettings.PaperWidth = 8.5!
+        Me.PrintWidth = 7.45!
+        Me.ScriptLanguage = "VB.NET"
+        Me.Sections.Add(Me.PageHeader)
+        Me.Sections.Add(Me.Detail)
+        Me.Sections.Add(Me.PageFooter)
+        Me.StyleSheet.Add(New DDCssLib.StyleSheetRule(resources.GetString("$this.StyleSheet"), "Normal"))
+        Me.StyleSheet.Add(New DDCssLib.StyleSheetRule("font-family: inherit; font-style: inherit; font-variant: inherit; font-weight: bold; fon" &
+            "t-size: 16pt; font-size-adjust: inherit; font-stretch: inherit; ", "Heading1", "Normal"))
+        Me.StyleSheet.Add(New DDCssLib.StyleSheetRule("font-family: Times New Roman; font-style: italic; font-variant: inherit; font-weight: bold;" &
+            " font-size: 14pt; font-size-adjust: inherit; font-stretch: inherit; ", "Heading2", "Normal"))
+        Me.StyleSheet.Add(New DDCssLib.StyleSheetRule("font-family: inherit; font-style: inherit; font-variant: inherit; font-weight: bold; fon" &
+            "t-size: 13pt; font-size-adjust: inherit; font-stretch: inherit; ", "Heading3", "Normal"))
+        Me.StyleSheet.Add(New DDCssLib.StyleSheetRule("", "Heading4", "Normal"))
+        CType(Me.Field7, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.Field8, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.Field9, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.Field10, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.Field11, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.Field12, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.Field13, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.Field14, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.Label1, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.Label2, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.txtDBStatusLine, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.Label3, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.Label4, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.Label7, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.Label8, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.Label9, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.Label10, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.Label11, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.Label12, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.Label26, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.txtNbrDays, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.Label27, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.txtDate, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.txtSiteName, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.Label25, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.Field6, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me, System.ComponentModel.ISupportInitialize).EndInit()
+
+    End Sub
+    Friend WithEvents Detail As GrapeCity.ActiveReports.SectionReportModel.Detail
+    Friend WithEvents Field7 As GrapeCity.ActiveReports.SectionReportModel.TextBox
+    Friend WithEvents Field8 As GrapeCity.ActiveReports.SectionReportModel.TextBox
+    Friend WithEvents Field9 As GrapeCity.ActiveReports.SectionReportModel.TextBox
+    Friend WithEvents Field10 As GrapeCity.ActiveReports.SectionReportModel.TextBox
+    Friend WithEvents Field11 As GrapeCity.ActiveReports.SectionReportModel.TextBox
+    Friend WithEvents Field12 As GrapeCity.ActiveReports.SectionReportModel.TextBox
+    Friend WithEvents Field13 As GrapeCity.ActiveReports.SectionReportModel.TextBox
+    Friend WithEvents Field14 As GrapeCity.ActiveReports.SectionReportModel.TextBox
+    Friend WithEvents PageHeader As GrapeCity.ActiveReports.SectionReportModel.PageHeader
+    Friend WithEvents Label1 As GrapeCity.ActiveReports.SectionReportModel.Label
+    Friend WithEvents Label2 As GrapeCity.ActiveReports.SectionReportModel.Label
+    Friend WithEvents txtDBStatusLine As GrapeCity.ActiveReports.SectionReportModel.TextBox
+    Friend WithEvents Label3 As GrapeCity.ActiveReports.SectionReportModel.Label
+    Friend WithEvents Label4 As GrapeCity.ActiveReports.SectionReportModel.Label
+    Friend WithEvents Line5 As GrapeCity.ActiveReports.SectionReportModel.Line
+    Friend WithEvents Label7 As GrapeCity.ActiveReports.SectionReportModel.Label
+    Friend WithEvents Label8 As GrapeCity.ActiveReports.SectionReportModel.Label
+    Friend WithEvents Label9 As GrapeCity.ActiveReports.SectionReportModel.Label
+    Friend WithEvents Label10 As GrapeCity.ActiveReports.SectionReportModel.Label
+    Friend WithEvents Label11 As GrapeCity.ActiveReports.SectionReportModel.Label
+    Friend WithEvents Label12 As GrapeCity.ActiveReports.SectionReportModel.Label
+    Friend WithEvents Line6 As GrapeCity.ActiveReports.SectionReportModel.Line
+    Friend WithEvents Label26 As GrapeCity.ActiveReports.SectionReportModel.Label
+    Friend WithEvents txtNbrDays As GrapeCity.ActiveReports.SectionReportModel.TextBox
+    Friend WithEvents Label27 As GrapeCity.ActiveReports.SectionReportModel.Label
+    Friend WithEvents Line1 As GrapeCity.ActiveReports.SectionReportModel.Line
+    Friend WithEvents PageFooter As GrapeCity.ActiveReports.SectionReportModel.PageFooter
+    Friend WithEvents txtDate As GrapeCity.ActiveReports.SectionReportModel.TextBox
+    Friend WithEvents txtSiteName As GrapeCity.ActiveReports.SectionReportModel.TextBox
+    Friend WithEvents Label25 As GrapeCity.ActiveReports.SectionReportModel.Label
+    Friend WithEvents Line3 As GrapeCity.ActiveReports.SectionReportModel.Line
+    Friend WithEvents Field6 As GrapeCity.ActiveReports.SectionReportModel.TextBox
+End Class
