@@ -119,28 +119,6 @@ Namespace GrapeCity.ActiveReports
         Private _cancel As Boolean
         Friend HasRun As Boolean
 
-        ''' <summary>Runs the designer's InitializeComponent when the report's own constructor does not.</summary>
-        Public Sub New()
-            Dim t = Me.GetType()
-            Dim init = t.GetMethod("InitializeComponent", BindingFlags.Instance Or BindingFlags.Public Or BindingFlags.NonPublic Or BindingFlags.DeclaredOnly, Nothing, Type.EmptyTypes, Nothing)
-            If init Is Nothing OrElse CtorCalls(t, init.MetadataToken) Then Return
-            Try
-                init.Invoke(Me, Nothing)
-            Catch ex As TargetInvocationException
-                Runtime.ExceptionServices.ExceptionDispatchInfo.Capture(ex.InnerException).Throw()
-            End Try
-        End Sub
-
-        Private Shared Function CtorCalls(t As Type, token As Integer) As Boolean
-            Dim ctor = t.GetConstructor(BindingFlags.Instance Or BindingFlags.Public Or BindingFlags.NonPublic, Nothing, Type.EmptyTypes, Nothing)
-            Dim il = ctor?.GetMethodBody()?.GetILAsByteArray()
-            If il Is Nothing Then Return False
-            For i = 0 To il.Length - 5
-                If (il(i) = &H28 OrElse il(i) = &H6F) AndAlso BitConverter.ToInt32(il, i + 1) = token Then Return True
-            Next
-            Return False
-        End Function
-
         Public Sub BeginInit() Implements ISupportInitialize.BeginInit
         End Sub
         Public Sub EndInit() Implements ISupportInitialize.EndInit

@@ -1,0 +1,709 @@
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
+Partial Public Class arOrderedDet
+    Inherits GrapeCity.ActiveReports.SectionReport
+
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        If disposing Then
+        End If
+        MyBase.Dispose(disposing)
+    End Sub
+
+    'NOTE: The following procedure is required by the ActiveReports Designer
+    'It can be modified using the ActiveReports Designer.
+    'Do not modify it using the code editor.
+    <System.Diagnostics.DebuggerStepThrough()> _
+    Private Sub InitializeComponent()
+        Me.Field1 = New GrapeCity.ActiveReports.SectionReportModel.TextBox()
+        Me.Field2 = New GrapeCity.ActiveReports.SectionReportModel.TextBox()
+        Me.Field3 = New GrapeCity.ActiveReports.SectionReportModel.TextBox()
+        Me.Field4 = New GrapeCity.ActiveReports.SectionReportModel.TextBox()
+        Me.Field5 = New GrapeCity.ActiveReports.SectionReportModel.TextBox()
+        Me.Field6 = New GrapeCity.ActiveReports.SectionReportModel.TextBox()
+        Me.Field7 = New GrapeCity.ActiveReports.SectionReportModel.TextBox()
+        Me.Field8 = New GrapeCity.ActiveReports.SectionReportModel.TextBox()
+        Me.Field9 = New GrapeCity.ActiveReports.SectionReportModel.TextBox()
+        Me.Field10 = New GrapeCity.ActiveReports.SectionReportModel.TextBox()
+        Me.Field11 = New GrapeCity.ActiveReports.SectionReportModel.TextBox()
+        Me.Field12 = New GrapeCity.ActiveReports.SectionReportModel.TextBox()
+        Me.Field13 = New GrapeCity.ActiveReports.SectionReportModel.TextBox()
+        Me.Field14 = New GrapeCity.ActiveReports.SectionReportModel.TextBox()
+        Me.Field15 = New GrapeCity.ActiveReports.SectionReportModel.TextBox()
+        Me.Field16 = New GrapeCity.ActiveReports.SectionReportModel.TextBox()
+        Me.Detail = New GrapeCity.ActiveReports.SectionReportModel.Detail()
+        Me.Label1 = New GrapeCity.ActiveReports.SectionReportModel.Label()
+        Me.Label2 = New GrapeCity.ActiveReports.SectionReportModel.Label()
+        Me.txtDBStatusLine = New GrapeCity.ActiveReports.SectionReportModel.TextBox()
+        Me.Line1 = New GrapeCity.ActiveReports.SectionReportModel.Line()
+        Me.Label3 = New GrapeCity.ActiveReports.SectionReportModel.Label()
+        Me.Label4 = New GrapeCity.ActiveReports.SectionReportModel.Label()
+        Me.Label5 = New GrapeCity.ActiveReports.SectionReportModel.Label()
+        Me.Label6 = New GrapeCity.ActiveReports.SectionReportModel.Label()
+        Me.Label7 = New GrapeCity.ActiveReports.SectionReportModel.Label()
+        Me.Label8 = New GrapeCity.ActiveReports.SectionReportModel.Label()
+        Me.Label9 = New GrapeCity.ActiveReports.SectionReportModel.Label()
+        Me.Label10 = New GrapeCity.ActiveReports.SectionReportModel.Label()
+        Me.Label11 = New GrapeCity.ActiveReports.SectionReportModel.Label()
+        Me.Label12 = New GrapeCity.ActiveReports.SectionReportModel.Label()
+        Me.Label13 = New GrapeCity.ActiveReports.SectionReportModel.Label()
+        Me.Label14 = New GrapeCity.ActiveReports.SectionReportModel.Label()
+        Me.Label15 = New GrapeCity.ActiveReports.SectionReportModel.Label()
+        Me.Label16 = New GrapeCity.ActiveReports.SectionReportModel.Label()
+        Me.Label17 = New GrapeCity.ActiveReports.SectionReportModel.Label()
+        Me.Label18 = New GrapeCity.ActiveReports.SectionReportModel.Label()
+        Me.Line2 = New GrapeCity.ActiveReports.SectionReportModel.Line()
+        Me.PageHeader = New GrapeCity.ActiveReports.SectionReportModel.PageHeader()
+        Me.txtDate = New GrapeCity.ActiveReports.SectionReportModel.TextBox()
+        Me.txtSiteName = New GrapeCity.ActiveReports.SectionReportModel.TextBox()
+        Me.lblPage = New GrapeCity.ActiveReports.SectionReportModel.Label()
+        Me.Field17 = New GrapeCity.ActiveReports.SectionReportModel.TextBox()
+        Me.Line3 = New GrapeCity.ActiveReports.SectionReportModel.Line()
+        Me.PageFooter = New GrapeCity.ActiveReports.SectionReportModel.PageFooter()
+        CType(Me.Field1, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.Field2, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.Field3, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.Field4, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.Field5, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.Field6, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.Field7, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.Field8, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.Field9, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.Field10, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.Field11, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.Field12, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.Field13, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.Field14, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.Field15, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.Field16, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.Label1, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.Label2, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.txtDBStatusLine, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.Label3, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.Label4, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.Label5, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.Label6, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.Label7, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.Label8, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.Label9, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.Label10, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.Label11, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.Label12, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.Label13, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.Label14, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.Label15, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.Label16, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.Label17, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.Label18, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.txtDate, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.txtSiteName, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.lblPage, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.Field17, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me, System.ComponentModel.ISupportInitialize).BeginInit()
+        '
+        'Detail
+        '
+        Me.Detail.Controls.AddRange(New GrapeCity.ActiveReports.SectionReportModel.ARControl() {Me.Field1, Me.Field2, Me.Field3, Me.Field4, Me.Field5, Me.Field6, Me.Field7, Me.Field8, Me.Field9, Me.Field10, Me.Field11, Me.Field12, Me.Field13, Me.Field14, Me.Field15, Me.Field16})
+        Me.Detail.ColumnSpacing = 0.0!
+        Me.Detail.KeepTogether = True
+        Me.Detail.Height = 0.4375!
+        Me.Detail.Name = "Detail"
+        '
+        'Field1
+        '
+        Me.Field1.DataField = "Po_StrNbr"
+        Me.Field1.Height = 0.1875!
+        Me.Field1.Left = 0.0625!
+        Me.Field1.Name = "Field1"
+        Me.Field1.Style = "ddo-char-set: 1; text-align: right; font-size: 9pt; font-family: Times New Roman; "
+        Me.Field1.Text = "Po_StrNbr"
+        Me.Field1.Top = 0.0625!
+        Me.Field1.Width = 0.3125!
+        '
+        'Field2
+        '
+        Me.Field2.DataField = "Ps_StrName"
+        Me.Field2.Height = 0.1875!
+        Me.Field2.Left = 0.4375!
+        Me.Field2.Name = "Field2"
+        Me.Field2.Style = "ddo-char-set: 1; font-size: 9pt; font-family: Times New Roman; "
+        Me.Field2.Text = "Ps_StrName"
+        Me.Field2.Top = 0.0625!
+        Me.Field2.Width = 1.625!
+        '
+        'Field3
+        '
+        Me.Field3.DataField = "Po_Section"
+        Me.Field3.Height = 0.1875!
+        Me.Field3.Left = 2.125!
+        Me.Field3.Name = "Field3"
+        Me.Field3.Style = "ddo-char-set: 1; text-align: right; font-size: 9pt; font-family: Times New Roman; "
+        Me.Field3.Text = "Po_Section"
+        Me.Field3.Top = 0.0625!
+        Me.Field3.Width = 0.25!
+        '
+        'Field4
+        '
+        Me.Field4.DataField = "Areas"
+        Me.Field4.Height = 0.1875!
+        Me.Field4.Left = 2.4375!
+        Me.Field4.Name = "Field4"
+        Me.Field4.OutputFormat = "#,##0"
+        Me.Field4.Style = "ddo-char-set: 1; text-align: right; font-size: 9pt; font-family: Times New Roman; "
+        Me.Field4.Text = "Areas"
+        Me.Field4.Top = 0.0625!
+        Me.Field4.Width = 0.4375!
+        '
+        'Field5
+        '
+        Me.Field5.DataField = "Pop_DASDL_Population"
+        Me.Field5.Height = 0.1875!
+        Me.Field5.Left = 2.9375!
+        Me.Field5.Name = "Field5"
+        Me.Field5.OutputFormat = "#,##0"
+        Me.Field5.Style = "ddo-char-set: 1; text-align: right; font-size: 9pt; font-family: Times New Roman; "
+        Me.Field5.Text = "Pop_DASDL_Population"
+        Me.Field5.Top = 0.0625!
+        Me.Field5.Width = 0.8125!
+        '
+        'Field6
+        '
+        Me.Field6.DataField = "Pop_Current_Population"
+        Me.Field6.Height = 0.1875!
+        Me.Field6.Left = 3.8125!
+        Me.Field6.Name = "Field6"
+        Me.Field6.OutputFormat = "#,##0"
+        Me.Field6.Style = "ddo-char-set: 1; text-align: right; font-size: 9pt; font-family: Times New Roman; "
+        Me.Field6.Text = "Pop_Current_Population"
+        Me.Field6.Top = 0.0625!
+        Me.Field6.Width = 0.8125!
+        '
+        'Field7
+        '
+        Me.Field7.DataField = "Po_Partitionkey"
+        Me.Field7.Height = 0.1875!
+        Me.Field7.Left = 4.6875!
+        Me.Field7.Name = "Field7"
+        Me.Field7.Style = "ddo-char-set: 1; font-size: 9pt; font-family: Times New Roman; "
+        Me.Field7.Text = "Po_Partitionkey"
+        Me.Field7.Top = 0.0625!
+        Me.Field7.Width = 1.1875!
+        '
+        'Field8
+        '
+        Me.Field8.DataField = "Po_PartitionNbr"
+        Me.Field8.Height = 0.1875!
+        Me.Field8.Left = 5.9375!
+        Me.Field8.Name = "Field8"
+        Me.Field8.OutputFormat = "#,##0"
+        Me.Field8.Style = "ddo-char-set: 1; text-align: right; font-size: 9pt; font-family: Times New Roman; "
+        Me.Field8.Text = "Po_PartitionNbr"
+        Me.Field8.Top = 0.0625!
+        Me.Field8.Width = 0.4375!
+        '
+        'Field9
+        '
+        Me.Field9.DataField = "Po_Subblock_Type"
+        Me.Field9.Height = 0.1875!
+        Me.Field9.Left = 0.4375!
+        Me.Field9.Name = "Field9"
+        Me.Field9.OutputFormat = "#,##0"
+        Me.Field9.Style = "ddo-char-set: 1; text-align: right; font-size: 9pt; font-family: Times New Roman; "
+        Me.Field9.Text = "Po_Subblock_Type"
+        Me.Field9.Top = 0.25!
+        Me.Field9.Width = 0.6875!
+        '
+        'Field10
+        '
+        Me.Field10.DataField = "Po_Subblock_Size"
+        Me.Field10.Height = 0.1875!
+        Me.Field10.Left = 1.1875!
+        Me.Field10.Name = "Field10"
+        Me.Field10.OutputFormat = "#,##0"
+        Me.Field10.Style = "ddo-char-set: 1; text-align: right; font-size: 9pt; font-family: Times New Roman; "
+        Me.Field10.Text = "Po_Subblock_Size"
+        Me.Field10.Top = 0.25!
+        Me.Field10.Width = 0.6875!
+        '
+        'Field11
+        '
+        Me.Field11.DataField = "Po_Current_Population"
+        Me.Field11.Height = 0.1875!
+        Me.Field11.Left = 1.9375!
+        Me.Field11.Name = "Field11"
+        Me.Field11.OutputFormat = "#,##0"
+        Me.Field11.Style = "ddo-char-set: 1; text-align: right; font-size: 9pt; font-family: Times New Roman; "
+        Me.Field11.Text = "Po_Current_Population"
+        Me.Field11.Top = 0.25!
+        Me.Field11.Width = 0.8125!
+        '
+        'Field12
+        '
+        Me.Field12.DataField = "Po_Min_Inuse_Slots"
+        Me.Field12.Height = 0.1875!
+        Me.Field12.Left = 2.8125!
+        Me.Field12.Name = "Field12"
+        Me.Field12.OutputFormat = "#,##0"
+        Me.Field12.Style = "ddo-char-set: 1; text-align: right; font-size: 9pt; font-family: Times New Roman; "
+        Me.Field12.Text = "Po_Min_Inuse_Slots"
+        Me.Field12.Top = 0.25!
+        Me.Field12.Width = 0.6875!
+        '
+        'Field13
+        '
+        Me.Field13.DataField = "Po_Max_Inuse_Slots"
+        Me.Field13.Height = 0.1875!
+        Me.Field13.Left = 3.5625!
+        Me.Field13.Name = "Field13"
+        Me.Field13.OutputFormat = "#,##0"
+        Me.Field13.Style = "ddo-char-set: 1; text-align: right; font-size: 9pt; font-family: Times New Roman; "
+        Me.Field13.Text = "Po_Max_Inuse_Slots"
+        Me.Field13.Top = 0.25!
+        Me.Field13.Width = 0.6875!
+        '
+        'Field14
+        '
+        Me.Field14.DataField = "Po_Inuse_Subblocks"
+        Me.Field14.Height = 0.1875!
+        Me.Field14.Left = 4.3125!
+        Me.Field14.Name = "Field14"
+        Me.Field14.OutputFormat = "#,##0"
+        Me.Field14.Style = "ddo-char-set: 1; text-align: right; font-size: 9pt; font-family: Times New Roman; "
+        Me.Field14.Text = "Po_Inuse_Subblocks"
+        Me.Field14.Top = 0.25!
+        Me.Field14.Width = 0.8125!
+        '
+        'Field15
+        '
+        Me.Field15.DataField = "Po_Available_Subblocks"
+        Me.Field15.Height = 0.1875!
+        Me.Field15.Left = 5.1875!
+        Me.Field15.Name = "Field15"
+        Me.Field15.OutputFormat = "#,##0"
+        Me.Field15.Style = "ddo-char-set: 1; text-align: right; font-size: 9pt; font-family: Times New Roman; "
+        Me.Field15.Text = "Po_Available_Subblocks"
+        Me.Field15.Top = 0.25!
+        Me.Field15.Width = 0.8125!
+        '
+        'Field16
+        '
+        Me.Field16.DataField = "Po_Table_Subblocks"
+        Me.Field16.Height = 0.1875!
+        Me.Field16.Left = 6.0625!
+        Me.Field16.Name = "Field16"
+        Me.Field16.OutputFormat = "#,##0"
+        Me.Field16.Style = "ddo-char-set: 1; text-align: right; font-size: 9pt; font-family: Times New Roman; "
+        Me.Field16.Text = "Po_Table_Subblocks"
+        Me.Field16.Top = 0.25!
+        Me.Field16.Width = 0.8125!
+        '
+        'PageHeader
+        '
+        Me.PageHeader.Controls.AddRange(New GrapeCity.ActiveReports.SectionReportModel.ARControl() {Me.Label1, Me.Label2, Me.txtDBStatusLine, Me.Line1, Me.Label3, Me.Label4, Me.Label5, Me.Label6, Me.Label7, Me.Label8, Me.Label9, Me.Label10, Me.Label11, Me.Label12, Me.Label13, Me.Label14, Me.Label15, Me.Label16, Me.Label17, Me.Label18, Me.Line2})
+        Me.PageHeader.Height = 0.9375!
+        Me.PageHeader.Name = "PageHeader"
+        '
+        'Label1
+        '
+        Me.Label1.Height = 0.1875!
+        Me.Label1.HyperLink = ""
+        Me.Label1.Left = 0.1875!
+        Me.Label1.Name = "Label1"
+        Me.Label1.Style = "ddo-char-set: 1; font-weight: bold; font-size: 12pt; "
+        Me.Label1.Text = "Ordered Dataset Population Detail"
+        Me.Label1.Top = 0.0625!
+        Me.Label1.Width = 3.6875!
+        '
+        'Label2
+        '
+        Me.Label2.Height = 0.1875!
+        Me.Label2.HyperLink = ""
+        Me.Label2.Left = 4.0!
+        Me.Label2.Name = "Label2"
+        Me.Label2.Style = "ddo-char-set: 1; font-weight: bold; "
+        Me.Label2.Text = "(Sorted by Structure Name)"
+        Me.Label2.Top = 0.0625!
+        Me.Label2.Width = 2.0!
+        '
+        'txtDBStatusLine
+        '
+        Me.txtDBStatusLine.Height = 0.1875!
+        Me.txtDBStatusLine.Left = 0.1875!
+        Me.txtDBStatusLine.Name = "txtDBStatusLine"
+        Me.txtDBStatusLine.Style = "ddo-char-set: 1; "
+        Me.txtDBStatusLine.Text = "Field1"
+        Me.txtDBStatusLine.Top = 0.25!
+        Me.txtDBStatusLine.Width = 5.0625!
+        '
+        'Line1
+        '
+        Me.Line1.Height = 0.0!
+        Me.Line1.Left = 0.0625!
+        Me.Line1.LineWeight = 1.0!
+        Me.Line1.Name = "Line1"
+        Me.Line1.Top = 0.4375!
+        Me.Line1.Width = 7.375!
+        Me.Line1.X1 = 0.0625!
+        Me.Line1.X2 = 7.4375!
+        Me.Line1.Y1 = 0.4375!
+        Me.Line1.Y2 = 0.4375!
+        '
+        'Label3
+        '
+        Me.Label3.Height = 0.1875!
+        Me.Label3.HyperLink = ""
+        Me.Label3.Left = 0.0625!
+        Me.Label3.Name = "Label3"
+        Me.Label3.Style = "ddo-char-set: 1; text-align: right; font-size: 9pt; font-family: Times New Roman; "
+        Me.Label3.Text = "Str#"
+        Me.Label3.Top = 0.5!
+        Me.Label3.Width = 0.3125!
+        '
+        'Label4
+        '
+        Me.Label4.Height = 0.1875!
+        Me.Label4.HyperLink = ""
+        Me.Label4.Left = 0.4375!
+        Me.Label4.Name = "Label4"
+        Me.Label4.Style = "ddo-char-set: 1; font-size: 9pt; font-family: Times New Roman; "
+        Me.Label4.Text = "Structure"
+        Me.Label4.Top = 0.5!
+        Me.Label4.Width = 1.625!
+        '
+        'Label5
+        '
+        Me.Label5.Height = 0.1875!
+        Me.Label5.HyperLink = ""
+        Me.Label5.Left = 2.125!
+        Me.Label5.Name = "Label5"
+        Me.Label5.Style = "ddo-char-set: 1; text-align: right; font-size: 9pt; font-family: Times New Roman; "
+        Me.Label5.Text = "Sec"
+        Me.Label5.Top = 0.5!
+        Me.Label5.Width = 0.25!
+        '
+        'Label6
+        '
+        Me.Label6.Height = 0.1875!
+        Me.Label6.HyperLink = ""
+        Me.Label6.Left = 2.4375!
+        Me.Label6.Name = "Label6"
+        Me.Label6.Style = "ddo-char-set: 1; text-align: right; font-size: 9pt; font-family: Times New Roman; "
+        Me.Label6.Text = "Areas"
+        Me.Label6.Top = 0.5!
+        Me.Label6.Width = 0.4375!
+        '
+        'Label7
+        '
+        Me.Label7.Height = 0.1875!
+        Me.Label7.HyperLink = ""
+        Me.Label7.Left = 2.9375!
+        Me.Label7.Name = "Label7"
+        Me.Label7.Style = "ddo-char-set: 1; text-align: right; font-size: 9pt; font-family: Times New Roman; "
+        Me.Label7.Text = "DASDL Pop"
+        Me.Label7.Top = 0.5!
+        Me.Label7.Width = 0.8125!
+        '
+        'Label8
+        '
+        Me.Label8.Height = 0.1875!
+        Me.Label8.HyperLink = ""
+        Me.Label8.Left = 3.8125!
+        Me.Label8.Name = "Label8"
+        Me.Label8.Style = "ddo-char-set: 1; text-align: right; font-size: 9pt; font-family: Times New Roman; "
+        Me.Label8.Text = "Current Pop"
+        Me.Label8.Top = 0.5!
+        Me.Label8.Width = 0.8125!
+        '
+        'Label9
+        '
+        Me.Label9.Height = 0.1875!
+        Me.Label9.HyperLink = ""
+        Me.Label9.Left = 4.6875!
+        Me.Label9.Name = "Label9"
+        Me.Label9.Style = "ddo-char-set: 1; font-size: 9pt; font-family: Times New Roman; "
+        Me.Label9.Text = "Partition Key"
+        Me.Label9.Top = 0.5!
+        Me.Label9.Width = 1.1875!
+        '
+        'Label10
+        '
+        Me.Label10.Height = 0.1875!
+        Me.Label10.HyperLink = ""
+        Me.Label10.Left = 5.9375!
+        Me.Label10.Name = "Label10"
+        Me.Label10.Style = "ddo-char-set: 1; text-align: right; font-size: 9pt; font-family: Times New Roman; "
+        Me.Label10.Text = "Part#"
+        Me.Label10.Top = 0.5!
+        Me.Label10.Width = 0.4375!
+        '
+        'Label11
+        '
+        Me.Label11.Height = 0.1875!
+        Me.Label11.HyperLink = ""
+        Me.Label11.Left = 0.4375!
+        Me.Label11.Name = "Label11"
+        Me.Label11.Style = "ddo-char-set: 1; text-align: right; font-size: 9pt; font-family: Times New Roman; "
+        Me.Label11.Text = "Subblk Type"
+        Me.Label11.Top = 0.6875!
+        Me.Label11.Width = 0.6875!
+        '
+        'Label12
+        '
+        Me.Label12.Height = 0.1875!
+        Me.Label12.HyperLink = ""
+        Me.Label12.Left = 1.1875!
+        Me.Label12.Name = "Label12"
+        Me.Label12.Style = "ddo-char-set: 1; text-align: right; font-size: 9pt; font-family: Times New Roman; "
+        Me.Label12.Text = "Subblk Size"
+        Me.Label12.Top = 0.6875!
+        Me.Label12.Width = 0.6875!
+        '
+        'Label13
+        '
+        Me.Label13.Height = 0.1875!
+        Me.Label13.HyperLink = ""
+        Me.Label13.Left = 1.9375!
+        Me.Label13.Name = "Label13"
+        Me.Label13.Style = "ddo-char-set: 1; text-align: right; font-size: 9pt; font-family: Times New Roman; "
+        Me.Label13.Text = "Subblk Pop"
+        Me.Label13.Top = 0.6875!
+        Me.Label13.Width = 0.8125!
+        '
+        'Label14
+        '
+        Me.Label14.Height = 0.1875!
+        Me.Label14.HyperLink = ""
+        Me.Label14.Left = 2.8125!
+        Me.Label14.Name = "Label14"
+        Me.Label14.Style = "ddo-char-set: 1; text-align: right; font-size: 9pt; font-family: Times New Roman; "
+        Me.Label14.Text = "Min InUse"
+        Me.Label14.Top = 0.6875!
+        Me.Label14.Width = 0.6875!
+        '
+        'Label15
+        '
+        Me.Label15.Height = 0.1875!
+        Me.Label15.HyperLink = ""
+        Me.Label15.Left = 3.5625!
+        Me.Label15.Name = "Label15"
+        Me.Label15.Style = "ddo-char-set: 1; text-align: right; font-size: 9pt; font-family: Times New Roman; "
+        Me.Label15.Text = "Max InUse"
+        Me.Label15.Top = 0.6875!
+        Me.Label15.Width = 0.6875!
+        '
+        'Label16
+        '
+        Me.Label16.Height = 0.1875!
+        Me.Label16.HyperLink = ""
+        Me.Label16.Left = 4.3125!
+        Me.Label16.Name = "Label16"
+        Me.Label16.Style = "ddo-char-set: 1; text-align: right; font-size: 9pt; font-family: Times New Roman; "
+        Me.Label16.Text = "InUse Subblks"
+        Me.Label16.Top = 0.6875!
+        Me.Label16.Width = 0.8125!
+        '
+        'Label17
+        '
+        Me.Label17.Height = 0.1875!
+        Me.Label17.HyperLink = ""
+        Me.Label17.Left = 5.1875!
+        Me.Label17.Name = "Label17"
+        Me.Label17.Style = "ddo-char-set: 1; text-align: right; font-size: 9pt; font-family: Times New Roman; "
+        Me.Label17.Text = "Avail Subblks"
+        Me.Label17.Top = 0.6875!
+        Me.Label17.Width = 0.8125!
+        '
+        'Label18
+        '
+        Me.Label18.Height = 0.1875!
+        Me.Label18.HyperLink = ""
+        Me.Label18.Left = 6.0625!
+        Me.Label18.Name = "Label18"
+        Me.Label18.Style = "ddo-char-set: 1; text-align: right; font-size: 9pt; font-family: Times New Roman; "
+        Me.Label18.Text = "Table Subblks"
+        Me.Label18.Top = 0.6875!
+        Me.Label18.Width = 0.8125!
+        '
+        'Line2
+        '
+        Me.Line2.Height = 0.0!
+        Me.Line2.Left = 0.0625!
+        Me.Line2.LineWeight = 1.0!
+        Me.Line2.Name = "Line2"
+        Me.Line2.Top = 0.9375!
+        Me.Line2.Width = 7.375!
+        Me.Line2.X1 = 0.0625!
+        Me.Line2.X2 = 7.4375!
+        Me.Line2.Y1 = 0.9375!
+        Me.Line2.Y2 = 0.9375!
+        '
+        'PageFooter
+        '
+        Me.PageFooter.Controls.AddRange(New GrapeCity.ActiveReports.SectionReportModel.ARControl() {Me.txtDate, Me.txtSiteName, Me.lblPage, Me.Field17, Me.Line3})
+        Me.PageFooter.Height = 0.25!
+        Me.PageFooter.Name = "PageFooter"
+        '
+        'txtDate
+        '
+        Me.txtDate.Height = 0.125!
+        Me.txtDate.Left = 0.25!
+        Me.txtDate.Name = "txtDate"
+        Me.txtDate.OutputFormat = "MM/dd/yyyy"
+        Me.txtDate.Style = "ddo-char-set: 1; font-size: 8pt; "
+        Me.txtDate.Text = "Field5"
+        Me.txtDate.Top = 0.0625!
+        Me.txtDate.Width = 1.25!
+        '
+        'txtSiteName
+        '
+        Me.txtSiteName.Height = 0.125!
+        Me.txtSiteName.Left = 1.5625!
+        Me.txtSiteName.Name = "txtSiteName"
+        Me.txtSiteName.Style = "ddo-char-set: 1; text-align: center; font-size: 8pt; "
+        Me.txtSiteName.Text = "Field5"
+        Me.txtSiteName.Top = 0.0625!
+        Me.txtSiteName.Width = 4.75!
+        '
+        'lblPage
+        '
+        Me.lblPage.Height = 0.125!
+        Me.lblPage.HyperLink = ""
+        Me.lblPage.Left = 6.375!
+        Me.lblPage.Name = "lblPage"
+        Me.lblPage.Style = "ddo-char-set: 1; text-align: right; font-size: 8pt; "
+        Me.lblPage.Text = "Page:"
+        Me.lblPage.Top = 0.0625!
+        Me.lblPage.Width = 0.5625!
+        '
+        'Field17
+        '
+        Me.Field17.Height = 0.125!
+        Me.Field17.Left = 6.9375!
+        Me.Field17.Name = "Field17"
+        Me.Field17.Style = "ddo-char-set: 1; font-size: 8pt; "
+        Me.Field17.SummaryRunning = GrapeCity.ActiveReports.SectionReportModel.SummaryRunning.All
+        Me.Field17.SummaryType = GrapeCity.ActiveReports.SectionReportModel.SummaryType.PageCount
+        Me.Field17.Text = Nothing
+        Me.Field17.Top = 0.0625!
+        Me.Field17.Width = 0.25!
+        '
+        'Line3
+        '
+        Me.Line3.Height = 0.0!
+        Me.Line3.Left = 0.0625!
+        Me.Line3.LineWeight = 1.0!
+        Me.Line3.Name = "Line3"
+        Me.Line3.Top = 0.0!
+        Me.Line3.Width = 7.3125!
+        Me.Line3.X1 = 0.0625!
+        Me.Line3.X2 = 7.375!
+        Me.Line3.Y1 = 0.0!
+        Me.Line3.Y2 = 0.0!
+        '
+        'arOrderedDet
+        '
+        Me.PageSettings.Margins.Bottom = 0.6027778!
+        Me.PageSettings.Margins.Left = 0.5!
+        Me.PageSettings.Margins.Right = 0.5!
+        Me.PageSettings.Margins.Top = 0.5!
+        Me.PageSettings.PaperHeight = 11.0!
+        Me.PageSettings.PaperWidth = 8.5!
+        Me.PrintWidth = 7.45!
+        Me.ScriptLanguage = "VB.NET"
+        Me.Sections.Add(Me.PageHeader)
+        Me.Sections.Add(Me.Detail)
+        Me.Sections.Add(Me.PageFooter)
+        Me.StyleSheet.Add(New DDCssLib.StyleSheetRule("font-family: Arial; font-size: 10pt; ", "Normal"))
+        Me.StyleSheet.Add(New DDCssLib.StyleSheetRule("font-family: inherit; font-style: inherit; font-variant: inherit; font-weight: bold; font" &
+            "-size: 16pt; font-size-adjust: inherit; font-stretch: inherit; ", "Heading1", "Normal"))
+        Me.StyleSheet.Add(New DDCssLib.StyleSheetRule("font-family: Times New Roman; font-style: italic; font-variant: inherit; font-weight: bo" &
+            "ld; font-size: 14pt; font-size-adjust: inherit; font-stretch: inherit; ", "Heading2", "Normal"))
+        Me.StyleSheet.Add(New DDCssLib.StyleSheetRule("font-family: inherit; font-style: inherit; font-variant: inherit; font-weight: bold; font" &
+            "-size: 13pt; font-size-adjust: inherit; font-stretch: inherit; ", "Heading3", "Normal"))
+        Me.StyleSheet.Add(New DDCssLib.StyleSheetRule("", "Heading4", "Normal"))
+        CType(Me.Field1, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.Field2, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.Field3, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.Field4, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.Field5, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.Field6, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.Field7, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.Field8, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.Field9, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.Field10, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.Field11, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.Field12, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.Field13, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.Field14, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.Field15, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.Field16, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.Label1, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.Label2, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.txtDBStatusLine, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.Label3, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.Label4, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.Label5, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.Label6, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.Label7, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.Label8, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.Label9, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.Label10, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.Label11, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.Label12, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.Label13, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.Label14, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.Label15, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.Label16, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.Label17, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.Label18, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.txtDate, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.txtSiteName, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.lblPage, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.Field17, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me, System.ComponentModel.ISupportInitialize).EndInit()
+
+    End Sub
+    Friend WithEvents Field1 As GrapeCity.ActiveReports.SectionReportModel.TextBox
+    Friend WithEvents Field2 As GrapeCity.ActiveReports.SectionReportModel.TextBox
+    Friend WithEvents Field3 As GrapeCity.ActiveReports.SectionReportModel.TextBox
+    Friend WithEvents Field4 As GrapeCity.ActiveReports.SectionReportModel.TextBox
+    Friend WithEvents Field5 As GrapeCity.ActiveReports.SectionReportModel.TextBox
+    Friend WithEvents Field6 As GrapeCity.ActiveReports.SectionReportModel.TextBox
+    Friend WithEvents Field7 As GrapeCity.ActiveReports.SectionReportModel.TextBox
+    Friend WithEvents Field8 As GrapeCity.ActiveReports.SectionReportModel.TextBox
+    Friend WithEvents Field9 As GrapeCity.ActiveReports.SectionReportModel.TextBox
+    Friend WithEvents Field10 As GrapeCity.ActiveReports.SectionReportModel.TextBox
+    Friend WithEvents Field11 As GrapeCity.ActiveReports.SectionReportModel.TextBox
+    Friend WithEvents Field12 As GrapeCity.ActiveReports.SectionReportModel.TextBox
+    Friend WithEvents Field13 As GrapeCity.ActiveReports.SectionReportModel.TextBox
+    Friend WithEvents Field14 As GrapeCity.ActiveReports.SectionReportModel.TextBox
+    Friend WithEvents Field15 As GrapeCity.ActiveReports.SectionReportModel.TextBox
+    Friend WithEvents Field16 As GrapeCity.ActiveReports.SectionReportModel.TextBox
+    Friend WithEvents Detail As GrapeCity.ActiveReports.SectionReportModel.Detail
+    Friend WithEvents Label1 As GrapeCity.ActiveReports.SectionReportModel.Label
+    Friend WithEvents Label2 As GrapeCity.ActiveReports.SectionReportModel.Label
+    Friend WithEvents txtDBStatusLine As GrapeCity.ActiveReports.SectionReportModel.TextBox
+    Friend WithEvents Line1 As GrapeCity.ActiveReports.SectionReportModel.Line
+    Friend WithEvents Label3 As GrapeCity.ActiveReports.SectionReportModel.Label
+    Friend WithEvents Label4 As GrapeCity.ActiveReports.SectionReportModel.Label
+    Friend WithEvents Label5 As GrapeCity.ActiveReports.SectionReportModel.Label
+    Friend WithEvents Label6 As GrapeCity.ActiveReports.SectionReportModel.Label
+    Friend WithEvents Label7 As GrapeCity.ActiveReports.SectionReportModel.Label
+    Friend WithEvents Label8 As GrapeCity.ActiveReports.SectionReportModel.Label
+    Friend WithEvents Label9 As GrapeCity.ActiveReports.SectionReportModel.Label
+    Friend WithEvents Label10 As GrapeCity.ActiveReports.SectionReportModel.Label
+    Friend WithEvents Label11 As GrapeCity.ActiveReports.SectionReportModel.Label
+    Friend WithEvents Label12 As GrapeCity.ActiveReports.SectionReportModel.Label
+    Friend WithEvents Label13 As GrapeCity.ActiveReports.SectionReportModel.Label
+    Friend WithEvents Label14 As GrapeCity.ActiveReports.SectionReportModel.Label
+    Friend WithEvents Label15 As GrapeCity.ActiveReports.SectionReportModel.Label
+    Friend WithEvents Label16 As GrapeCity.ActiveReports.SectionReportModel.Label
+    Friend WithEvents Label17 As GrapeCity.ActiveReports.SectionReportModel.Label
+    Friend WithEvents Label18 As GrapeCity.ActiveReports.SectionReportModel.Label
+    Friend WithEvents Line2 As GrapeCity.ActiveReports.SectionReportModel.Line
+    Friend WithEvents PageHeader As GrapeCity.ActiveReports.SectionReportModel.PageHeader
+    Friend WithEvents txtDate As GrapeCity.ActiveReports.SectionReportModel.TextBox
+    Friend WithEvents txtSiteName As GrapeCity.ActiveReports.SectionReportModel.TextBox
+    Friend WithEvents lblPage As GrapeCity.ActiveReports.SectionReportModel.Label
+    Friend WithEvents Field17 As GrapeCity.ActiveReports.SectionReportModel.TextBox
+    Friend WithEvents Line3 As GrapeCity.ActiveReports.SectionReportModel.Line
+    Friend WithEvents PageFooter As GrapeCity.ActiveReports.SectionReportModel.PageFooter
+End Class
