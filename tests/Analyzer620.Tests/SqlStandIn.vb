@@ -1,0 +1,94 @@
+Imports System.Diagnostics
+Imports System.Net
+Imports System.Net.Sockets
+
+''' <summary>
+''' Starts the SQL Server stand-in on a free port over a temporary data folder holding AnalyzerDB
+''' built from "Upgrade to 13.0.sql", points the program's globals at it and lets the program's own
+''' frmUpdateDB patches bring it to 13.0.0.37.
+''' </summary>
+Public Class SqlStandIn
+    Implements IDisposable
+    Public ReadOnly Root As String
+    Public ReadOnly DataDir As String = Path.Combine(Path.GetTempPath(), "an620_" & Guid.NewGuid().ToString("N"))
+    Public ReadOnly Port As Integer
+    Private ReadOnly Server As Process
+
+    Public Sub New()
+        Root = AppDomain.CurrentDomain.BaseDirectory
+        Do Until Directory.Exists(Path.Combine(Root, "stubs"))
+            Root = Path.GetDirectoryName(Root.TrimEnd("/"c))
+        Loop
+        Directory.CreateDirectory(DataDir)
+        Dim l As New TcpListener(IPAddress.Loopback, 0)
+        l.Start() : Port = CType(l.LocalEndpoint, IPEndPoint).Port : l.Stop()
+        Dim exe = Path.Combine(Root, "stubs/SqlServer/bin/Debug/net48/SqlServer.exe")
+        Dim sql = Path.Combine(Root, "002_Analyzer620/AnalyzerDB/Upgrade to 13.0.sql")
+        Dim build = Process.Start(New ProcessStartInfo("mono", $"""{exe}"" --run ""{DataDir}"" AnalyzerDB ""{sql}""") With {.UseShellExecute = False})
+        build.WaitForExit()
+        Assert.Equal(0, build.ExitCode)
+        Server = Process.Start(New ProcessStartInfo("mono", $"""{exe}"" {Port} ""{DataDir}""") With {.UseShellExecute = False})
+        For i = 1 To 100
+            Try
+                Using c As New TcpClient("127.0.0.1", Port)
+                End Using
+                Exit For
+            Catch ex As SocketException
+                Threading.Thread.Sleep(100)
+            End Try
+        Next
+        ' The program's own start state: the shipped options file and the connection.
+        SiteInfoTitle = Path.Combine(DataDir, "siteinfo62.xml")
+        File.Copy(Path.Combine(Root, "002_Analyzer620/src/siteinfo62.xml"), SiteInfoTitle)
+        MyDataSet = New DataSet
+        MyDataSet.ReadXml(SiteInfoTitle, XmlReadMode.ReadSchema)
+        DBConString = ConString
+        DisplayReportError = False
+        DBConnection = New SqlClient.SqlConnection(DBConString)
+        DBConnection.Open()
+        Call New frmUpdateDB().VerifyDBLevel()
+        DBConnection.Close()
+    End Sub
+
+    Public ReadOnly Property ConString As String
+        Get
+            Return $"Data Source=127.0.0.1,{Port};Initial Catalog=AnalyzerDB;User ID=sa;Password=test"
+        End Get
+    End Property
+
+    Public Function Scalar(sql As String) As Object
+        Using cn As New SqlClient.SqlConnection(ConString)
+            cn.Open()
+            Return New SqlClient.SqlCommand(sql, cn).ExecuteScalar()
+        End Using
+    End Function
+
+    ''' <summary>
+    ''' Loads the shipped sample snapshot, as host Host, through the program's loader.
+    ''' </summary>
+    Public Function LoadSample(Host As String, Optional Edit As Func(Of String(), String()) = Nothing) As Integer
+        Dim lines = File.ReadAllLines(Path.Combine(Root, "002_Analyzer620/Samples/sample.dm2"))
+        lines(0) = lines(0).Replace(",HOSTA,", "," & Host & ",")
+        If Edit IsNot Nothing Then lines = Edit(lines)
+        InputFileName = Path.Combine(DataDir, Host & Guid.NewGuid().ToString("N") & ".dm2")
+        File.WriteAllLines(InputFileName, lines)
+        Return ProcessInput()
+    End Function
+
+    Public Function Count(Table As String, Where As String) As Integer
+        Return CInt(Scalar("SELECT COUNT(*) FROM " & Table & " WHERE " & Where))
+    End Function
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        If Not Server.HasExited Then Server.Kill()
+        Try
+            Directory.Delete(DataDir, True)
+        Catch
+        End Try
+    End Sub
+End Class
+
+<CollectionDefinition("db")>
+Public Class DbCollection
+    Implements ICollectionFixture(Of SqlStandIn)
+End Class
