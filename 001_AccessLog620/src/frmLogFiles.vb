@@ -92,7 +92,7 @@ Public Class frmLogFiles
         Dim pf As PrintGridFlags = PrintGridFlags.ExtendLastCol + PrintGridFlags.ShowPreviewDialog _
                                    + PrintGridFlags.ShowPageSetupDialog
 
-        fg.PrintGrid("Database List", pf, "Database List" & vbTab & vbTab & Format(Date.Now, "d"), vbTab & vbTab & "Page {0} of {1}")
+        fg.PrintGrid("Log File List", pf, "Log File List" & vbTab & vbTab & Format(Date.Now, "d"), vbTab & vbTab & "Page {0} of {1}")
 
     End Sub
 

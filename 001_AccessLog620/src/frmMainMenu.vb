@@ -351,7 +351,7 @@ Public Class frmMainMenu
         HideChoices()
     End Sub
     Private Sub Reports_FormClosed(sender As Object, e As FormClosedEventArgs) Handles Reports.FormClosed
-        Globals.SetOptionsForm = Nothing
+        Globals.ReportsForm = Nothing
         Me.Show()
         If MyState = 0 Then
             Me.Location = MyLoc

@@ -49,7 +49,7 @@ Public Class frmPrograms
         fg.Select(0, 0)
         ' Tabs split the header and footer into left, centre and right parts; {0} and {1} become
         ' the page number and page count.
-        fg.PrintGrid("Database List", C1.Win.C1FlexGrid.PrintGridFlags.FitToPageWidth Or C1.Win.C1FlexGrid.PrintGridFlags.ShowPrintDialog Or C1.Win.C1FlexGrid.PrintGridFlags.ShowPreviewDialog, "Database List" & vbTab & vbTab & Format(Date.Now, "d"), vbTab & vbTab & "Page {0} of {1}")
+        fg.PrintGrid("Program List", C1.Win.C1FlexGrid.PrintGridFlags.FitToPageWidth Or C1.Win.C1FlexGrid.PrintGridFlags.ShowPrintDialog Or C1.Win.C1FlexGrid.PrintGridFlags.ShowPreviewDialog, "Program List" & vbTab & vbTab & Format(Date.Now, "d"), vbTab & vbTab & "Page {0} of {1}")
     End Sub
 
     Private Sub fg_Click(sender As Object, e As EventArgs) Handles fg.Click

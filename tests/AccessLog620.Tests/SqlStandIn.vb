@@ -1,0 +1,87 @@
+Imports System.Diagnostics
+Imports System.Net
+Imports System.Net.Sockets
+Imports AccessLog_62._0
+
+''' <summary>
+''' Starts the SQL Server stand-in on a free port over a temporary data folder holding AccessLogDB
+''' built from AccessLogDB.sql, and points the program's globals at it.
+''' </summary>
+Public Class SqlStandIn
+    Implements IDisposable
+    Public ReadOnly Root As String
+    Public ReadOnly DataDir As String = Path.Combine(Path.GetTempPath(), "al620_" & Guid.NewGuid().ToString("N"))
+    Public ReadOnly Port As Integer
+    Private ReadOnly Server As Process
+
+    Public Sub New()
+        Root = AppDomain.CurrentDomain.BaseDirectory
+        Do Until Directory.Exists(Path.Combine(Root, "stubs"))
+            Root = Path.GetDirectoryName(Root.TrimEnd("/"c))
+        Loop
+        Directory.CreateDirectory(DataDir)
+        Dim l As New TcpListener(IPAddress.Loopback, 0)
+        l.Start() : Port = CType(l.LocalEndpoint, IPEndPoint).Port : l.Stop()
+        Dim exe = Path.Combine(Root, "stubs/SqlServer/bin/Debug/net48/SqlServer.exe")
+        Dim sql = Path.Combine(Root, "001_AccessLog620/AccessLogDB/AccessLogDB.sql")
+        Dim build = Process.Start(New ProcessStartInfo("mono", $"""{exe}"" --run ""{DataDir}"" AccessLogDB ""{sql}""") With {.UseShellExecute = False})
+        build.WaitForExit()
+        Assert.Equal(0, build.ExitCode)
+        Server = Process.Start(New ProcessStartInfo("mono", $"""{exe}"" {Port} ""{DataDir}""") With {.UseShellExecute = False})
+        For i = 1 To 100
+            Try
+                Using c As New TcpClient("127.0.0.1", Port)
+                End Using
+                Exit For
+            Catch ex As SocketException
+                Threading.Thread.Sleep(100)
+            End Try
+        Next
+        ' The program's own start state: its folder, the shipped options file, the connection.
+        Globals.AppPath = DataDir & "/"
+        Globals.AccessLogInfoTitle = Path.Combine(DataDir, "accessloginfo62.xml")
+        File.Copy(Path.Combine(Root, "001_AccessLog620/src/accessloginfo62.xml"), Globals.AccessLogInfoTitle)
+        Globals.MyDataSet = New DataSet
+        Globals.MyDataSet.ReadXml(Globals.AccessLogInfoTitle, XmlReadMode.ReadSchema)
+        Globals.DBConString = ConString
+    End Sub
+
+    Public ReadOnly Property ConString As String
+        Get
+            Return $"Data Source=127.0.0.1,{Port};Initial Catalog=AccessLogDB;User ID=sa;Password=test"
+        End Get
+    End Property
+
+    Public Function Scalar(sql As String) As Object
+        Using cn As New SqlClient.SqlConnection(ConString)
+            cn.Open()
+            Return New SqlClient.SqlCommand(sql, cn).ExecuteScalar()
+        End Using
+    End Function
+
+    ''' <summary>Writes a log file in the temp folder and loads it through the program's loader.</summary>
+    Public Function Load(ParamArray lines() As String) As Integer
+        LoadProgram.InputFileName = Path.Combine(DataDir, Guid.NewGuid().ToString("N") & ".log")
+        File.WriteAllLines(LoadProgram.InputFileName, lines)
+        Return LoadProgram.ProcessInput()
+    End Function
+
+    Public Function ProgramLog() As String
+        Using fs As New FileStream(Globals.DMSLogFileName, FileMode.Open, FileAccess.Read, FileShare.ReadWrite), r As New StreamReader(fs)
+            Return r.ReadToEnd()
+        End Using
+    End Function
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        If Not Server.HasExited Then Server.Kill()
+        Try
+            Directory.Delete(DataDir, True)
+        Catch
+        End Try
+    End Sub
+End Class
+
+<CollectionDefinition("db")>
+Public Class DbCollection
+    Implements ICollectionFixture(Of SqlStandIn)
+End Class
