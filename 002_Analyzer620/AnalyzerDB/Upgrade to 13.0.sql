@@ -70,7 +70,7 @@ CREATE TABLE MASTER (
     Mas_Stats_Elapse_Time   varchar(50)     NULL
 )
 GO
-CREATE TABLE AUDIT (
+CREATE TABLE AUDIT (   /* the counts the audit report divides by start at 0 */
     DBNbr               bigint  NOT NULL PRIMARY KEY,
     FirstAudit          smallint NULL,
     SyncPoint           bigint  NULL,
@@ -87,50 +87,50 @@ CREATE TABLE AUDIT (
     AuditBuffers        int     NULL,
     AuditSections       int     NULL,
     TotTransCount       bigint  NULL,
-    TotNbrWaitBTR       bigint  NULL,
+    TotNbrWaitBTR       bigint  NULL DEFAULT 0,
     TotTimeWaitBTR      bigint  NULL,
     TotNbrSP            bigint  NULL,
-    TotNbrCP            bigint  NULL,
+    TotNbrCP            bigint  NULL DEFAULT 0,
     TotCntrlTime        bigint  NULL,
     SumBufPresCP        bigint  NULL,
     SumBufFlushCP       bigint  NULL,
-    NbrForAudSP         bigint  NULL,
+    NbrForAudSP         bigint  NULL DEFAULT 0,
     PriWaitforAudSP     bigint  NULL,
     SecWaitforAudSP     bigint  NULL,
     SizeForAudSP        bigint  NULL,
-    NbrForAudUncon      bigint  NULL,
+    NbrForAudUncon      bigint  NULL DEFAULT 0,
     PriWaitforAudUncon  bigint  NULL,
     SecWaitforAudUncon  bigint  NULL,
     SizeForAudUncon     bigint  NULL,
-    NbrOtherForAud      bigint  NULL,
+    NbrOtherForAud      bigint  NULL DEFAULT 0,
     PriWaitOtherForAud  bigint  NULL,
     SecWaitOtherForAud  bigint  NULL,
     SizeOtherForAud     bigint  NULL,
-    NbrNorAud           bigint  NULL,
+    NbrNorAud           bigint  NULL DEFAULT 0,
     PriNorAud           bigint  NULL,
     SecWaitNorAud       bigint  NULL,
     SizeNorAud          bigint  NULL,
-    NbrFAEtrRac         bigint  NULL,
+    NbrFAEtrRac         bigint  NULL DEFAULT 0,
     SecFAEtrRac         bigint  NULL,
     PriFAEtrRac         bigint  NULL,
     SizeFAEtrRac        bigint  NULL,
-    NbrFABuffOver       bigint  NULL,
+    NbrFABuffOver       bigint  NULL DEFAULT 0,
     SecFABuffOver       bigint  NULL,
     PriFABuffOver       bigint  NULL,
     SizeFABuffOver      bigint  NULL,
-    NbrFACatchUp        bigint  NULL,
+    NbrFACatchUp        bigint  NULL DEFAULT 0,
     SecFACatchUp        bigint  NULL,
     PriFACatchUp        bigint  NULL,
     SizeFACatchUp       bigint  NULL,
-    NbrFASwAud          bigint  NULL,
+    NbrFASwAud          bigint  NULL DEFAULT 0,
     SecFASwAud          bigint  NULL,
     PriFASwAud          bigint  NULL,
     SizeFASwAud         bigint  NULL,
-    NbrFAReorgEtr       bigint  NULL,
+    NbrFAReorgEtr       bigint  NULL DEFAULT 0,
     SecFAReorgEtr       bigint  NULL,
     PriFAReorgEtr       bigint  NULL,
     SizeFAReorgEtr      bigint  NULL,
-    NbrFAByWrite        bigint  NULL,
+    NbrFAByWrite        bigint  NULL DEFAULT 0,
     SecFAByWrite        bigint  NULL,
     PriFAByWrite        bigint  NULL,
     SizeFAByWrite       bigint  NULL,
@@ -3653,12 +3653,7 @@ INSERT INTO GRAPHLIST VALUES (8,  'Top 15 Physical I/O',                1, 'Top 
 INSERT INTO GRAPHLIST VALUES (15, 'Top 15 Set Logical I/O',             1, 'Top 15 Sets - Logical I/O',                 1, 1, 90,  1)
 INSERT INTO GRAPHLIST VALUES (16, 'Top 15 Average Read Wait',           1, 'Top 15 Structures - Average Read Wait',     1, 1, 100, 1)
 INSERT INTO GRAPHLIST VALUES (17, 'Top 15 Average Write Wait',          1, 'Top 15 Structures - Average Write Wait',    1, 1, 110, 1)
-INSERT INTO GRAPHLIST VALUES (18, 'Set Loading',                        1, 'Set Loading',                               1, 3, 120, 3)
-INSERT INTO GRAPHLIST VALUES (19, 'Set Bias',                           1, 'Set Bias',                                  1, 3, 130, 3)
-INSERT INTO GRAPHLIST VALUES (20, 'Segment Usage',                      1, 'Segment Usage',                             1, 5, 140, 5)
 INSERT INTO GRAPHLIST VALUES (21, 'Database Segment Growth',            1, 'Database Segments In Use over Time',        1, 5, 150, 5)
-INSERT INTO GRAPHLIST VALUES (24, 'Top 15 LimitError',                  1, 'Top 15 Data Sets - Days to Limit',          1, 6, 160, 4)
-INSERT INTO GRAPHLIST VALUES (25, 'Host Segment Usage Summary',         1, 'Host Disk Segments Summary',                1, 5, 170, 5)
 INSERT INTO GRAPHLIST VALUES (26, 'Host Segment Usage',                 1, 'Host Disk Segments by Family',              1, 5, 180, 5)
 INSERT INTO GRAPHLIST VALUES (9,  'Physical vs Logical I/O',            2, 'Physical vs Logical I/O',                   2, 1, 10,  1)
 INSERT INTO GRAPHLIST VALUES (10, 'Population Growth',                  2, 'Population over Time',                      2, 4, 20,  4)
@@ -3941,43 +3936,6 @@ BEGIN
     ORDER BY SUM(Phy_WaitTimeWrites) / SUM(Phy_NbrWrites) DESC
 END
 GO
-/* 18 and 19: loading snapshot @DBNbr. */
-CREATE PROCEDURE GrpSetLoading
-    @DBNbr  bigint
-AS
-BEGIN
-    SET NOCOUNT ON
-    SELECT Los_StrName AS Structure, Load_Overall_Loading AS Overall, Load_Fine_Tbl_Loading AS Fine,
-        Load_Coarse_Tbl_Loading AS Coarse
-    FROM LOADS INNER JOIN LOADSTR ON Los_DBNbr = Load_DBNbr AND Los_StrNbr = Load_StrNbr AND Los_Section = Load_Section
-    WHERE Load_DBNbr = @DBNbr
-    ORDER BY Los_StrName, Load_Section
-END
-GO
-CREATE PROCEDURE GrpSetBias
-    @DBNbr  bigint
-AS
-BEGIN
-    SET NOCOUNT ON
-    SELECT Los_StrName AS Structure, Load_Record_Bias AS [Record Bias], Load_Block_Bias AS [Block Bias]
-    FROM LOADS INNER JOIN LOADSTR ON Los_DBNbr = Load_DBNbr AND Los_StrNbr = Load_StrNbr AND Los_Section = Load_Section
-    WHERE Load_DBNbr = @DBNbr AND Load_Bias_Flag = 1
-    ORDER BY Los_StrName, Load_Section
-END
-GO
-/* 20: segment snapshot @DBNbr. */
-CREATE PROCEDURE GrpSegUsage
-    @DBNbr  bigint
-AS
-BEGIN
-    SET NOCOUNT ON
-    SELECT Sgs_StrName AS Structure, SUM(Seg_Inuse_Segments) AS [In Use], SUM(Seg_Allocated_Segments) AS Allocated
-    FROM SEGS INNER JOIN SEGSTR ON Sgs_DBNbr = Seg_DBNbr AND Sgs_StrNbr = Seg_StrNbr AND Sgs_Section = Seg_Section
-    WHERE Seg_DBNbr = @DBNbr
-    GROUP BY Sgs_StrName
-    ORDER BY Sgs_StrName
-END
-GO
 /* 21: segments of the whole database over the date range; columns 1 and 2 hidden. */
 CREATE PROCEDURE GrpDiskSegGrowthDB
     @BeginDate  datetime,
@@ -4012,37 +3970,6 @@ BEGIN
       AND Seg_StrNbr = @StrNbr
     GROUP BY Sg_Date, Sg_HostName, Sg_DBName, Seg_StrNbr
     ORDER BY Sg_Date
-END
-GO
-/* 24: the 15 data sets nearest their limit. */
-CREATE PROCEDURE GrpLimitErrorTop15
-    @DBNbr  bigint
-AS
-BEGIN
-    SET NOCOUNT ON
-    SELECT TOP 15 Ps_StrName AS Structure,
-        dbo.PopNbrofDays(Pg_Growth, 0, 0, 0, Pop_Current_Population, Pop_DASDL_Population) AS Days
-    FROM POP
-        INNER JOIN POPSTR ON Ps_DBNbr = Pop_DBNbr AND Ps_StrNbr = Pop_StrNbr AND Ps_Section = Pop_Section
-        INNER JOIN POPMAST ON Pm_DBNbr = Pop_DBNbr
-        INNER JOIN POPGROW ON Pg_Hostname = Pm_HostName AND Pg_DBName = Pm_DBName AND Pg_StrNbr = Pop_StrNbr AND Pg_Section = Pop_Section
-    WHERE Pop_DBNbr = @DBNbr AND Ps_Structure_Type = 'D' AND Pg_Growth > 0
-    ORDER BY Days
-END
-GO
-/* 25: the disk families of the host of statistics snapshot @DBNbr, newest figures. */
-CREATE PROCEDURE GrpHostSegUsageSum
-    @DBNbr  bigint
-AS
-BEGIN
-    SET NOCOUNT ON
-    SELECT Du_FamilyName AS Family, SUM(Du_TotalSegsAvailable) AS [Segments Available],
-        SUM(Du_SmallAreaSegs) AS [Small Area Segments], SUM(Du_LargeAreaSegs) AS [Large Area Segments]
-    FROM DISKUTILIZATION
-    WHERE Du_DBHostName IN (SELECT Mas_HostName FROM MASTER WHERE Mas_DBNbr = @DBNbr)
-      AND Du_Date = (SELECT MAX(Du_Date) FROM DISKUTILIZATION WHERE Du_DBHostName IN (SELECT Mas_HostName FROM MASTER WHERE Mas_DBNbr = @DBNbr))
-    GROUP BY Du_FamilyName
-    ORDER BY Du_FamilyName
 END
 GO
 /* 26: the newest disk figures of every family of a host. */

@@ -357,7 +357,7 @@ Namespace GrapeCity.ActiveReports
                         c.Y += Y : c.Y2 += Y
                         Page.Items.Add(c)
                     Next
-                    Y += g.Height
+                    Y += Tall(g)
                 Next
             End Sub
 
@@ -393,7 +393,7 @@ Namespace GrapeCity.ActiveReports
                     Return
                 End If
                 Dim cuts = s.Controls.OfType(Of PageBreak).Where(Function(b) b.Visible AndAlso b.Top > 0 AndAlso b.Top < s.Height).Select(Function(b) b.Top).OrderBy(Function(v) v).ToList()
-                cuts.Add(s.Height)
+                cuts.Add(Tall(s))
                 Dim from As Single = 0
                 For i = 0 To cuts.Count - 1
                     If i > 0 Then NewPage()
@@ -408,6 +408,11 @@ Namespace GrapeCity.ActiveReports
                     from = cuts(i)
                 Next
             End Sub
+
+            ''' <summary>A section is at least as tall as the visible controls in it.</summary>
+            Private Shared Function Tall(s As Section) As Single
+                Return Math.Max(s.Height, s.Controls.Where(Function(c) c.Visible).Select(Function(c) c.Top + c.Height).DefaultIfEmpty(0).Max())
+            End Function
 
             ''' <summary>Copies the visible controls of the part [from, upTo) of a section into page items at (dx, top).</summary>
             Private Function Snap(s As Section, from As Single, upTo As Single, dx As Single, top As Single, into As List(Of PageItem)) As Single

@@ -80,7 +80,9 @@ Public Module Ddl
     Private Function CreateSql(s As Session, name As String, d As TableDefinition) As String
         Dim ident = d.ColumnDefinitions.FirstOrDefault(Function(c) c.IdentityOptions IsNot Nothing)
         Dim parts = d.ColumnDefinitions.Select(Function(c) ColumnSql(s, c, c Is ident, False)).ToList()
-        For Each k In d.TableConstraints.OfType(Of UniqueConstraintDefinition)()
+        ' a key written after the last column without a comma is parsed as that column's constraint with a column list
+        Dim keys = d.TableConstraints.OfType(Of UniqueConstraintDefinition)().Concat(d.ColumnDefinitions.SelectMany(Function(c) c.Constraints.OfType(Of UniqueConstraintDefinition)().Where(Function(k) k.Columns.Count > 0)))
+        For Each k In keys
             Dim keyCols = Cols(k.Columns)
             If ident IsNot Nothing AndAlso keyCols = T(ident.ColumnIdentifier.Value) Then Continue For
             parts.Add(If(k.IsPrimaryKey AndAlso ident Is Nothing, "PRIMARY KEY (", "UNIQUE (") & keyCols & ")")
@@ -96,7 +98,7 @@ Public Module Ddl
         For Each k In c.Constraints
             Dim n = TryCast(k, NullableConstraintDefinition), u = TryCast(k, UniqueConstraintDefinition)
             If n IsNot Nothing AndAlso Not n.Nullable AndAlso Not (adding AndAlso c.DefaultConstraint Is Nothing) Then sql &= " NOT NULL"
-            If u IsNot Nothing AndAlso Not adding Then sql &= If(u.IsPrimaryKey, " PRIMARY KEY", " UNIQUE")
+            If u IsNot Nothing AndAlso Not adding AndAlso u.Columns.Count = 0 Then sql &= If(u.IsPrimaryKey, " PRIMARY KEY", " UNIQUE")
         Next
         Return sql
     End Function

@@ -319,6 +319,14 @@ Public Module Conv
             Dim fmts = If(style = 103, {"dd/MM/yyyy", "dd/MM/yyyy HH:mm:ss"}, {"yyyy-MM-dd HH:mm:ss.fff", "MM/dd/yyyy", "M/d/yyyy", "yyyyMMdd", "MM/dd/yyyy HH:mm:ss", "M/d/yyyy h:mm:ss tt"})
             If DateTime.TryParseExact(s, fmts, Inv, DateTimeStyles.AllowWhiteSpaces, d) Then Return d
             If DateTime.TryParse(s.Replace("T", " "), Inv, DateTimeStyles.AllowWhiteSpaces, d) Then Return d
+            ' styles 0/100 and 9/109: "Mon dd yyyy hh:mi[:ss[:mmm]][AM|PM]", also cut short by a varchar length
+            Dim m = Regex.Match(s, "^([A-Za-z]{3}) +(\d{1,2}) +(\d{4}) +(\d{1,2}):(\d{2})(?::(\d{2})(?::(\d{1,3}))?)? *([AP]M)?$", RegexOptions.IgnoreCase)
+            If m.Success AndAlso DateTime.TryParseExact(m.Groups(1).Value & " " & m.Groups(2).Value & " " & m.Groups(3).Value, "MMM d yyyy", Inv, DateTimeStyles.None, d) Then
+                Dim h = CInt(m.Groups(4).Value), pm = m.Groups(8).Value.ToUpperInvariant()
+                If pm <> "" Then h = h Mod 12 + If(pm = "PM", 12, 0)
+                Dim ms = If(m.Groups(7).Success, CInt(m.Groups(7).Value), 0)   ' after a colon: thousandths
+                Return d.AddHours(h).AddMinutes(CInt(m.Groups(5).Value)).AddSeconds(If(m.Groups(6).Success, CInt(m.Groups(6).Value), 0)).AddMilliseconds(ms)
+            End If
             Throw New TsqlError(241, "Conversion failed when converting date and/or time from character string.")
         End If
         If TypeOf v Is Long OrElse TypeOf v Is Double OrElse TypeOf v Is Integer OrElse TypeOf v Is Decimal Then Return New DateTime(1900, 1, 1).AddDays(CDbl(v))
