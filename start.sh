@@ -16,12 +16,16 @@ if ! up 14330; then
   for i in $(seq 50); do up 14330 && break; sleep 0.2; done
 fi
 db() { [ -f "data/$1.db" ] || mono "$(bin stubs/SqlServer)/SqlServer.exe" --run "$top/data" "$1" "$2"; }
+# The list screens set printer margins before printing: Mono wants a printer, so a PDF queue stands in.
+if command -v cupsd >/dev/null && ! lpstat -d 2>/dev/null | grep -q :; then
+  { pgrep -x cupsd || cupsd; sleep 1; lpadmin -p PDF -v cups-pdf:/ -E -m lsb/usr/cups-pdf/CUPS-PDF_opt.ppd && lpoptions -d PDF; } >/dev/null 2>&1 || true
+fi
 case $part in
   AccessLog620) dir=001_AccessLog620; db AccessLogDB 001_AccessLog620/AccessLogDB/AccessLogDB.sql ;;
   Analyzer620) dir=002_Analyzer620; db AnalyzerDB "002_Analyzer620/AnalyzerDB/Upgrade to 13.0.sql" ;;
   Monitor620) dir=003_Monitor620; db AnalyzerDB "002_Analyzer620/AnalyzerDB/Upgrade to 13.0.sql"
     up 3301 || { mono "$(bin stubs/McpHost)/McpHost.exe" 3301 >data/mcphost.log 2>&1 & }
-    up 2525 || { python3 -m aiosmtpd -n -l 127.0.0.1:2525 >data/smtp.log 2>&1 & } ;;
+    up 2525 || { /usr/bin/python3 -m aiosmtpd -n -l 127.0.0.1:2525 >data/smtp.log 2>&1 & } ;;
   *) echo "unknown program $part"; exit 2 ;;
 esac
 cd "$(bin $dir/src)" && exec mono "$part.exe" "$@"

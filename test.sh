@@ -1,13 +1,14 @@
 #!/usr/bin/env bash
-# Installs what the build and tests need on a Debian machine (if missing), builds every project
+# Installs what the build, tests and starts need on a Debian machine (if missing), builds every project
 # of BackEnd.sln and runs all tests under Xvfb. Prints "N passed, N failed" at the end.
 set -uo pipefail
 cd "$(dirname "$0")"
 need=()
 command -v mono >/dev/null || need+=(mono-complete)
 command -v xvfb-run >/dev/null || need+=(xvfb xauth)
-python3 -c "import aiosmtpd" 2>/dev/null || need+=(python3-aiosmtpd)
+/usr/bin/python3 -c "import aiosmtpd" 2>/dev/null || need+=(python3-aiosmtpd)
 [ -e /usr/lib/x86_64-linux-gnu/libsqlite3.so.0 ] || need+=(libsqlite3-0)
+command -v cupsd >/dev/null || need+=(cups printer-driver-cups-pdf)
 if [ ${#need[@]} -gt 0 ]; then
   apt-get update -qq && DEBIAN_FRONTEND=noninteractive apt-get install -y -qq "${need[@]}" >/dev/null || exit 1
 fi

@@ -297,7 +297,7 @@ Public Class frmSetGCAuto
         ' display current record information on Window
         Dim tmpIndex As Integer = CurrentRec.Item(1)
         tmpStr = "GARBAGE COLLECT "
-        tmpStr += tmpIndex
+        tmpStr &= tmpIndex
         tmpStr += " (LOADFACTOR = " & Options.OLGCLoadFactor & ")"
         ' Commands use the layout "7,0,frmOLGC,<DB_ID>, <text>". Reply handlers drop the first
         ' four comma fields to reach the text.

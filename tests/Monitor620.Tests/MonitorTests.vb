@@ -1,7 +1,19 @@
+Imports System.Net
+Imports System.Net.Sockets
 Imports System.Reflection
+Imports System.Text
+Imports System.Threading.Tasks
+Imports System.Windows.Forms
 
 ' All tests share the program's module state (Globals, Options), so they run in one class, in turn.
 Public Class MonitorTests
+    Implements IClassFixture(Of HostStandIn)
+
+    Private ReadOnly Host As HostStandIn
+
+    Public Sub New(host As HostStandIn)
+        Me.Host = host
+    End Sub
 
     Private Shared ReadOnly OutDir As String = AppDomain.CurrentDomain.BaseDirectory
 
@@ -17,6 +29,148 @@ Public Class MonitorTests
 
     Private Shared Sub CallPrivate(target As Object, name As String, ParamArray args() As Object)
         target.GetType().GetMethod(name, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(target, args)
+    End Sub
+
+    ' Connects to the host stand-in and opens (PROD)ORDERS through the main menu's own open code.
+    Private Sub OpenOrders()
+        LoadShippedOptions()
+        FatalError = False : admActive = False
+        MyConnection = New MCPConnection
+        Assert.True(MyConnection.EstablishConnection("MCPHOST", Host.Port, "127.0.0.1"))
+        SelectedUsercode = "PROD" : SelectedName = "ORDERS" : SelectedFamily = "DISK"
+        SelectedRDBDatabase = True : SelectedRDBFunc = "RDBSUPPORT"
+        DBStructures = New Collection : DBStrNbr = New SortedList : DBStrName = New SortedList
+        Assert.True(New frmMainMenu().OpenDatabase())
+    End Sub
+
+    ' A one-message SMTP listener on the port the test App.config gives SmtpClient; returns the message.
+    Private Shared Function ReceiveMail() As Task(Of String)
+        Dim l As New TcpListener(IPAddress.Loopback, 25725)
+        l.Start()
+        Return Task.Run(Function()
+                            Using c = l.AcceptTcpClient(), s = c.GetStream(), r As New StreamReader(s), w As New StreamWriter(s) With {.AutoFlush = True, .NewLine = vbCrLf}
+                                Dim text As New StringBuilder, inData = False
+                                w.WriteLine("220 test")
+                                Do
+                                    Dim line = r.ReadLine()
+                                    If line Is Nothing OrElse line = "QUIT" Then Exit Do
+                                    If inData AndAlso line <> "." Then
+                                        text.AppendLine(line)
+                                    Else
+                                        w.WriteLine(If(line = "DATA", "354 go on", "250 OK"))
+                                        inData = line = "DATA"
+                                    End If
+                                Loop
+                                l.Stop()
+                                Return text.ToString()
+                            End Using
+                        End Function)
+    End Function
+
+    <Fact>
+    Public Sub ConnectOpensTheDatabaseWithItsStructures()
+        OpenOrders()
+        Assert.Equal(1, DB_ID)
+        Assert.Equal(5, DBStrNbr.Count)
+        Assert.Equal(5, CType(DBStrName("ORDER-LINE"), DBStructure).StructSubType)
+        Assert.True(DB_StatsFlag)
+    End Sub
+
+    <Fact>
+    Public Sub DatabaseAndRdbStatusAreParsedFromTheHost()
+        OpenOrders()
+        GetDBDynamicData()
+        Assert.Equal(100000L, DB_AllowedCore)
+        Assert.InRange(DB_TransactionCount, 150000 - 30, 1000000)
+        GetRDBData()
+        Assert.Equal("MCPBACK", RDB_Sec_Hostname)
+    End Sub
+
+    <Fact>
+    Public Sub StructureViewsListEveryStructure()
+        OpenOrders()
+        Dim phy As New frmStructPhy, lg As New frmStructLog, use As New frmStructUse
+        myForms.Clear()
+        myForms.Add(phy, "structphy") : myForms.Add(lg, "structlog") : myForms.Add(use, "structuse")
+        ProcessStructRequests(1)
+        For Each lv In {phy.ListView1, lg.ListView1, use.ListView1}
+            Assert.Equal(5, lv.Items.Count)
+        Next
+    End Sub
+
+    <Fact>
+    Public Sub GraphTakesAStructureValueFromTheHost()
+        OpenOrders()
+        AppPath = OutDir.TrimEnd("/"c, "\"c) & "/"
+        MonDB.Clear() : MonRDB.Clear() : MonStruct.Clear()
+        LoadElements()
+        SelectedHost = "MCPHOST"
+        strGraphStructs = ""
+        Dim r = MyDataSet.Tables("Graphs").NewRow()
+        r("Host") = "MCPHOST" : r("UserName") = "PROD" : r("Database") = "ORDERS" : r("Family") = "DISK" : r("Level") = "Structure"
+        r("Structure") = "ORDER" : r("Element") = "Buffers Allocated" : r("Rate") = "Value" : r("Active") = True : r("Series") = "Primary"
+        MyDataSet.Tables("Graphs").Rows.Add(r)
+        Build_Graphs()
+        ProcessGraphStructRequests()
+        Assert.InRange(GraphItemValues(0), 52, 76)                   ' the data file's BUFFS=64~12
+    End Sub
+
+    <Fact>
+    Public Sub ProgramStatisticsListTheHostsPrograms()
+        OpenOrders()
+        Dim form As New frmProgStats
+        CallPrivate(form, "frmProgStats_Load", Nothing, EventArgs.Empty)
+        CallPrivate(form, "btnRefresh_LinkClicked", Nothing, Nothing)
+        Assert.Equal({"ORDER/ENTRY", "ORDER/INQUIRY", "ORDER/PURGE"}, form.ListView1.Items.Cast(Of ListViewItem).Select(Function(i) i.Text).ToArray())
+    End Sub
+
+    <Fact>
+    Public Sub VdbsCommandGetsItsReply()
+        OpenOrders()
+        Dim form As New frmVDBS05
+        form.rbOn.Checked = True
+        CallPrivate(form, "btnSend_LinkClicked", Nothing, Nothing)
+        Assert.True(VDBSStatusShow)
+        Assert.StartsWith("AUDIT PROCESSOR TIMES ON ACCEPTED FOR (PROD)ORDERS", frmVDBSStatus.ResponseLines(frmVDBSStatus.ReadResponse())(0))
+    End Sub
+
+    <Fact>
+    Public Sub GarbageCollectStartsASetAndReadsItsStatus()
+        OpenOrders()
+        Dim gc As New frmSetGCAuto
+        Dim t As New DataTable
+        t.Columns.Add("DBNbr") : t.Columns.Add("StrNbr")
+        CallPrivate(gc, "Start_GC", t.Rows.Add(1, 4))
+        CallPrivate(gc, "Read_Status")
+        Assert.Contains("(1) ORDERS/ORDER-DATE-SET/4", CStr(GetType(frmSetGCAuto).GetField("GCStatusMsg", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(gc)))
+    End Sub
+
+    <Fact>
+    Public Sub AlertMailReachesTheSmtpServer()
+        LoadShippedOptions()
+        Options.AlertEmail = True : Options.AlertPopUp = False : Options.AlertSMTPAuthReq = True
+        Options.AlertSMTPUserid = "monitor" : Options.AlertSMTPPassword = "x"
+        SelectedHost = "MCPHOST" : SelectedName = "ORDERS"
+        Dim r = MyDataSet.Tables("Alerts").NewRow()
+        r("Element") = "Audit File Nbr" : r("Condition") = "GTR" : r("TestValue") = "100" : r("Rate") = "Value"
+        Dim mail = ReceiveMail()
+        Show_Alert(r, 414)
+        Assert.True(mail.Wait(20000))
+        Assert.Contains("Subject: bridaVex Warning", mail.Result)
+        Assert.Contains("Audit File Nbr GTR 100", mail.Result)
+        Assert.True(Options.AlertEmail)
+    End Sub
+
+    <Fact>
+    Public Sub TestEmailReachesTheSmtpServer()
+        LoadShippedOptions()
+        Dim form As New frmAlerts
+        form.txtEmailAddr.Text = "dba@localhost" : form.txtSMTPServer.Text = "127.0.0.1"
+        form.ckAuthReq.Checked = True : form.txtUserId.Text = "monitor" : form.txtPassword.Text = "x"
+        Dim mail = ReceiveMail()
+        CallPrivate(form, "cmdTestEmail_LinkClicked", Nothing, Nothing)
+        Assert.True(mail.Wait(20000))
+        Assert.Contains("Subject: bridaVex Test Email", mail.Result)
     End Sub
 
     <Fact>
