@@ -114,6 +114,8 @@ Namespace C1.Win.C1FlexGrid
                 Dim wantCheck As Boolean = TypeOf value Is Boolean
                 If wantCheck <> (TypeOf row.Cells(c) Is DataGridViewCheckBoxCell) Then
                     row.Cells(c) = If(wantCheck, New DataGridViewCheckBoxCell(), CType(New DataGridViewTextBoxCell(), DataGridViewCell))
+                    ' Mono's cell indexer inserts rather than replaces: drop the old cell it pushed on
+                    If row.Cells.Count > g.Columns.Count Then row.Cells.RemoveAt(c + 1)
                     If c < mFixedCols Then row.Cells(c).ReadOnly = True
                 End If
                 row.Cells(c).Value = value
@@ -166,6 +168,21 @@ Namespace C1.Win.C1FlexGrid
                 Dim n As Integer
                 If Integer.TryParse(parts(0).Trim(), n) AndAlso n >= 0 Then Cols.SetCount(n)
                 If parts.Length > 1 AndAlso Integer.TryParse(parts(1).Trim(), n) Then mFixedCols = n
+                ' after "Columns:" tab-separated entries n{Width:w;Caption:"text";}; other keys are not read
+                Dim k As Integer = mColumnInfo.IndexOf("Columns:")
+                If k >= 0 Then
+                    For Each entry As String In mColumnInfo.Substring(k + 8).Split(ChrW(9))
+                        Dim b As Integer = entry.IndexOf("{"c)
+                        If b < 1 OrElse Not Integer.TryParse(entry.Substring(0, b), n) OrElse n >= g.Columns.Count Then Continue For
+                        For Each kv As String In entry.Substring(b + 1).TrimEnd("}"c).Split(";"c)
+                            Dim p As Integer = kv.IndexOf(":"c), w As Integer
+                            If p < 0 Then Continue For
+                            Dim v As String = kv.Substring(p + 1).Trim(""""c)
+                            If kv.StartsWith("Width") AndAlso Integer.TryParse(v, w) Then Cols(n).Width = w
+                            If kv.StartsWith("Caption") Then g.Columns(n).HeaderText = v
+                        Next
+                    Next
+                End If
                 ApplyLayout()
             End Set
         End Property

@@ -12,23 +12,32 @@ Public Class HostStandIn
     Private ReadOnly Server As Process
 
     Public Sub New()
-        Dim root = AppDomain.CurrentDomain.BaseDirectory
-        Do Until Directory.Exists(Path.Combine(root, "stubs"))
-            root = Path.GetDirectoryName(root.TrimEnd("/"c))
-        Loop
         Port = FreePort()
-        Dim exe = Path.Combine(root, "stubs/McpHost/bin/Debug/net48/McpHost.exe")
-        Server = Process.Start(New ProcessStartInfo("mono", $"""{exe}"" {Port}") With {.UseShellExecute = False})
+        Server = StartServer("stubs/McpHost/bin/Debug/net48/McpHost.exe", Port, "")
+    End Sub
+
+    Public Shared ReadOnly Property Root As String
+        Get
+            Root = AppDomain.CurrentDomain.BaseDirectory
+            Do Until Directory.Exists(Path.Combine(Root, "stubs"))
+                Root = Path.GetDirectoryName(Root.TrimEnd("/"c))
+            Loop
+        End Get
+    End Property
+
+    ''' <summary>Starts a stand-in exe (path from the repository root) on the port and waits until it listens.</summary>
+    Public Shared Function StartServer(exe As String, port As Integer, moreArgs As String) As Process
+        StartServer = Process.Start(New ProcessStartInfo("mono", $"""{Path.Combine(Root, exe)}"" {port} {moreArgs}") With {.UseShellExecute = False})
         For i = 1 To 100
             Try
-                Using c As New TcpClient("127.0.0.1", Port)
+                Using c As New TcpClient("127.0.0.1", port)
                 End Using
                 Exit For
             Catch ex As SocketException
                 Threading.Thread.Sleep(100)
             End Try
         Next
-    End Sub
+    End Function
 
     Public Shared Function FreePort() As Integer
         Dim l As New TcpListener(IPAddress.Loopback, 0)

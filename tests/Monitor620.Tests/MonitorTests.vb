@@ -277,4 +277,47 @@ Public Class MonitorTests
         Assert.False(IsDBNull(r("LastAlert")))
     End Sub
 
+    <Fact>
+    Public Sub ReorgCalculatorWorksOutCoreAndTasksFromPopulations()
+        Const Exe = "stubs/SqlServer/bin/Debug/net48/SqlServer.exe"
+        Dim dir = Path.Combine(Path.GetTempPath(), "mon620_" & Guid.NewGuid.ToString("N")), port = HostStandIn.FreePort()
+        Diagnostics.Process.Start(New Diagnostics.ProcessStartInfo("mono", $"""{Path.Combine(HostStandIn.Root, Exe)}"" --run ""{dir}"" AnalyzerDB ""{Path.Combine(HostStandIn.Root, "002_Analyzer620/AnalyzerDB/Upgrade to 13.0.sql")}""") With {.UseShellExecute = False}).WaitForExit()
+        Dim sql = HostStandIn.StartServer(Exe, port, """" & dir & """")
+        Try
+            DBConString = $"Data Source=127.0.0.1,{port};Initial Catalog=AnalyzerDB;User ID=sa;Password=test"
+            Using cn As New SqlClient.SqlConnection(DBConString)
+                cn.Open()
+                Dim run = Sub(q As String, v() As Object)
+                              Dim c As New SqlClient.SqlCommand(q, cn)
+                              For i = 0 To v.Length - 1
+                                  c.Parameters.AddWithValue("@p" & i, v(i))
+                              Next
+                              c.ExecuteNonQuery()
+                          End Sub
+                ' the record-count columns an Analyzer patch adds; one snapshot: CUSTOMER counted by records, ORDER in two sections
+                run("ALTER TABLE POP ADD Pop_RecordCnt_Flag smallint NULL, Pop_RecordCnt bigint NULL", {})
+                run("INSERT INTO POPMAST (Pm_DateTime, Pm_HostName, Pm_DBName) VALUES (@p0, @p1, @p2)", New Object() {Now, "MCPHOST", "(PROD)ORDERS"})
+                For Each p In New Object()() {New Object() {1, 0, 125000, 1, 125000}, New Object() {3, 0, 300000, DBNull.Value, DBNull.Value}, New Object() {3, 1, 300000, DBNull.Value, DBNull.Value}}
+                    run("INSERT INTO POP (Pop_DBNbr, Pop_StrNbr, Pop_Section, Pop_Current_Population, Pop_RecordCnt_Flag, Pop_RecordCnt) VALUES (1, @p0, @p1, @p2, @p3, @p4)", p)
+                Next
+            End Using
+            SelectedHost = "MCPHOST" : SelectedDBName = "(PROD)ORDERS" : Sys_Total = 4000000
+            DBStrNbr.Clear() : DBStrNbr.Add(1, New DBStructure(1, "CUSTOMER")) : DBStrNbr.Add(3, New DBStructure(3, "ORDER"))
+            NbrReorgStructs = 2 : ReorgStructs(0) = 3 : ReorgStructs(1) = 1
+            Dim f As New frmReorgCal
+            CallPrivate(f, "frmReorgCal_Load", f, EventArgs.Empty)
+            Dim fg As Object = f.Controls.Find("fg", True)(0), txt = Function(n As String) f.Controls.Find(n, True)(0).Text
+            ' CUSTOMER needs its record count; ORDER, with two sections, twice its section 0 population
+            Assert.Equal({"CUSTOMER", "125000", "ORDER", "True", "600000"}, {fg(1, 1), CStr(fg(1, 6)), fg(2, 1), CStr(fg(2, 3)), CStr(fg(2, 6))})
+            ' 33% of 4,000,000 = 1,320,000 allowed holds 2 tasks of the largest need
+            Assert.Equal({"600,000", "1320000", "2", "600,000", "33.00%"}, {txt("lblLargest"), txt("txtRecAllowed"), txt("txtRecTask"), txt("txtTaskCore"), txt("txtPerSystem")})
+            f.Controls.Find("txtRecAllowed", True)(0).Text = "3000000"
+            CallPrivate(f, "btnRecal_LinkClicked", Nothing, Nothing)
+            Assert.Equal({"5", "600,000", "75.00%"}, {txt("txtRecTask"), txt("txtTaskCore"), txt("txtPerSystem")})
+        Finally
+            sql.Kill()
+            Directory.Delete(dir, True)
+        End Try
+    End Sub
+
 End Class
