@@ -15,7 +15,7 @@ if ! up 14330; then
   mono "$(bin stubs/SqlServer)/SqlServer.exe" 14330 "$top/data" >data/sqlserver.log 2>&1 &
   for i in $(seq 50); do up 14330 && break; sleep 0.2; done
 fi
-db() { [ -f "data/$1.db" ] || mono "$(bin stubs/SqlServer)/SqlServer.exe" --run "$top/data" "$1" "$2"; }
+db() { [ -f "data/$1.db" ] || mono "$(bin stubs/SqlServer)/SqlServer.exe" --run "$top/data" "$1" "$2" >"data/$1.log"; }
 # The list screens set printer margins before printing: Mono wants a printer, so a PDF queue stands in.
 if command -v cupsd >/dev/null && ! lpstat -d 2>/dev/null | grep -q :; then
   { pgrep -x cupsd || cupsd; sleep 1; lpadmin -p PDF -v cups-pdf:/ -E -m lsb/usr/cups-pdf/CUPS-PDF_opt.ppd && lpoptions -d PDF; } >/dev/null 2>&1 || true

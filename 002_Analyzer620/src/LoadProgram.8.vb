@@ -5,7 +5,7 @@ Imports System.Data.SqlClient
 ''' The snapshot reader: opens a snapshot file, joins continued lines, splits each record into
 ''' InputTokens and hands it to its Type_major_minor handler (tokens 0 and 1). A "0,0" record is the
 ''' snapshot header; it sets the Snap* state the handlers read and starts a new snapshot. The layout
-''' is described in SNAPSHOTFORMAT.md beside the src folder.
+''' is described in the README at the repository root (Analyzer snapshot files).
 ''' </summary>
 Partial Module LoadProgram
 

@@ -1052,6 +1052,7 @@ Module Utilities
             Allowedcore = CType(row("Mas_AllowedCore"), Long)
             InUseCore = CType(row("Mas_CurBuffers"), Long)
             OverlayGoal = CType(row("Mas_OverlayGoal"), Single)
+            OverlayRate = CType(row("Mas_OverlayRate"), Single)
             ForcedOverlays = CType(row("Mas_NbrForcedOverlays"), Integer)
             NormalOverlays = CType(row("Mas_NbrNormalOverlays"), Integer)
             ResidentInuse = CType(row("Mas_TotResident"), Long)

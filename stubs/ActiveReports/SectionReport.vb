@@ -210,6 +210,7 @@ Namespace GrapeCity.ActiveReports
             Private Column As Integer
             Private RowHeight As Single
             Private RhPending, HeaderPending As Boolean
+            Private PageTop As Single            ' where the body of the current page starts
 
             Sub New(r As SectionReport)
                 Me.R = r
@@ -340,6 +341,7 @@ Namespace GrapeCity.ActiveReports
                 PageNo += 1
                 Y = R.PageSettings.Margins.Top
                 Column = 0
+                PageTop = Y
                 If RhPending Then HeaderPending = True Else PlaceHeader()
             End Sub
 
@@ -359,6 +361,7 @@ Namespace GrapeCity.ActiveReports
                     Next
                     Y += Tall(g)
                 Next
+                PageTop = Y
             End Sub
 
             Private Sub FinishPage()
@@ -385,7 +388,7 @@ Namespace GrapeCity.ActiveReports
                 If cols = 1 AndAlso Column > 0 Then Y += RowHeight : Column = 0
                 If cols > 1 Then
                     If Column >= cols Then Y += RowHeight : Column = 0
-                    If Column = 0 AndAlso Y + s.Height > Body AndAlso Y > R.PageSettings.Margins.Top Then NewPage()
+                    If Column = 0 AndAlso Y + s.Height > Body AndAlso Y > PageTop Then NewPage()
                     Dim colWidth = (R.PrintWidth - (cols - 1) * det.ColumnSpacing) / cols
                     Snap(s, 0, s.Height, Column * (colWidth + det.ColumnSpacing), Y, Page.Items)
                     RowHeight = s.Height
@@ -397,7 +400,15 @@ Namespace GrapeCity.ActiveReports
                 Dim from As Single = 0
                 For i = 0 To cuts.Count - 1
                     If i > 0 Then NewPage()
-                    If Y + (cuts(i) - from) > Body AndAlso Y > R.PageSettings.Margins.Top Then NewPage()
+                    If Y + (cuts(i) - from) > Body AndAlso Y > PageTop Then NewPage()
+                    ' A part taller than the page goes on over the next pages, cut above the control that would cross the bottom.
+                    Do While Y + (cuts(i) - from) > Body AndAlso Body - Y > 0.1
+                        Dim cut = from + (Body - Y)
+                        Dim cross = s.Controls.Where(Function(c) c.Visible AndAlso Not TypeOf c Is Line AndAlso c.Top > from AndAlso c.Top < cut AndAlso c.Top + c.Height > cut).Select(Function(c) c.Top).DefaultIfEmpty(cut).Min()
+                        Snap(s, from, cross, 0, Y, Page.Items)
+                        from = cross
+                        NewPage()
+                    Loop
                     Dim h = Snap(s, from, cuts(i), 0, Y, Page.Items)
                     Dim gh = TryCast(s, GroupHeader)
                     If gh IsNot Nothing Then

@@ -303,33 +303,16 @@ Namespace ChartFX.WinForms
                     Dim f = DataSourceSettings.DataFields.List.Find(Function(x) String.Equals(x.Name, c.ColumnName, StringComparison.OrdinalIgnoreCase))
                     If f Is Nothing OrElse f.Visible Then cols.Add(c)
                 Next
-                If DataSourceSettings.Style = DataSourceStyles.Matrix AndAlso cols.Count >= 2 Then
-                    ' Crosstab: first visible column = X category, last = value, those between = series key.
-                    Dim xc = cols(0), vc = cols(cols.Count - 1)
-                    For Each r As DataRow In t.Rows
-                        Dim x = Cell(r(xc)), key = ""
-                        For k = 1 To cols.Count - 2 : key &= If(key = "", "", " ") & Cell(r(cols(k))) : Next
-                        If key = "" Then key = vc.ColumnName
-                        Dim xi = m.Labels.IndexOf(x)
-                        If xi < 0 Then m.Labels.Add(x) : xi = m.Labels.Count - 1 : For Each s In m.Values : s.Add(Double.NaN) : Next
-                        Dim si = m.Names.IndexOf(key)
-                        If si < 0 Then
-                            m.Names.Add(key) : si = m.Names.Count - 1
-                            m.Values.Add(Enumerable.Repeat(Double.NaN, m.Labels.Count).ToList())
-                        End If
-                        m.Values(si)(xi) = Num(r(vc))
-                    Next
-                Else
-                    Dim lc = cols.Find(Function(c) Not IsNumeric(c.DataType))
-                    For Each r As DataRow In t.Rows
-                        m.Labels.Add(If(lc Is Nothing, CStr(m.Labels.Count + 1), Cell(r(lc))))
-                    Next
-                    For Each c In cols
-                        If c Is lc OrElse Not IsNumeric(c.DataType) Then Continue For
-                        m.Names.Add(If(String.IsNullOrEmpty(c.Caption), c.ColumnName, c.Caption))
-                        m.Values.Add((From r As DataRow In t.Rows Select Num(r(c))).ToList())
-                    Next
-                End If
+                ' Matrix: the first visible column labels the points (even a number or date), every other numeric column is a series.
+                Dim lc = If(DataSourceSettings.Style = DataSourceStyles.Matrix AndAlso cols.Count > 1, cols(0), cols.Find(Function(c) Not IsNumeric(c.DataType)))
+                For Each r As DataRow In t.Rows
+                    m.Labels.Add(If(lc Is Nothing, CStr(m.Labels.Count + 1), Cell(r(lc))))
+                Next
+                For Each c In cols
+                    If c Is lc OrElse Not IsNumeric(c.DataType) Then Continue For
+                    m.Names.Add(If(String.IsNullOrEmpty(c.Caption), c.ColumnName, c.Caption))
+                    m.Values.Add((From r As DataRow In t.Rows Select Num(r(c))).ToList())
+                Next
             Else
                 For s = 0 To Data.Series - 1
                     Dim si = s

@@ -53,14 +53,147 @@ Public Class SnapshotTests
         Assert.Equal(1, Db.Count("LOADS", "Load_DBNbr = (SELECT Ldm_DBNbr FROM LOADMAST WHERE Ldm_HostName = 'HOSTBAD')"))
     End Sub
 
-    <Fact>
-    Public Sub LevelDetailReportRunsOnALoadedSnapshot()
-        Assert.Equal(0, Db.LoadSample("HOSTRPT"))
-        LevelsNbr = CLng(Db.Scalar("SELECT Lm_DBNbr FROM LEVMAST WHERE Lm_HostName = 'HOSTRPT'"))
+    ''' <summary>Loads the sample as Host and points the program's snapshot numbers at it, as picking it on a screen does.</summary>
+    Private Sub UseSnapshot(Host As String)
+        Assert.Equal(0, Db.LoadSample(Host))
+        HostName = Host : DBName = "(PROD)PAYROLL"
+        StatsNbr = Db.Nbr("MASTER", "Mas", Host) : PopsNbr = Db.Nbr("POPMAST", "Pm", Host)
+        LevelsNbr = Db.Nbr("LEVMAST", "Lm", Host) : LoadsNbr = Db.Nbr("LOADMAST", "Ldm", Host) : SegsNbr = Db.Nbr("SEGMAST", "Sg", Host)
+    End Sub
+
+    ''' <summary>The sample a week later: EMPLOYEE grown from 75,000 to 82,000 records (1,000 a day).</summary>
+    Private Shared Function WeekLater(l As String()) As String()
+        Return l.Select(Function(x) x.Replace("06/15/2024", "06/22/2024").Replace(",100000,75000,", ",100000,82000,").Replace("2,70,1,0,75000,", "2,70,1,0,82000,")).ToArray()
+    End Function
+
+    Private Function Text(rpt As GrapeCity.ActiveReports.SectionReport) As String
         ReportNoData = False
-        Dim rpt As New arLevelDet
         rpt.Run(False)
         Assert.False(ReportNoData)
-        Assert.True(rpt.Document.Pages.Count > 0)
+        Dim f = Path.Combine(Db.DataDir, Guid.NewGuid().ToString("N") & ".txt")
+        Call New GrapeCity.ActiveReports.Export.Xml.Section.TextExport().Export(rpt.Document, f)
+        Return File.ReadAllText(f)
+    End Function
+
+    <Fact>
+    Public Sub ReportsOfEachCategoryShowTheLoadedFigures()
+        UseSnapshot("HOSTRPT")
+        Assert.Contains("25,000", Text(New arAudit))        ' transactions (1,5)
+        Assert.Contains("75,000", Text(New arPopDet))       ' EMPLOYEE current population (2,7)
+        Assert.Contains("EMP-BY-ID", Text(New arLevelDet))
+        Assert.Contains("15.0%", Text(New arSetBias))       ' record bias (2,9)
+        Assert.Contains("2,800", Text(New arDiskSegUse))    ' EMPLOYEE segments in use (2,6)
+        Assert.Contains("HOSTRPT", Text(New arDBSize))      ' multi-database
+    End Sub
+
+    <Fact>
+    Public Sub ReportWithoutRowsSetsNoData()
+        UseSnapshot("HOSTNONE")                 ' the sample wastes no block space
+        ReportNoData = False
+        Call New arWasted().Run(False)
+        Assert.True(ReportNoData)
+    End Sub
+
+    <Fact>
+    Public Sub StatisticsHeaderCarriesTheOverlayRate()
+        UseSnapshot("HOSTOVL")
+        OverlayRate = 0
+        GetStatFields()
+        Assert.Equal(0.5F, OverlayRate)
+    End Sub
+
+    <Fact>
+    Public Sub DatabaseGraphDrawsThePhysicalIO()
+        UseSnapshot("HOSTGRF")
+        GraphControl = 1
+        Using f As New frmGraph
+            f.Show()
+            f.cboSelectGraph.SelectedItem = f.cboSelectGraph.Items.Cast(Of Object).First(Function(i) i.ToString = "Top 15 Physical I/O")
+            Dim t = CType(f.Chart1.DataSource, DataTable)
+            Assert.Equal(12000L, CLng(t.Select("Structure = 'EMPLOYEE'")(0)("Reads")))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub PrintJobRecalcFillsPopulationGrowth()
+        UseSnapshot("HOSTGRW")
+        Assert.Equal(0, Db.LoadSample("HOSTGRW", AddressOf WeekLater))
+        PrintJobRequest = True
+        Try
+            GetMultiPopGrow()
+        Finally
+            PrintJobRequest = False
+        End Try
+        Assert.Equal(1000.0, CDbl(Db.Scalar("SELECT Pg_Growth FROM POPGROW WHERE Pg_Hostname = 'HOSTGRW' AND Pg_StrNbr = 1")))
+    End Sub
+
+    <Fact>
+    Public Sub DeleteSpecifiedRemovesOnlyThatSnapshot()
+        UseSnapshot("HOSTDEL")
+        Using cn As New SqlClient.SqlConnection(Db.ConString)
+            cn.Open()
+            Dim cmd As New SqlClient.SqlCommand("DeleteSpecificSnapshotsPreview", cn) With {.CommandType = CommandType.StoredProcedure}
+            With cmd.Parameters
+                .Add("@BeginNbr", SqlDbType.BigInt).Value = 1 : .Add("@EndNbr", SqlDbType.BigInt).Value = 999999999
+                .Add("@TypeNbr", SqlDbType.VarChar, 1).Value = "%" : .Add("@HostName", SqlDbType.VarChar, 18).Value = "HOSTDEL"
+                .Add("@DBName", SqlDbType.VarChar, 36).Value = "%"
+                .Add("@BeginDate", SqlDbType.DateTime).Value = #1/1/2000# : .Add("@EndDate", SqlDbType.DateTime).Value = #1/1/2100#
+            End With
+            cmd.ExecuteNonQuery()
+        End Using
+        Delete_Specific()
+        Assert.Equal(0, Db.Count("MASTER", "Mas_HostName = 'HOSTDEL'"))
+        Assert.Equal(0, Db.Count("POP", $"Pop_DBNbr = {PopsNbr}"))
+        Assert.Equal(0, Db.Count("SEGS", $"Seg_DBNbr = {SegsNbr}"))
+        Assert.True(Db.Count("MASTER", "Mas_HostName <> 'HOSTDEL'") > 0)
+    End Sub
+
+    <Fact>
+    Public Sub SavedPrintJobRunsAndWritesItsReportFiles()
+        UseSnapshot("HOSTPJ")
+        Dim dir = Path.Combine(Db.DataDir, "pj")
+        Directory.CreateDirectory(dir)
+        Db.Exec("AddPJHeader", "@PJName", "PJTEST", "@PJHost", "HOSTPJ", "@PJDB", "(PROD)PAYROLL", "@PJPrinter", "TEXT", "@PJPDFdir", dir)
+        Db.Exec("AddPJDetail", "@PJName", "PJTEST", "@PJSeq", 1, "@PJReport", "Audit Report", "@PJIndex1", 0, "@PJIndex2", 3, "@PJTag", "0,0")
+        Db.Exec("AddPJDetail", "@PJName", "PJTEST", "@PJSeq", 2, "@PJReport", "Database Size", "@PJIndex1", 5, "@PJIndex2", 2, "@PJTag", "6,6")
+        PrintJobName = "PJTEST" : PrintJobRequest = True : PJStatusForm = New frmPJStatus
+        Try
+            RunPrintJob()
+        Finally
+            PrintJobRequest = False
+        End Try
+        ' Without MONO_IOMAP the program's "\" paths are file names inside the data folder.
+        Dim files = Directory.GetFiles(Db.DataDir, "*.txt", SearchOption.AllDirectories)
+        Assert.Contains(files, Function(x) x.EndsWith("AuditReport.txt") AndAlso File.ReadAllText(x).Contains("25,000"))
+        Assert.Contains(files, Function(x) x.EndsWith("DBSizeMulti.txt") AndAlso File.ReadAllText(x).Contains("HOSTPJ"))
+    End Sub
+
+    <Fact>
+    Public Sub SetViewShowsASetThatHasNoExtendedRecord()
+        UseSnapshot("HOSTSET")                  ' EMP-BY-ID has no 2,10 record in the sample
+        SelectedStructNbr = 2 : SelectedStructSection = 0
+        Using f As New frmViewSet
+            f.SetView()
+            Assert.Equal("300", f.txtBlocksize.Text)
+            Assert.Equal("False", f.txtExtended.Text)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub StatusCheckCountsTheDataSetsNearTheirLimit()
+        UseSnapshot("HOSTSTA")
+        Assert.Equal(0, Db.LoadSample("HOSTSTA", AddressOf WeekLater))
+        PrintJobRequest = True
+        Try
+            GetMultiPopGrow()
+        Finally
+            PrintJobRequest = False
+        End Try
+        Using f As New frmDBStatus
+            f.Show()
+            f.GetType().GetMethod("linkStartRpt_LinkClicked", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(f, {Nothing, Nothing})
+            ' 18,000 records left at 1,000 a day.
+            Assert.Equal(18, CInt(Db.Scalar("SELECT Sta_NbrDays FROM StatusTable WHERE Sta_Type = 10 AND Sta_Host = 'HOSTSTA' AND Sta_StrName = 'EMPLOYEE'")))
+        End Using
     End Sub
 End Class

@@ -44,6 +44,7 @@ Public Class SqlStandIn
         MyDataSet.ReadXml(SiteInfoTitle, XmlReadMode.ReadSchema)
         DBConString = ConString
         DisplayReportError = False
+        AnalyzerForm = New dbaAnalyzer
         DBConnection = New SqlClient.SqlConnection(DBConString)
         DBConnection.Open()
         Call New frmUpdateDB().VerifyDBLevel()
@@ -74,6 +75,23 @@ Public Class SqlStandIn
         File.WriteAllLines(InputFileName, lines)
         Return ProcessInput()
     End Function
+
+    ''' <summary>The snapshot number of Host in a master table whose columns start with Prefix.</summary>
+    Public Function Nbr(Table As String, Prefix As String, Host As String) As Long
+        Return CLng(Scalar($"SELECT MAX({Prefix}_DBNbr) FROM {Table} WHERE {Prefix}_HostName = '{Host}'"))
+    End Function
+
+    ''' <summary>Runs a stored procedure with name/value pairs, as the program's screens call it.</summary>
+    Public Sub Exec(Proc As String, ParamArray NameValues() As Object)
+        Using cn As New SqlClient.SqlConnection(ConString)
+            cn.Open()
+            Dim cmd As New SqlClient.SqlCommand(Proc, cn) With {.CommandType = CommandType.StoredProcedure}
+            For i = 0 To NameValues.Length - 1 Step 2
+                cmd.Parameters.AddWithValue(CStr(NameValues(i)), NameValues(i + 1))
+            Next
+            cmd.ExecuteNonQuery()
+        End Using
+    End Sub
 
     Public Function Count(Table As String, Where As String) As Integer
         Return CInt(Scalar("SELECT COUNT(*) FROM " & Table & " WHERE " & Where))
