@@ -1,6 +1,4 @@
 Imports System.Diagnostics
-Imports System.Net
-Imports System.Net.Sockets
 Imports AccessLog_62._0
 
 ''' <summary>
@@ -9,34 +7,13 @@ Imports AccessLog_62._0
 ''' </summary>
 Public Class SqlStandIn
     Implements IDisposable
-    Public ReadOnly Root As String
+    Public ReadOnly Root As String = StandIns.Root
     Public ReadOnly DataDir As String = Path.Combine(Path.GetTempPath(), "al620_" & Guid.NewGuid().ToString("N"))
     Public ReadOnly Port As Integer
     Private ReadOnly Server As Process
 
     Public Sub New()
-        Root = AppDomain.CurrentDomain.BaseDirectory
-        Do Until Directory.Exists(Path.Combine(Root, "stubs"))
-            Root = Path.GetDirectoryName(Root.TrimEnd("/"c))
-        Loop
-        Directory.CreateDirectory(DataDir)
-        Dim l As New TcpListener(IPAddress.Loopback, 0)
-        l.Start() : Port = CType(l.LocalEndpoint, IPEndPoint).Port : l.Stop()
-        Dim exe = Path.Combine(Root, "stubs/SqlServer/bin/Debug/net48/SqlServer.exe")
-        Dim sql = Path.Combine(Root, "001_AccessLog620/AccessLogDB/AccessLogDB.sql")
-        Dim build = Process.Start(New ProcessStartInfo("mono", $"""{exe}"" --run ""{DataDir}"" AccessLogDB ""{sql}""") With {.UseShellExecute = False})
-        build.WaitForExit()
-        Assert.Equal(0, build.ExitCode)
-        Server = Process.Start(New ProcessStartInfo("mono", $"""{exe}"" {Port} ""{DataDir}""") With {.UseShellExecute = False})
-        For i = 1 To 100
-            Try
-                Using c As New TcpClient("127.0.0.1", Port)
-                End Using
-                Exit For
-            Catch ex As SocketException
-                Threading.Thread.Sleep(100)
-            End Try
-        Next
+        Server = StartSql(DataDir, "AccessLogDB", "001_AccessLog620/AccessLogDB/AccessLogDB.sql", Port)
         ' The program's own start state: its folder, the shipped options file, the connection.
         Globals.AppPath = DataDir & "/"
         Globals.AccessLogInfoTitle = Path.Combine(DataDir, "accessloginfo62.xml")

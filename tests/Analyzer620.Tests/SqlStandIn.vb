@@ -1,6 +1,4 @@
 Imports System.Diagnostics
-Imports System.Net
-Imports System.Net.Sockets
 
 ''' <summary>
 ''' Starts the SQL Server stand-in on a free port over a temporary data folder holding AnalyzerDB
@@ -9,34 +7,13 @@ Imports System.Net.Sockets
 ''' </summary>
 Public Class SqlStandIn
     Implements IDisposable
-    Public ReadOnly Root As String
+    Public ReadOnly Root As String = StandIns.Root
     Public ReadOnly DataDir As String = Path.Combine(Path.GetTempPath(), "an620_" & Guid.NewGuid().ToString("N"))
     Public ReadOnly Port As Integer
     Private ReadOnly Server As Process
 
     Public Sub New()
-        Root = AppDomain.CurrentDomain.BaseDirectory
-        Do Until Directory.Exists(Path.Combine(Root, "stubs"))
-            Root = Path.GetDirectoryName(Root.TrimEnd("/"c))
-        Loop
-        Directory.CreateDirectory(DataDir)
-        Dim l As New TcpListener(IPAddress.Loopback, 0)
-        l.Start() : Port = CType(l.LocalEndpoint, IPEndPoint).Port : l.Stop()
-        Dim exe = Path.Combine(Root, "stubs/SqlServer/bin/Debug/net48/SqlServer.exe")
-        Dim sql = Path.Combine(Root, "002_Analyzer620/AnalyzerDB/Upgrade to 13.0.sql")
-        Dim build = Process.Start(New ProcessStartInfo("mono", $"""{exe}"" --run ""{DataDir}"" AnalyzerDB ""{sql}""") With {.UseShellExecute = False})
-        build.WaitForExit()
-        Assert.Equal(0, build.ExitCode)
-        Server = Process.Start(New ProcessStartInfo("mono", $"""{exe}"" {Port} ""{DataDir}""") With {.UseShellExecute = False})
-        For i = 1 To 100
-            Try
-                Using c As New TcpClient("127.0.0.1", Port)
-                End Using
-                Exit For
-            Catch ex As SocketException
-                Threading.Thread.Sleep(100)
-            End Try
-        Next
+        Server = StartSql(DataDir, "AnalyzerDB", "002_Analyzer620/AnalyzerDB/Upgrade to 13.0.sql", Port)
         ' The program's own start state: the shipped options file and the connection.
         SiteInfoTitle = Path.Combine(DataDir, "siteinfo62.xml")
         File.Copy(Path.Combine(Root, "002_Analyzer620/src/siteinfo62.xml"), SiteInfoTitle)

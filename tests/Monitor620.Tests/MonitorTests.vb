@@ -279,10 +279,8 @@ Public Class MonitorTests
 
     <Fact>
     Public Sub ReorgCalculatorWorksOutCoreAndTasksFromPopulations()
-        Const Exe = "stubs/SqlServer/bin/Debug/net48/SqlServer.exe"
-        Dim dir = Path.Combine(Path.GetTempPath(), "mon620_" & Guid.NewGuid.ToString("N")), port = HostStandIn.FreePort()
-        Diagnostics.Process.Start(New Diagnostics.ProcessStartInfo("mono", $"""{Path.Combine(HostStandIn.Root, Exe)}"" --run ""{dir}"" AnalyzerDB ""{Path.Combine(HostStandIn.Root, "002_Analyzer620/AnalyzerDB/Upgrade to 13.0.sql")}""") With {.UseShellExecute = False}).WaitForExit()
-        Dim sql = HostStandIn.StartServer(Exe, port, """" & dir & """")
+        Dim dir = Path.Combine(Path.GetTempPath(), "mon620_" & Guid.NewGuid.ToString("N")), port As Integer
+        Dim sql = StartSql(dir, "AnalyzerDB", "002_Analyzer620/AnalyzerDB/Upgrade to 13.0.sql", port)
         Try
             DBConString = $"Data Source=127.0.0.1,{port};Initial Catalog=AnalyzerDB;User ID=sa;Password=test"
             Using cn As New SqlClient.SqlConnection(DBConString)
