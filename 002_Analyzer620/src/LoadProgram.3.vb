@@ -424,10 +424,11 @@ Partial Module LoadProgram
                 LoginDMS(RecordCount.ToString & " " & InputLine)
                 LoadError = True
             End If
-            ' The sectioning flags are refreshed from the line only after a store. Lines skipped
-            ' as an old partition leave the previous values in place.
+            ' The sectioning and population warning values are refreshed from the line only after
+            ' a store. Lines skipped as an old partition leave the previous values in place.
             SnapStructSectioned = CBool(InputTokens(5))
             SnapStructPhySectioned = CBool(InputTokens(6))
+            SnapPopWarnNoDisplay = (CInt(InputTokens(8)) = 1) : SnapPopWarnVal = CInt(InputTokens(9)) : SnapPopIncrNoDisplay = (CInt(InputTokens(10)) = 1)
         End If
         cn.Close()
         cn = Nothing

@@ -175,7 +175,7 @@ Skip1:
                 .Parameters.Add("@Pop_DBNbr", SqlDbType.BigInt).Value = Pop_DBNumber
                 .Parameters.Add("@Pop_StrNbr", SqlDbType.SmallInt).Value = SnapStructNbr
                 .Parameters.Add("@Pop_Section", SqlDbType.SmallInt).Value = SnapStructSection
-                .Parameters.Add("@Pop_DASDL_Population", SqlDbType.BigInt).Value = Pop_DASDL_Population
+                .Parameters.Add("@Pop_DASDL_Population", SqlDbType.BigInt).Value = CLng(InputTokens(4))
                 .Parameters.Add("@Pop_Current_Population", SqlDbType.BigInt).Value = CLng(InputTokens(5))
                 .Parameters.Add("@Pop_Deleted_Records", SqlDbType.BigInt).Value = CLng(InputTokens(6))
                 .Parameters.Add("@Pop_Unused_Records", SqlDbType.BigInt).Value = CLng(InputTokens(7))

@@ -49,7 +49,7 @@ Public Class arPerDeletedM
 		If CInt(Me.Fields("Ps_PopIncrVal").Value) > 0 And SiteInfo.UsePopIncr And CStr(Me.Fields("Ps_Structure_Type").Value) = "D" And CInt(Me.Fields("Ps_Structure_Subtype").Value) = 0 Then
 			temp1 = CLng(Me.Fields("Ps_MaxPop").Value)
 			Me.Field5.Value = temp1
-			Me.Field8.Value = (temp1 / CLng(Me.Fields("Pop_Current_Population").Value)) / 100
+			Me.Field8.Value = CLng(Me.Fields("Pop_Current_Population").Value) / temp1
 		Else
 			temp1 = Me.Fields("Pop_DASDL_Population").Value
 			Me.Field5.Value = CLng(Me.Fields("Pop_DASDL_Population").Value)

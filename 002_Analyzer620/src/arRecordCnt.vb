@@ -60,9 +60,10 @@ Public Class arRecordCnt
             Else
                 iTemp = CLng(Fields("Pop_DASDL_Population").Value) * CLng(Fields("Pop_MaxSections").Value)
             End If
-            ' Only "D" structures show a declared total: the population times the section count,
+            ' Only "D" structures show a declared total: the population (the maximum population when
+            ' increments apply) times the section count,
             ' e.g. 1000 × 4 sections prints 4000.
-            Me.Field5.Value = CLng(Fields("Pop_DASDL_Population").Value) * CLng(Fields("Pop_MaxSections").Value)
+            Me.Field5.Value = iTemp
         End If
 
         ' The section count prints only when there is more than one section.

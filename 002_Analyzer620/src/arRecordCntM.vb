@@ -64,7 +64,7 @@ Public Class arRecordCntM
                 lngPopulation = CLng(Fields("Pop_DASDL_Population").Value) * CLng(Fields("Pop_MaxSections").Value)
             End If
             ' Per-section population times section count, e.g. 5000 x 3 = 15000.
-            Field5.Value = CLng(Fields("Pop_DASDL_Population").Value) * CLng(Fields("Pop_MaxSections").Value)
+            Field5.Value = lngPopulation
         End If
 
         If CInt(Fields("Pop_MaxSections").Value) > 1 Then

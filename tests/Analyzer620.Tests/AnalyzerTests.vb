@@ -35,6 +35,24 @@ Public Class SnapshotTests
         Assert.Equal(1, Db.Count("LOADS", "Load_DBNbr = (SELECT Ldm_DBNbr FROM LOADMAST WHERE Ldm_HostName = 'HOSTLOAD')"))
     End Sub
 
+    ''' <summary>The sample in the layout before version 14: one 2,7 line per structure carries the whole population.</summary>
+    Private Shared Function Before14(l As String()) As String()
+        Return l.Where(Function(x) Not x.StartsWith("2,701,")).Select(Function(x) If(x.StartsWith("0,0,"), x.Replace(",ANALYZE,14,", ",ANALYZE,13,"),
+            x.Replace("2,7,1,0,100000,75000,500,20000,4500,0", "2,7,1,0,120000,75000,500,20000,4500,0,12.5,5000,1500,167,0") _
+             .Replace("2,7,2,0,100000,75000,0,0,0,0", "2,7,2,0,90000,75000,0,0,0,0,3.5,2500,100,20,0"))).ToArray()
+    End Function
+
+    <Fact>
+    Public Sub PopulationLinesKeepTheirDeclaredFigures()
+        ' Before version 14 the 2,7 line itself writes the row with its own declared population.
+        Assert.Equal(0, Db.LoadSample("HOSTP13", AddressOf Before14))
+        Dim pm = "(SELECT Pm_DBNbr FROM POPMAST WHERE Pm_HostName = 'HOSTP13')"
+        Assert.Equal(120000L, CLng(Db.Scalar($"SELECT Pop_DASDL_Population FROM POP WHERE Pop_StrNbr = 1 AND Pop_DBNbr = {pm}")))
+        Assert.Equal(90000L, CLng(Db.Scalar($"SELECT Pop_DASDL_Population FROM POP WHERE Pop_StrNbr = 2 AND Pop_DBNbr = {pm}")))
+        ' The 2,10 line's population warning (90) reaches the structure row.
+        Assert.Equal(90, CInt(Db.Scalar($"SELECT Ps_PopWarnVal FROM POPSTR WHERE Ps_StrNbr = 1 AND Ps_DBNbr = {pm}")))
+    End Sub
+
     <Fact>
     Public Sub SnapshotLoadedAgainIsRefusedAsDuplicate()
         Assert.Equal(0, Db.LoadSample("HOSTDUP"))
@@ -84,6 +102,34 @@ Public Class SnapshotTests
         Assert.Contains("15.0%", Text(New arSetBias))       ' record bias (2,9)
         Assert.Contains("2,800", Text(New arDiskSegUse))    ' EMPLOYEE segments in use (2,6)
         Assert.Contains("HOSTRPT", Text(New arDBSize))      ' multi-database
+    End Sub
+
+    ''' <summary>With population increments on, a data set's allowed count is its maximum population.</summary>
+    Private Function WithPopIncr(Of T)(run As Func(Of T)) As T
+        SiteInfo.UsePopIncr = True
+        Try
+            Return run()
+        Finally
+            SiteInfo.UsePopIncr = False
+        End Try
+    End Function
+
+    <Fact>
+    Public Sub MultiDatabasePercentDeletedShowsUsedAgainstMaximumPopulation()
+        ' EMPLOYEE with 30,000 of 75,000 records deleted (40%) crosses the 10% limit.
+        Assert.Equal(0, Db.LoadSample("HOSTPDM", Function(l) l.Select(Function(x) x.Replace("2,7,1,0,100000,75000,500,", "2,7,1,0,100000,75000,30000,")).ToArray()))
+        Dim maxPop = CLng(Db.Scalar("SELECT Ps_MaxPop FROM POPSTR WHERE Ps_StrNbr = 1 AND Ps_DBNbr = (SELECT Pm_DBNbr FROM POPMAST WHERE Pm_HostName = 'HOSTPDM')"))
+        Dim txt = WithPopIncr(Function() Text(New arPerDeletedM))
+        Assert.Contains(maxPop.ToString("#,##0"), txt)
+        Assert.Contains((75000 / maxPop).ToString("0.0%"), txt)
+    End Sub
+
+    <Fact>
+    Public Sub RecordCountsUseMaximumPopulationWithIncrements()
+        UseSnapshot("HOSTRCN")
+        Dim maxPop = CLng(Db.Scalar($"SELECT Ps_MaxPop FROM POPSTR WHERE Ps_StrNbr = 1 AND Ps_DBNbr = {PopsNbr}")).ToString("#,##0")
+        Assert.Contains(maxPop, WithPopIncr(Function() Text(New arRecordCnt)))
+        Assert.Contains(maxPop, WithPopIncr(Function() Text(New arRecordCntM)))
     End Sub
 
     <Fact>
