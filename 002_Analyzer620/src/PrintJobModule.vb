@@ -125,10 +125,10 @@ Module PrintJobModule
         '   Check for valid PDF directory
         '
         If IsDBNull(pjPDFdir) Then
-            PDFDesktop = Application.ExecutablePath
+            PDFDesktop = Application.StartupPath
         Else
             If pjPDFdir = "" Then
-                PDFDesktop = Application.ExecutablePath
+                PDFDesktop = Application.StartupPath
             Else
                 PDFDesktop = pjPDFdir
             End If
