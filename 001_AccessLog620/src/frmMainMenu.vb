@@ -271,7 +271,9 @@ Public Class frmMainMenu
         Dim rpt = New arDMSLog()
         Dim pdv As New frmPrintPreview()
         pdv.MdiParent = Globals.MainMenuForm.MdiParent
-        ' The report must run before its Document is handed to the viewer.
+        ' The report must run before its Document is handed to the viewer. An empty query report
+        ' leaves ReportNoData set, so it is cleared before this run.
+        Globals.ReportNoData = False
         rpt.Run(False)
         pdv.rptViewer.Document = rpt.Document
         ' The flag is cleared here so that it does not carry over to the next report. When there

@@ -322,9 +322,9 @@ Public Class frmQryRpt1
     ''' </summary>
     Private Sub QryLogNbr_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles QryLogNbr.FormClosed, QryRSN.FormClosed, QryRecType.FormClosed, QryRecNbr.FormClosed, QryRecAddr.FormClosed, QryProgName.FormClosed, QryMixNbr.FormClosed, QryDT.FormClosed, QryDMSIIVerb.FormClosed, QryDBName.FormClosed, QryHostName.FormClosed, QryAFN.FormClosed, QryAcc.FormClosed, QryStrSec.FormClosed, QryStrName.FormClosed, QryStrNbr.FormClosed, QryStkNbr.FormClosed, QryResult.FormClosed, QryABSN.FormClosed, QryUsr.FormClosed
         ' if there is a case error use that description, otherwise look at the
-        ' QryCancelIdx to get the appropriate Case(Index).  Since CancelIdx = 0 is not
-        ' a valid index, the 0 default is bypassed resulting in the ELSE clause for case 0
-        ' will be executed and the color set to black
+        ' QryCancelIdx to get the appropriate Case(Index).  CancelIdx = 0 matches no case,
+        ' and it is set back to 0 once used, so a dialog later closed without Cancel leaves
+        ' every color unchanged
         If (QryRpt1Open > 0) Then               ' was there a case error  - value is QueryNbr
             Select Case QryRpt1Open
                 Case 1 ' LogNbr OK 
@@ -411,6 +411,7 @@ Public Class frmQryRpt1
                 Case 20 ' AccessCode OK
                     btnAccessCode.ForeColor = Color.Black
             End Select
+            Globals.QryCancelIdx = 0
         End If
         Me.Show()
         ' RptState holds the saved WindowState as an Integer, and FormWindowState has Normal = 0,

@@ -5,7 +5,7 @@ Public Class frmQryUsr
     Private Const QryIndex As Integer = 18
     Private Const QryIndex2 As Integer = 19
 
-    Private Sub frmQryUsrAcc_Invalidated(sender As Object, e As InvalidateEventArgs) Handles MyBase.Invalidated
+    Private Sub frmQryUsr_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         Me.Location = InitPoint
 
         QryRpt1Form.QryRpt1Open = False

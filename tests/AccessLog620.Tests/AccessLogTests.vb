@@ -1,3 +1,4 @@
+Imports System.Drawing
 Imports System.Reflection
 Imports System.Windows.Forms
 Imports AccessLog_62._0
@@ -101,6 +102,32 @@ Public Class AccessLogTests
     End Sub
 
     <Fact>
+    Public Sub FieldDialogsShowWhichFiltersAreSet()
+        ' Query fields: Log Nbr canceled, then set (button red); opened again to look and closed with the window's X.
+        Dim step1 As New frmQryRpt1
+        step1.Show()
+        Dim open = Function(button As String) As Form
+                       CallPrivate(step1, button, Nothing, EventArgs.Empty)
+                       Return Application.OpenForms.OfType(Of Form)().Last()
+                   End Function
+        CallPrivate(open("btnLogNbr_Click"), "btCancel_LinkClicked", Nothing, Nothing)
+        Dim logNbr = DirectCast(open("btnLogNbr_Click"), frmQryLogNbr)
+        logNbr.txtValue1.Text = "101"
+        CallPrivate(logNbr, "btDone_LinkClicked", Nothing, Nothing)
+        open("btnLogNbr_Click").Close()
+        Assert.Equal(Color.Red, step1.btnLogNbr.ForeColor)
+        ' Usercode set, then opened again: the dialog shows the usercode it filters on.
+        Dim usr = DirectCast(open("btnUsercode_Click"), frmQryUsr)
+        usr.txtValue1.Text = "PAYUSER"
+        CallPrivate(usr, "btDone_LinkClicked", Nothing, Nothing)
+        usr = DirectCast(open("btnUsercode_Click"), frmQryUsr)
+        Assert.Equal("PAYUSER", usr.txtValue1.Text)
+        usr.Close()
+        step1.Close()
+        QryField(0) = 0 : QryField(18) = 0
+    End Sub
+
+    <Fact>
     Public Sub DeletingALogRemovesItAndItsEntries()
         Db.Load(LogA(301))
         Db.Load(LogB(302))
@@ -121,6 +148,44 @@ Public Class AccessLogTests
         ClearLogFile()
         Assert.DoesNotContain("something to show", Db.ProgramLog())
         Assert.Contains("Log was cleared", Db.ProgramLog())
+    End Sub
+
+    ''' <summary>Closes every message box the program shows while body runs and returns their captions.</summary>
+    Private Shared Function AnsweringMessageBoxes(body As Action) As List(Of String)
+        Dim captions As New List(Of String)
+        Dim t As New Timer With {.Interval = 100}
+        AddHandler t.Tick, Sub()
+                               For Each f In Application.OpenForms.Cast(Of Form)().Where(Function(x) x.GetType().Name.Contains("MessageBox")).ToList()
+                                   captions.Add(f.Text) : f.Close()
+                               Next
+                           End Sub
+        t.Start()
+        Try
+            body()
+        Finally
+            t.Stop()
+        End Try
+        Return captions
+    End Function
+
+    <Fact>
+    Public Sub ProgramLogShowsAfterAQueryReportWithNoRows()
+        ' Reports › Query matching no entry (its message answered), then Utilities › View Program Log.
+        LoginDMS("a line to show")
+        DisplayReportError = True
+        Dim step1 As New frmQryRpt1
+        CallPrivate(step1, "ResetQryFields")
+        QryField(0) = 1 : QryType(0) = 1 : QryCondition(0) = 1 : QryValue1(0) = "999999"
+        CallPrivate(step1, "ProcessQueries")
+        MainMenuForm = New frmMainMenu
+        Dim step3 As New frmQryRpt3
+        step3.lstReport.SelectedIndex = 0
+        step3.lstSort.SelectedIndex = 0
+        Assert.Single(AnsweringMessageBoxes(Sub() CallPrivate(step3, "btnRun_LinkClicked", Nothing, Nothing)))
+        For Each f In Application.OpenForms.OfType(Of frmPrintPreview)().ToList() : f.Close() : Next
+        QryField(0) = 0
+        Assert.DoesNotContain("Empty Log File", AnsweringMessageBoxes(Sub() MainMenuForm.ViewLogRpt()))
+        Application.OpenForms.OfType(Of frmPrintPreview)().Single().Close()
     End Sub
 
     <Fact>
