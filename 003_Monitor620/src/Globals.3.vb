@@ -344,8 +344,7 @@ Partial Module Globals
     Private AlertStructsList As SortedList
 
     ''' <summary>
-    ''' Build_Struct_Request appends to this string and does not clear it, so whatever it holds
-    ''' beforehand goes into the request.
+    ''' Build_Struct_Request clears this string and then appends each structure number to it.
     ''' </summary>
     Friend strAlertStructs As String
 
@@ -374,7 +373,7 @@ Partial Module Globals
     Friend grphRDBLastTime As DateTime
 
     ''' <summary>
-    ''' Like strAlertStructs, Build_Graph_Struct_Request appends to this string without clearing it.
+    ''' Like strAlertStructs, Build_Graph_Struct_Request clears this string before appending to it.
     ''' </summary>
     Friend strGraphStructs As String
     Friend GraphStructRequest As String
@@ -658,19 +657,19 @@ Partial Module Globals
         Select Case Element.RecordType
 
             Case "3,8"
-                am38 = New AlertElement(iStruct, DateTime.MinValue, 0, aID)
+                am38 = New AlertElement(iStruct, DateTime.MaxValue, 0, aID)
                 le.Add_38(pLoc, am38)
 
             Case "3,9"
-                am38 = New AlertElement(iStruct, DateTime.MinValue, 0, aID)
+                am38 = New AlertElement(iStruct, DateTime.MaxValue, 0, aID)
                 le.Add_39(pLoc, am38)
 
             Case "3,10"
-                am38 = New AlertElement(iStruct, DateTime.MinValue, 0, aID)
+                am38 = New AlertElement(iStruct, DateTime.MaxValue, 0, aID)
                 le.Add_310(pLoc, am38)
 
             Case "3,11"
-                am38 = New AlertElement(iStruct, DateTime.MinValue, 0, aID)
+                am38 = New AlertElement(iStruct, DateTime.MaxValue, 0, aID)
                 le.Add_311(pLoc, am38)
 
         End Select
@@ -680,12 +679,13 @@ Partial Module Globals
     ''' <summary>
     ''' Builds "3,2,frmRequest,&lt;DB_ID&gt;,&lt;count&gt;,&lt;n1&gt;,&lt;n2&gt;..." ending in CR
     ''' LF. SortedList keeps its keys in order, so the numbers go out ascending. Example: DB_ID 5,
-    ''' structures 40 and 12 and an empty strAlertStructs give "3,2,frmRequest,5,2,12,40".
+    ''' structures 40 and 12 give "3,2,frmRequest,5,2,12,40".
     ''' </summary>
     Private Sub Build_Struct_Request()
 
         Dim i As Integer
 
+        strAlertStructs = ""
         For i = 0 To AlertStructsList.Count - 1
             strAlertStructs &= "," & AlertStructsList.GetByIndex(i).ToString
         Next
@@ -2292,11 +2292,12 @@ EndProcess:
 
         Dim i As Integer
 
+        strGraphStructs = ""
         For i = 0 To GraphStructsList.Count - 1
             strGraphStructs &= "," & GraphStructsList.GetByIndex(i).ToString
         Next
 
-        ' Same layout as the alert request. With an empty strGraphStructs, DB_ID 5 and structures
+        ' Same layout as the alert request. DB_ID 5 and structures
         ' 3 and 8 give "3,2,frmRequest,5,2,3,8".
         GraphStructRequest = "3,2,frmRequest," & DB_ID & "," & GraphStructsList.Count & strGraphStructs & Chr(13) & Chr(10)
 

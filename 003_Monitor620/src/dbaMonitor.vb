@@ -843,9 +843,10 @@ Public Class dbaMONITOR
                                         graphcol = CInt(GraphItemList.GetByIndex(graphindex))
                                         Select Case myrelation
                                             Case "Value"
-                                                ' Locations 0 and 25–29 return "Yes" or "No". They
-                                                ' are charted as 1 and 0, and any other text as 2.
-                                                If (myloc = 0 Or myloc = 25 Or myloc = 26 Or myloc = 27 Or myloc = 28 Or myloc = 29) Then
+                                                ' Location 0 returns "Yes" or "No", charted as 1 and
+                                                ' 0, any other text as 2. The states at 25–29 come
+                                                ' back as their Integer codes and are charted as is.
+                                                If (myloc = 0) Then
                                                     ' These specific RDB elements return "Yes" or "No" values for status, we need to convert to a numeric value
                                                     If r.ToString = "No" Then
                                                         GraphItemValues(graphcol) = 0
@@ -990,6 +991,7 @@ Public Class dbaMONITOR
         admcpUsage = admUsage
         admcpSelected = admSelected
         admcpDBStatus = admDBStatus
+        admcpRDBStatus = admRDBStatus
         admcpMessages = admMessages
         CloseAll()
     End Sub

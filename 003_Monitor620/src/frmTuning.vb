@@ -309,10 +309,11 @@ Public Class frmTuning
             TmpTotalMinutes = CLng(tmptime.TotalMinutes)
 
             If TmpTotalMinutes > 0 And DBItem.TotalOps > 0 Then
-                ' TotalOps is divided by whole minutes and then by 60. For example, 120,000 ops
-                ' over "01:40:00" is 100 minutes, or 1,200 per minute, stored as 20. CLng rounds
-                ' the minutes, so less than half a minute elapsed gives 0 minutes and a rate of 0.
-                DBItem.HourRate = CSng(CSng(DBItem.TotalOps) / CSng(TmpTotalMinutes)) / 60
+                ' TotalOps is divided by whole minutes and then multiplied by 60. For example,
+                ' 120,000 ops over "01:40:00" is 100 minutes, or 1,200 per minute, stored as
+                ' 72,000. CLng rounds the minutes, so less than half a minute elapsed gives 0
+                ' minutes and a rate of 0.
+                DBItem.HourRate = CSng(CSng(DBItem.TotalOps) / CSng(TmpTotalMinutes)) * 60
             Else
                 DBItem.HourRate = 0
             End If

@@ -105,14 +105,50 @@ Public Class MonitorTests
         MonDB.Clear() : MonRDB.Clear() : MonStruct.Clear()
         LoadElements()
         SelectedHost = "MCPHOST"
-        strGraphStructs = ""
         Dim r = MyDataSet.Tables("Graphs").NewRow()
         r("Host") = "MCPHOST" : r("UserName") = "PROD" : r("Database") = "ORDERS" : r("Family") = "DISK" : r("Level") = "Structure"
         r("Structure") = "ORDER" : r("Element") = "Buffers Allocated" : r("Rate") = "Value" : r("Active") = True : r("Series") = "Primary"
         MyDataSet.Tables("Graphs").Rows.Add(r)
         Build_Graphs()
+        Build_Graphs()                                                ' a second Start from the Graphs screen
+        Assert.Equal("3,2,frmRequest,1,1,3" & vbCrLf, GraphStructRequest)
         ProcessGraphStructRequests()
         Assert.InRange(GraphItemValues(0), 52, 76)                   ' the data file's BUFFS=64~12
+    End Sub
+
+    <Fact>
+    Public Sub RdbStateGraphsChartTheHostsStates()
+        OpenOrders()
+        AppPath = OutDir.TrimEnd("/"c, "\"c) & "/"
+        MonDB.Clear() : MonRDB.Clear() : MonStruct.Clear()
+        LoadElements()
+        SelectedHost = "MCPHOST"
+        For Each el In {"Catchup State", "Enable State"}                 ' the data file's CATCHUP=0, RDB_ENABLE=1
+            Dim r = MyDataSet.Tables("Graphs").NewRow()
+            r("Host") = "MCPHOST" : r("UserName") = "PROD" : r("Database") = "ORDERS" : r("Family") = "DISK" : r("Level") = "RDB"
+            r("Structure") = "" : r("Element") = el : r("Rate") = "Value" : r("Active") = True : r("Series") = "Primary"
+            MyDataSet.Tables("Graphs").Rows.Add(r)
+        Next
+        Build_Graphs()
+        alActive = False : psActive = False : grphActive = True
+        grphLastTime = Date.MinValue : grphForm = New frmGraph
+        CallPrivate(New dbaMONITOR, "Timer1_Tick", Nothing, EventArgs.Empty)
+        grphActive = False
+        Assert.Equal({0.0, 1.0}, {GraphItemValues(0), GraphItemValues(1)})
+    End Sub
+
+    <Fact>
+    Public Sub AdmChangeReopensWithTheRunningViews()
+        admDBStatus = True : admRDBStatus = True : admMessages = False
+        Try
+            CallPrivate(New dbaMONITOR, "mnADMChange_Click", Nothing, EventArgs.Empty)
+            admDBStatus = False : admRDBStatus = False                  ' as closing the status screens does
+            Dim f As New frmSelectADM
+            CallPrivate(f, "frmSelectADM_Load", f, EventArgs.Empty)
+            Assert.Equal({True, True, False}, {f.ckDBStatus.Checked, f.ckRDBStatus.Checked, f.ckMessages.Checked})
+        Finally
+            admChangePending = False : admActive = False : admDBStatus = False : admRDBStatus = False
+        End Try
     End Sub
 
     <Fact>
@@ -262,19 +298,29 @@ Public Class MonitorTests
         DBStrName.Add("ORDERS-DS", s) : DBStrNbr.Add(5, s)
         SelectedHost = "MCPHOST" : SelectedUsercode = "PROD" : SelectedName = "ORDERS" : SelectedFamily = "DISK"
         DB_ID = 1
-        strAlertStructs = ""
         Dim alerts = MyDataSet.Tables("Alerts")
         Dim r = alerts.NewRow()
         r("Host") = "MCPHOST" : r("UserName") = "PROD" : r("Database") = "ORDERS" : r("Family") = "DISK"
         r("Level") = "Structure" : r("Structure") = "ORDERS-DS" : r("Element") = "Finds"
         r("Condition") = "GTR" : r("TestValue") = "100" : r("Rate") = "Value" : r("Active") = True
         alerts.Rows.Add(r)
+        Dim d = alerts.NewRow()                                       ' a Delta alert: Locks rise by over 100
+        For Each c In {"Host", "UserName", "Database", "Family", "Level", "Structure", "Condition", "TestValue", "Active"}
+            d(c) = r(c)
+        Next
+        d("Element") = "Locks" : d("Rate") = "Delta"
+        alerts.Rows.Add(d)
         Build_Alerts()
+        Build_Alerts()                                                ' as the Alerts screen's Done does after the open
         Assert.Equal("3,2,frmRequest,1,1,5" & vbCrLf, AlertsStructRequest)
-        ProcessAlertStructMessage("3,9,frmRequest,1,5,0,50,0,0,0,0")
+        ProcessAlertStructMessage("3,9,frmRequest,1,5,0,50,500,0,0,0")
         Assert.True(IsDBNull(r("LastAlert")))
-        ProcessAlertStructMessage("3,9,frmRequest,1,5,0,150,0,0,0,0")
+        Assert.True(IsDBNull(d("LastAlert")))                        ' the first poll is only the Delta's baseline
+        ProcessAlertStructMessage("3,9,frmRequest,1,5,0,150,550,0,0,0")
         Assert.False(IsDBNull(r("LastAlert")))
+        Assert.True(IsDBNull(d("LastAlert")))
+        ProcessAlertStructMessage("3,9,frmRequest,1,5,0,150,700,0,0,0")
+        Assert.False(IsDBNull(d("LastAlert")))
     End Sub
 
     <Fact>
@@ -312,6 +358,33 @@ Public Class MonitorTests
             f.Controls.Find("txtRecAllowed", True)(0).Text = "3000000"
             CallPrivate(f, "btnRecal_LinkClicked", Nothing, Nothing)
             Assert.Equal({"5", "600,000", "75.00%"}, {txt("txtRecTask"), txt("txtTaskCore"), txt("txtPerSystem")})
+        Finally
+            sql.Kill()
+            Directory.Delete(dir, True)
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub TuningShowsEachDatabasesTransactionsPerHour()
+        OpenOrders()
+        Dim dir = Path.Combine(Path.GetTempPath(), "mon620_" & Guid.NewGuid.ToString("N")), port As Integer
+        Dim sql = StartSql(dir, "AnalyzerDB", "002_Analyzer620/AnalyzerDB/Upgrade to 13.0.sql", port)
+        Try
+            DBConString = $"Data Source=127.0.0.1,{port};Initial Catalog=AnalyzerDB;User ID=sa;Password=test"
+            Using cn As New SqlClient.SqlConnection(DBConString)
+                cn.Open()
+                ' one snapshot of (PROD)ORDERS; a fixed DBTotalOperations (the Analyzer's sums the logic tables) gives 120,000 operations in 1 h 40 min
+                Dim c As New SqlClient.SqlCommand("INSERT INTO MASTER (Mas_Date, Mas_HostName, Mas_DBName) VALUES (@d, 'MCPHOST', '(PROD)ORDERS')", cn)
+                c.Parameters.AddWithValue("@d", Now)
+                c.ExecuteNonQuery()
+                c = New SqlClient.SqlCommand("CREATE PROCEDURE DBTotalOperations @DBNbr varchar(18) AS BEGIN SELECT 120000, '1:40:0', 100000, 0.01, 10, 20, 30, 100, 10 END", cn)
+                c.ExecuteNonQuery()
+            End Using
+            SelectedHost = "MCPHOST" : SelectedDBName = "(PROD)ORDERS" : Sys_Total = 4000000
+            Dim f As New frmTuning
+            CallPrivate(f, "frmTuning_Load", f, EventArgs.Empty)
+            Dim fg As Object = f.Controls.Find("fg", True)(0)
+            Assert.Equal({"(PROD)ORDERS", "72000", "100"}, {fg(1, 0), CStr(fg(1, 1)), CStr(fg(1, 2))})
         Finally
             sql.Kill()
             Directory.Delete(dir, True)
