@@ -360,9 +360,9 @@ Public Class frmBlocksizeSet
         Dim Last_Disk_Segment As Integer
         Dim Tablesize As Integer
         Dim Max_Tablesize As Integer = MAX_ENTRIES
-        ' Here the key size is taken directly as words, with no Bytes or Digits conversion and no
-        ' counter words.
-        Entrysize_Words = txtKeysize.Text
+        ' The entry size in words comes from Calc_Entry_Size_Words, with the Bytes or Digits
+        ' conversion and the counter words.
+        Call Calc_Entry_Size_Words()
         Tablesize = txtEntriesperTable.Text
 
         For Tablesize = 1 To MAX_ENTRIES
@@ -481,6 +481,7 @@ Public Class frmBlocksizeSet
                 EntrysizeWords = EntrysizeWords + 1
             End If
         End If
+        Entrysize_Words = EntrysizeWords
 
         'Set the Entry_size
         Pop_Words = EntrysizeWords * CInt(txtEntriesperTable.Text)

@@ -964,7 +964,7 @@ Public Class frmMainMenu
     Private Sub Param06_FormClosed(sender As System.Object, e As System.Windows.Forms.FormClosedEventArgs) Handles Param06.FormClosed
 
         Globals.Param06Form = Nothing
-        If Globals.Param03FormCont Then
+        If Globals.Param06FormCont Then
             Return
         End If
         If ParamOutFileOpened Then

@@ -543,6 +543,7 @@ Public Class frmPJMaint
 
         cboHost.Items.Clear()
         cboDB.Items.Clear()
+        ClearReports(TreeView1.Nodes(0))
         'Get header data
 
         Dim Con As SqlConnection

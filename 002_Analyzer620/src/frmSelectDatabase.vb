@@ -311,11 +311,14 @@ Public Class frmSelectDatabase
     End Sub
 
     Private Sub cmdMM_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles cmdMM.LinkClicked
-        ' ViewStructure is cleared on the way back so that a later database click does not open
-        ' the structure viewer.
+        ' The mode flags are cleared on the way back so that a later database click does not open
+        ' the structure viewer, a graph or consolidation.
         If ViewStructure Then
             ViewStructure = False
         End If
+        DatabaseGraph = False
+        StructureGraph = False
+        Consolidate = False
         Me.Close()
     End Sub
 

@@ -126,9 +126,10 @@ Public Class frmSelectStructure
    End Sub
 
    Private Sub cmdMainMenu_LinkClicked(ByVal sender As Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles cmdMainMenu.LinkClicked
-      ' Main Menu clears both flags, while Back sets SelectStructBack only. This is the only
-      ' difference between the two close paths.
+      ' Main Menu clears the mode flags and SelectStructBack, while Back sets SelectStructBack only.
+      ' This is the only difference between the two close paths.
       ViewStructure = False
+      StructureGraph = False
       SelectStructBack = False
       Me.Close()
    End Sub

@@ -148,9 +148,9 @@ Partial Public Class frmUpdateDB
         Dim PatchCmd As SqlCommand
         Dim SQLStmt As String
         Dim RecordsAffect As Integer
-        Dim UpdateErrorMsg As String = ""
-        Dim UpdateErrorMsg2 As String = ""
-        Dim PatchUpdateError As Boolean = False
+        UpdateErrorMsg = ""
+        UpdateErrorMsg2 = ""
+        PatchUpdateError = False
         Dim UpdtMsg As String = ""
 
         Try

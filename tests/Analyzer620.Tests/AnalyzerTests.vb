@@ -1,3 +1,5 @@
+Imports System.Windows.Forms
+
 Public Class RuleTests
     ' The worked values of Utilities.GetMaximumPopulation's comments: AreaSize 1,000,000 gives 268
     ' goal maps and TracksNeeded 2 (block size 45); AreaSize 100,000 caps them at 1000 and RecSize 1
@@ -241,5 +243,131 @@ Public Class SnapshotTests
             ' 18,000 records left at 1,000 a day.
             Assert.Equal(18, CInt(Db.Scalar("SELECT Sta_NbrDays FROM StatusTable WHERE Sta_Type = 10 AND Sta_Host = 'HOSTSTA' AND Sta_StrName = 'EMPLOYEE'")))
         End Using
+    End Sub
+End Class
+
+<Collection("db")>
+Public Class ScreenTests
+    Private ReadOnly Db As SqlStandIn
+    Public Sub New(db As SqlStandIn)
+        Me.Db = db
+    End Sub
+
+    Private Shared Sub Click(target As Object, handler As String)
+        target.GetType().GetMethod(handler, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(target, {Nothing, Nothing})
+    End Sub
+
+    ''' <summary>Closes every message box the program shows while body runs.</summary>
+    Private Shared Sub AnsweringMessageBoxes(body As Action)
+        Dim t As New Timer With {.Interval = 100}
+        AddHandler t.Tick, Sub()
+                               For Each f In Application.OpenForms.Cast(Of Form)().Where(Function(x) x.GetType().Name.Contains("MessageBox")).ToList()
+                                   f.Close()
+                               Next
+                           End Sub
+        t.Start()
+        Try
+            body()
+        Finally
+            t.Stop()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub EditingAParameterFileAfterABuildReturnsToTheMenu()
+        Dim out = Path.Combine(Db.DataDir, "params.txt")
+        Using mm As New frmMainMenu
+            mm.Show()
+            ' Utilities › Build Parameter File: a build that ends on its command step (Done on step 4).
+            ParamOutFile = New StreamWriter(out) : ParamOutFileOpened = True : ParamFirst = True
+            mm.Param03 = New frmParameter03 : mm.Param03.Show()
+            mm.Param03.rbStats.Checked = True
+            Click(mm.Param03, "btnContinue_Click")
+            mm.Param04.txtValue.Text = "(PROD)PAYROLL"
+            Click(mm.Param04, "btnDone_Click")
+            Assert.True(mm.Visible, "menu after the build")
+            Assert.Contains("STATS (PROD)PAYROLL", File.ReadAllText(out))
+            ' Utilities › Build Parameter File › Edit, then Cancel on the editor.
+            Click(mm, "btnUtil_LinkClicked") : Click(mm, "btnChoice4_LinkClicked")
+            Assert.False(mm.Visible)
+            mm.Param01.rbEdit.Checked = True
+            Click(mm.Param01, "cmdContinue_Click")
+            Click(mm.Param06, "btnCancel_Click")
+            Assert.True(mm.Visible, "menu after the editor")
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub FailedPatch34IsReportedAsAFailure()
+        ' On a database already at 13.0.0.37 the status procedures exist, so the CREATE of step 1 fails.
+        DBConnection = New SqlClient.SqlConnection(Db.ConString)
+        DBConnection.Open()
+        Using f As New frmUpdateDB
+            AnsweringMessageBoxes(Sub() f.Patch_34())
+            Assert.True(f.PatchUpdateError)
+            Assert.Equal("Patch 34 Update 1", f.UpdateErrorMsg2)
+        End Using
+        DBConnection.Close()
+    End Sub
+
+    <Fact>
+    Public Sub DatabaseReportsAfterLeavingGraphsOpenTheReportList()
+        Assert.Equal(0, Db.LoadSample("HOSTMENU"))
+        Using mm As New frmMainMenu
+            mm.Show()
+            Dim PickDatabase = Sub()
+                                   Dim sel = mm.SelectDatabase
+                                   sel.lstHosts.SelectedItem = "HOSTMENU" : Click(sel, "lstHosts_Click")
+                                   sel.lstDatabases.SelectedIndex = 0
+                                   AnsweringMessageBoxes(Sub() Click(sel, "lstDatabases_Click"))
+                               End Sub
+            ' Graphs › Database Graphs, then Main Menu on the database list.
+            Click(mm, "btnGraphs_LinkClicked") : Click(mm, "btnChoice1_LinkClicked")
+            Click(mm.SelectDatabase, "cmdMM_LinkClicked")
+            ' Graphs › Structure Graphs, a database, then Main Menu on the structure list.
+            Click(mm, "btnGraphs_LinkClicked") : Click(mm, "btnChoice2_LinkClicked")
+            PickDatabase()
+            Click(mm.SelectStructure, "cmdMainMenu_LinkClicked")
+            Assert.True(mm.Visible)
+            ' Database Reports and a database: the report list, not a graph or the structure list.
+            mm.SelectStructure = Nothing
+            Click(mm, "btnDBReports_Clicked")
+            PickDatabase()
+            Assert.Null(mm.ShowGraph)
+            Assert.Null(mm.SelectStructure)
+            Assert.NotNull(mm.SelectDBReport)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub SetBlockSizeListsTheLeastWasteForAKeyInBytes()
+        ' A 32-byte key is 6 words: 6 per entry + 2 check + 2 header words; 4 entries (28 words) waste 2.
+        Using f As New frmBlocksizeSet
+            f.Show()
+            f.rbBytes.Checked = True : f.txtKeysize.Text = "32"
+            Click(f, "cmdCalc_LinkClicked")
+            f.lstTablesizes.SelectedIndex = 0 : Click(f, "lstTablesizes_Click")
+            Assert.Equal("4", f.txtEntriesperTable.Text.Trim)
+            Assert.Equal("2", f.txtWastedpertable.Text)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub EditingOnePrintJobAfterAnotherKeepsOnlyItsReports()
+        Db.Exec("AddPJHeader", "@PJName", "PJA", "@PJHost", "All", "@PJDB", "All", "@PJPrinter", "TEXT", "@PJPDFdir", Db.DataDir)
+        Db.Exec("AddPJDetail", "@PJName", "PJA", "@PJSeq", 1, "@PJReport", "Audit Report", "@PJIndex1", 0, "@PJIndex2", 3, "@PJTag", "0,0")
+        Db.Exec("AddPJHeader", "@PJName", "PJB", "@PJHost", "All", "@PJDB", "All", "@PJPrinter", "TEXT", "@PJPDFdir", Db.DataDir)
+        Db.Exec("AddPJDetail", "@PJName", "PJB", "@PJSeq", 1, "@PJReport", "Level Detail", "@PJIndex1", 2, "@PJIndex2", 1, "@PJTag", "2,1")
+        Using f As New frmPJMaint
+            f.Show()
+            ' Edit: job PJA, then job PJB from the same list, then Update.
+            f.rbEdit.Checked = True
+            Click(f, "cboPJName_GotFocus")
+            f.cboPJName.SelectedItem = "PJA"
+            f.cboPJName.SelectedItem = "PJB"
+            AnsweringMessageBoxes(Sub() Click(f, "cmdCreate_LinkClicked"))
+        End Using
+        Assert.Equal("Level Detail", Db.Scalar("SELECT PJD_Report FROM PJDETAIL WHERE PJD_Name = 'PJB'").ToString())
+        Assert.Equal(1, Db.Count("PJDETAIL", "PJD_Name = 'PJB'"))
     End Sub
 End Class
