@@ -654,7 +654,7 @@ Class AlertElement
             Return m_Last_Time
         End Get
         Set(ByVal value As DateTime)
-
+            m_Last_Time = value
         End Set
     End Property
 
@@ -869,7 +869,7 @@ Class GraphElement
             Return m_Last_Time
         End Get
         Set(ByVal value As DateTime)
-
+            m_Last_Time = value
         End Set
     End Property
 

@@ -191,6 +191,7 @@ Public Class frmGraphs
             End If
         End If
 
+        Options.GraphRecord = ckRecordGraph.Checked     ' the Record tick is kept with the options
         If dbDirty = True Then
             ' The whole dataset is written with its schema, and only when something changed.
             MyDataSet.WriteXml(DatabasesTitle, XmlWriteMode.WriteSchema)

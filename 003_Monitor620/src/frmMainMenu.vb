@@ -1250,6 +1250,7 @@ Public Class frmMainMenu
             ReorgCal.Show()
         Else
             MonitorForm.Timer1.Start()
+            alActive = ReorgalActive : admActive = ReorgadmActive : grphActive = ReorggrphActive : psActive = ReorgpsActive
             Me.Show()
             If MyState = 0 Then
                 Me.Location = MyLoc

@@ -67,8 +67,9 @@ Public Class frmReorgCal
                 cmd.Parameters.AddWithValue("@StrNbr", ReorgStructs(idx))
 
                 pr = cmd.ExecuteReader
-                ' These values are not reset for each dataset. When a query returns no rows, the
-                ' previous dataset's values fill this row.
+                ' Each dataset starts from empty values, so when a query returns no rows this row
+                ' shows 0 and False, not the previous dataset's values.
+                Population = 0 : RecCnt = 0 : ForR = False : MorS = False
                 If pr.HasRows Then
                     pr.Read()
                     ' This summed population is replaced by the section 0 population whenever a

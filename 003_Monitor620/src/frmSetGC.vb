@@ -308,6 +308,7 @@ Public Class frmSetGC
         'use the Mast Nbr and PhyNbr to look for Sets in the priority error report
         HostName = SelectedHost
         DBName = SelectedDBName
+        Call New SqlCommand("DELETE FROM OLGCTEMP1", cn).ExecuteNonQuery()      ' each analysis scores from empty
         Dim rc1 As Integer
         ' Order matters: GetSetPop only inserts, while GetSetLoad and GetSetLevel add to a row
         ' when one exists. Return codes are not checked. A stage that finds nothing adds no
@@ -560,8 +561,7 @@ Public Class frmSetGC
         Try
             cmd = Nothing
             ' Scoring inserts into OLGCTEMP1, whose key is the structure number, so it is emptied
-            ' here once per form load. It is not emptied between Analyze clicks, so a second
-            ' analysis adds to the scores already there.
+            ' here once per form load, and again at the start of each Analyze.
             retstring = "DELETE FROM OLGCTEMP1"
             cmd = New SqlCommand(retstring, cn)
             cmd.ExecuteNonQuery()

@@ -310,17 +310,46 @@ Public Class MonitorTests
         Next
         d("Element") = "Locks" : d("Rate") = "Delta"
         alerts.Rows.Add(d)
+        Dim z = alerts.NewRow()                                       ' a Delta alert whose first sample is 0
+        For Each c In {"Host", "UserName", "Database", "Family", "Level", "Structure", "Condition", "TestValue", "Active", "Rate"}
+            z(c) = d(c)
+        Next
+        z("Element") = "Creates"
+        alerts.Rows.Add(z)
         Build_Alerts()
         Build_Alerts()                                                ' as the Alerts screen's Done does after the open
         Assert.Equal("3,2,frmRequest,1,1,5" & vbCrLf, AlertsStructRequest)
         ProcessAlertStructMessage("3,9,frmRequest,1,5,0,50,500,0,0,0")
         Assert.True(IsDBNull(r("LastAlert")))
         Assert.True(IsDBNull(d("LastAlert")))                        ' the first poll is only the Delta's baseline
-        ProcessAlertStructMessage("3,9,frmRequest,1,5,0,150,550,0,0,0")
+        ProcessAlertStructMessage("3,9,frmRequest,1,5,0,150,550,150,0,0")
         Assert.False(IsDBNull(r("LastAlert")))
         Assert.True(IsDBNull(d("LastAlert")))
+        Assert.False(IsDBNull(z("LastAlert")))                       ' Creates rose by 150 from 0
         ProcessAlertStructMessage("3,9,frmRequest,1,5,0,150,700,0,0,0")
         Assert.False(IsDBNull(d("LastAlert")))
+    End Sub
+
+    <Fact>
+    Public Sub StructureDeltaGraphCountsTheFirstRiseFromZero()
+        LoadShippedOptions()
+        AppPath = OutDir.TrimEnd("/"c, "\"c) & "/"
+        MonDB.Clear() : MonRDB.Clear() : MonStruct.Clear()
+        LoadElements()
+        Dim s As New DBStructure(5, "ORDERS-DS")
+        DBStrName.Clear() : DBStrNbr.Clear()
+        DBStrName.Add("ORDERS-DS", s) : DBStrNbr.Add(5, s)
+        SelectedHost = "GRAPHHOST" : SelectedUsercode = "PROD" : SelectedName = "ORDERS" : SelectedFamily = "DISK"
+        DB_ID = 1
+        Dim r = MyDataSet.Tables("Graphs").NewRow()
+        r("Host") = "GRAPHHOST" : r("UserName") = "PROD" : r("Database") = "ORDERS" : r("Family") = "DISK" : r("Level") = "Structure"
+        r("Structure") = "ORDERS-DS" : r("Element") = "Creates" : r("Rate") = "Delta" : r("Active") = True : r("Series") = "Primary"
+        MyDataSet.Tables("Graphs").Rows.Add(r)
+        Build_Graphs()
+        GraphCurrentTime = Now                                        ' as the graph request stamps it
+        ProcessGraphStructMessage("3,9,frmRequest,1,5,0,50,500,0,0,0")      ' Creates is 0 at the first poll
+        ProcessGraphStructMessage("3,9,frmRequest,1,5,0,50,500,150,0,0")
+        Assert.Equal(150.0, GraphItemValues(0))
     End Sub
 
     <Fact>
@@ -346,18 +375,91 @@ Public Class MonitorTests
                 Next
             End Using
             SelectedHost = "MCPHOST" : SelectedDBName = "(PROD)ORDERS" : Sys_Total = 4000000
-            DBStrNbr.Clear() : DBStrNbr.Add(1, New DBStructure(1, "CUSTOMER")) : DBStrNbr.Add(3, New DBStructure(3, "ORDER"))
-            NbrReorgStructs = 2 : ReorgStructs(0) = 3 : ReorgStructs(1) = 1
+            DBStrNbr.Clear() : DBStrNbr.Add(1, New DBStructure(1, "CUSTOMER")) : DBStrNbr.Add(3, New DBStructure(3, "ORDER")) : DBStrNbr.Add(4, New DBStructure(4, "ZONE"))
+            NbrReorgStructs = 3 : ReorgStructs(0) = 3 : ReorgStructs(1) = 1 : ReorgStructs(2) = 4     ' ZONE has no POP rows
             Dim f As New frmReorgCal
             CallPrivate(f, "frmReorgCal_Load", f, EventArgs.Empty)
             Dim fg As Object = f.Controls.Find("fg", True)(0), txt = Function(n As String) f.Controls.Find(n, True)(0).Text
             ' CUSTOMER needs its record count; ORDER, with two sections, twice its section 0 population
             Assert.Equal({"CUSTOMER", "125000", "ORDER", "True", "600000"}, {fg(1, 1), CStr(fg(1, 6)), fg(2, 1), CStr(fg(2, 3)), CStr(fg(2, 6))})
+            ' ZONE, read after CUSTOMER, takes none of CUSTOMER's record count
+            Assert.Equal({"ZONE", "False", "False", "0", "0"}, {fg(3, 1), CStr(fg(3, 3)), CStr(fg(3, 4)), CStr(fg(3, 5)), CStr(fg(3, 6))})
             ' 33% of 4,000,000 = 1,320,000 allowed holds 2 tasks of the largest need
             Assert.Equal({"600,000", "1320000", "2", "600,000", "33.00%"}, {txt("lblLargest"), txt("txtRecAllowed"), txt("txtRecTask"), txt("txtTaskCore"), txt("txtPerSystem")})
             f.Controls.Find("txtRecAllowed", True)(0).Text = "3000000"
             CallPrivate(f, "btnRecal_LinkClicked", Nothing, Nothing)
             Assert.Equal({"5", "600,000", "75.00%"}, {txt("txtRecTask"), txt("txtTaskCore"), txt("txtPerSystem")})
+        Finally
+            sql.Kill()
+            Directory.Delete(dir, True)
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub GraphsScreenKeepsTheRecordTick()
+        Dim f = LoadShippedOptions()
+        DatabasesTitle = f : SelectedHost = "NOHOST"
+        MyGraphWriter = New StreamWriter(New MemoryStream) : GraphOpen = True    ' a record file already open
+        Dim g As New frmGraphs
+        CallPrivate(g, "LoadView")
+        g.ckRecordGraph.Checked = True
+        CallPrivate(g, "btnStart_LinkClicked", Nothing, Nothing)
+        Graph_Record = False : grphStart = False : MyGraphWriter = Nothing : GraphOpen = False
+        MyDataSet.WriteXml(f, XmlWriteMode.WriteSchema)      ' as dbaMONITOR does on closing
+        MyDataSet = New DataSet
+        MyDataSet.ReadXml(f, XmlReadMode.ReadSchema)
+        Dim again As New frmGraphs
+        CallPrivate(again, "LoadView")
+        Assert.True(again.ckRecordGraph.Checked)
+    End Sub
+
+    <Fact>
+    Public Sub CancelledReorgSelectionResumesPolling()
+        LoadShippedOptions()
+        myForms.Clear() : MonitorForm = New dbaMONITOR : myForms.Add(MonitorForm, "dbamonitor")
+        DBStructures = New Collection
+        alActive = True : grphActive = True : admActive = False : psActive = True
+        Try
+            Dim sel As New frmSelectReorg
+            CallPrivate(sel, "frmSelectReorg_Load", Nothing, EventArgs.Empty)
+            Assert.False(alActive Or grphActive Or psActive)              ' paused while the calculator runs
+            CallPrivate(sel, "btnCancel_LinkClicked", Nothing, Nothing)
+            Dim menu As New frmMainMenu
+            CallPrivate(menu, "SelectReorg_FormClosed", Nothing, Nothing)
+            menu.Hide()
+            Assert.Equal({True, True, False, True}, {alActive, grphActive, admActive, psActive})
+        Finally
+            MonitorForm.Timer1.Stop()
+            alActive = False : grphActive = False : admActive = False : psActive = False
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub GarbageCollectAnalyzeScoresEachSetOnce()
+        LoadShippedOptions()                                      ' load under 65%, over 10 tables
+        Dim dir = Path.Combine(Path.GetTempPath(), "mon620_" & Guid.NewGuid.ToString("N")), port As Integer
+        Dim sql = StartSql(dir, "AnalyzerDB", "002_Analyzer620/AnalyzerDB/Upgrade to 13.0.sql", port)
+        Try
+            DBConString = $"Data Source=127.0.0.1,{port};Initial Catalog=AnalyzerDB;User ID=sa;Password=test"
+            Dim cn As New SqlClient.SqlConnection(DBConString)
+            cn.Open()
+            ' a segment snapshot with no limit errors, a load snapshot with five under-loaded sections of set 4
+            Dim q = {"CREATE TABLE OLGCTEMP1 (OLGCT1_Str_Nbr int NOT NULL PRIMARY KEY, OLGCT1_Score int NULL)",
+                     "INSERT INTO SEGMAST (Sg_Date, Sg_HostName, Sg_DBName) VALUES (@d, 'MCPHOST', '(PROD)ORDERS')",
+                     "INSERT INTO LOADMAST (Ldm_Date, Ldm_HostName, Ldm_DBName) VALUES (@d, 'MCPHOST', '(PROD)ORDERS')"}.ToList()
+            q.AddRange(Enumerable.Range(0, 5).Select(Function(n) $"INSERT INTO LOADS (Load_DBNbr, Load_StrNbr, Load_Section, Load_Overall_Loading, Load_Fine_Tables, Load_Coarse_Tables) VALUES (1, 4, {n}, 40, 20, 0)"))
+            For Each c In q
+                Dim cmd As New SqlClient.SqlCommand(c, cn)
+                cmd.Parameters.AddWithValue("@d", Now)
+                cmd.ExecuteNonQuery()
+            Next
+            SelectedHost = "MCPHOST" : SelectedDBName = "(PROD)ORDERS"
+            Dim f As New frmSetGC
+            GetType(frmSetGC).GetField("cn", BindingFlags.NonPublic Or BindingFlags.Instance).SetValue(f, cn)
+            For i = 1 To 2                                        ' analysed again, as after changing the options
+                CallPrivate(f, "btnAnalyze_LinkClicked", Nothing, Nothing)
+                Assert.Equal({"1", "0", "1"}, {f.lblNbrPrGC.Text, f.lblNbrHigh.Text, f.lblNbrMed.Text})   ' 5 x 10 = 50
+            Next
         Finally
             sql.Kill()
             Directory.Delete(dir, True)
