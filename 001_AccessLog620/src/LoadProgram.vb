@@ -5,7 +5,7 @@ Imports System.IO
 ''' <summary>
 ''' Loads access-log files into the AccessLogDB. A file is read a line at a time; each line is
 ''' split into InputTokens at blanks, and tokens 0 and 1 name the record type (layout in
-''' AccessLogDB\LOGFORMAT.md):
+''' README.md, Access-log files):
 '''   1 1  log header: Host DBName ProgName LogNbr BeginDate BeginTime EndDate EndTime Mix Stack LogName
 '''   2 1  entry: RecNbr Date Time Mix Stack SubType Verb Result StrNbr Section StrName RecAddr RSN AFN ABSN Usercode Accesscode
 ''' A line that cannot be loaded is written to the program log and the load goes on.
