@@ -273,26 +273,26 @@ Partial Module LoadProgram
     End Sub
 
     Public Function CheckMasterForDup() As Boolean
-        Return SnapExists("MASTER", "Mas_Date", "Mas_HostName", "Mas_DBName", "MASTER")
+        Return SnapExists("MASTER", "Mas_Date", "Mas_HostName", "Mas_DBName")
     End Function
     Public Function CheckSegmastForDup() As Boolean
-        Return SnapExists("SEGMAST", "Sg_Date", "Sg_HostName", "Sg_DBName", "SEGMAST")
+        Return SnapExists("SEGMAST", "Sg_Date", "Sg_HostName", "Sg_DBName")
     End Function
     Public Function CheckPopmastForDup() As Boolean
-        Return SnapExists("POPMAST", "Pm_DateTime", "Pm_HostName", "Pm_DBName", "POPMAST")
+        Return SnapExists("POPMAST", "Pm_DateTime", "Pm_HostName", "Pm_DBName")
     End Function
     Public Function CheckLevmastForDup() As Boolean
-        Return SnapExists("LEVMAST", "Lm_Date", "Lm_HostName", "Lm_DBName", "LEVMAST")
+        Return SnapExists("LEVMAST", "Lm_Date", "Lm_HostName", "Lm_DBName")
     End Function
     Public Function CheckLoadmastForDup() As Boolean
-        Return SnapExists("LOADMAST", "Ldm_Date", "Ldm_HostName", "Ldm_DBName", "LOADMAST")
+        Return SnapExists("LOADMAST", "Ldm_Date", "Ldm_HostName", "Ldm_DBName")
     End Function
 
     ''' <summary>
     ''' True when the table already holds a snapshot of this date, host and database; that part of
     ''' the file is then skipped and logged.
     ''' </summary>
-    Private Function SnapExists(ByVal Table As String, ByVal DateCol As String, ByVal HostCol As String, ByVal DBCol As String, ByVal What As String) As Boolean
+    Private Function SnapExists(ByVal Table As String, ByVal DateCol As String, ByVal HostCol As String, ByVal DBCol As String) As Boolean
         Dim n As Integer
         Using cn As New SqlConnection(DBConString)
             cn.Open()
@@ -305,7 +305,7 @@ Partial Module LoadProgram
         End Using
         If n > 0 Then
             DuplicateSnap = True
-            LoginDMS(What & " Snapshot for " & SnapDate.ToString & " " & SnapHostName & " " & SnapDBName & " ignored, duplicate Snapshot already exists")
+            LoginDMS(Table & " Snapshot for " & SnapDate.ToString & " " & SnapHostName & " " & SnapDBName & " ignored, duplicate Snapshot already exists")
         End If
         Return n > 0
     End Function

@@ -1,5 +1,4 @@
 Imports System.Drawing
-Imports System.Reflection
 Imports System.Windows.Forms
 Imports AccessLog_62._0
 
@@ -27,10 +26,6 @@ Public Class AccessLogTests
                 "2 1 1 2024-03-02 10:00:01 333 12 2 4 0 3 0 CUSTOMER 77 1 1 2 SALESUSR ORDACC",
                 "2 1 2 2024-03-02 10:00:02 333 12 2 4 0 5 1 EMPLOYEE 78 2 1 2 SALESUSR ORDACC"}
     End Function
-
-    Private Shared Sub CallPrivate(target As Object, name As String, ParamArray args() As Object)
-        target.GetType().GetMethod(name, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(target, args)
-    End Sub
 
     <Fact>
     Public Sub OptionsSavedAreReadAtStart()
@@ -149,24 +144,6 @@ Public Class AccessLogTests
         Assert.DoesNotContain("something to show", Db.ProgramLog())
         Assert.Contains("Log was cleared", Db.ProgramLog())
     End Sub
-
-    ''' <summary>Closes every message box the program shows while body runs and returns their captions.</summary>
-    Private Shared Function AnsweringMessageBoxes(body As Action) As List(Of String)
-        Dim captions As New List(Of String)
-        Dim t As New Timer With {.Interval = 100}
-        AddHandler t.Tick, Sub()
-                               For Each f In Application.OpenForms.Cast(Of Form)().Where(Function(x) x.GetType().Name.Contains("MessageBox")).ToList()
-                                   captions.Add(f.Text) : f.Close()
-                               Next
-                           End Sub
-        t.Start()
-        Try
-            body()
-        Finally
-            t.Stop()
-        End Try
-        Return captions
-    End Function
 
     <Fact>
     Public Sub ProgramLogShowsAfterAQueryReportWithNoRows()

@@ -239,7 +239,7 @@ Public Class SnapshotTests
         End Try
         Using f As New frmDBStatus
             f.Show()
-            f.GetType().GetMethod("linkStartRpt_LinkClicked", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(f, {Nothing, Nothing})
+            CallPrivate(f, "linkStartRpt_LinkClicked", Nothing, Nothing)
             ' 18,000 records left at 1,000 a day.
             Assert.Equal(18, CInt(Db.Scalar("SELECT Sta_NbrDays FROM StatusTable WHERE Sta_Type = 10 AND Sta_Host = 'HOSTSTA' AND Sta_StrName = 'EMPLOYEE'")))
         End Using
@@ -254,23 +254,7 @@ Public Class ScreenTests
     End Sub
 
     Private Shared Sub Click(target As Object, handler As String)
-        target.GetType().GetMethod(handler, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(target, {Nothing, Nothing})
-    End Sub
-
-    ''' <summary>Closes every message box the program shows while body runs.</summary>
-    Private Shared Sub AnsweringMessageBoxes(body As Action)
-        Dim t As New Timer With {.Interval = 100}
-        AddHandler t.Tick, Sub()
-                               For Each f In Application.OpenForms.Cast(Of Form)().Where(Function(x) x.GetType().Name.Contains("MessageBox")).ToList()
-                                   f.Close()
-                               Next
-                           End Sub
-        t.Start()
-        Try
-            body()
-        Finally
-            t.Stop()
-        End Try
+        CallPrivate(target, handler, Nothing, Nothing)
     End Sub
 
     <Fact>

@@ -27,8 +27,17 @@ Public Class MonitorTests
         Return f
     End Function
 
-    Private Shared Sub CallPrivate(target As Object, name As String, ParamArray args() As Object)
-        target.GetType().GetMethod(name, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(target, args)
+    ' An AnalyzerDB built from the shipped script on the SQL stand-in; DBConString points at it while body runs.
+    Private Shared Sub WithAnalyzerDB(body As Action)
+        Dim dir = Path.Combine(Path.GetTempPath(), "mon620_" & Guid.NewGuid.ToString("N")), port As Integer
+        Dim sql = StartSql(dir, "AnalyzerDB", "002_Analyzer620/AnalyzerDB/Upgrade to 13.0.sql", port)
+        Try
+            DBConString = $"Data Source=127.0.0.1,{port};Initial Catalog=AnalyzerDB;User ID=sa;Password=test"
+            body()
+        Finally
+            sql.Kill()
+            Directory.Delete(dir, True)
+        End Try
     End Sub
 
     ' Connects to the host stand-in and opens (PROD)ORDERS through the main menu's own open code.
@@ -354,10 +363,7 @@ Public Class MonitorTests
 
     <Fact>
     Public Sub ReorgCalculatorWorksOutCoreAndTasksFromPopulations()
-        Dim dir = Path.Combine(Path.GetTempPath(), "mon620_" & Guid.NewGuid.ToString("N")), port As Integer
-        Dim sql = StartSql(dir, "AnalyzerDB", "002_Analyzer620/AnalyzerDB/Upgrade to 13.0.sql", port)
-        Try
-            DBConString = $"Data Source=127.0.0.1,{port};Initial Catalog=AnalyzerDB;User ID=sa;Password=test"
+        WithAnalyzerDB(Sub()
             Using cn As New SqlClient.SqlConnection(DBConString)
                 cn.Open()
                 Dim run = Sub(q As String, v() As Object)
@@ -389,10 +395,7 @@ Public Class MonitorTests
             f.Controls.Find("txtRecAllowed", True)(0).Text = "3000000"
             CallPrivate(f, "btnRecal_LinkClicked", Nothing, Nothing)
             Assert.Equal({"5", "600,000", "75.00%"}, {txt("txtRecTask"), txt("txtTaskCore"), txt("txtPerSystem")})
-        Finally
-            sql.Kill()
-            Directory.Delete(dir, True)
-        End Try
+        End Sub)
     End Sub
 
     <Fact>
@@ -437,10 +440,7 @@ Public Class MonitorTests
     <Fact>
     Public Sub GarbageCollectAnalyzeScoresEachSetOnce()
         LoadShippedOptions()                                      ' load under 65%, over 10 tables
-        Dim dir = Path.Combine(Path.GetTempPath(), "mon620_" & Guid.NewGuid.ToString("N")), port As Integer
-        Dim sql = StartSql(dir, "AnalyzerDB", "002_Analyzer620/AnalyzerDB/Upgrade to 13.0.sql", port)
-        Try
-            DBConString = $"Data Source=127.0.0.1,{port};Initial Catalog=AnalyzerDB;User ID=sa;Password=test"
+        WithAnalyzerDB(Sub()
             Dim cn As New SqlClient.SqlConnection(DBConString)
             cn.Open()
             ' a segment snapshot with no limit errors, a load snapshot with five under-loaded sections of set 4
@@ -460,19 +460,13 @@ Public Class MonitorTests
                 CallPrivate(f, "btnAnalyze_LinkClicked", Nothing, Nothing)
                 Assert.Equal({"1", "0", "1"}, {f.lblNbrPrGC.Text, f.lblNbrHigh.Text, f.lblNbrMed.Text})   ' 5 x 10 = 50
             Next
-        Finally
-            sql.Kill()
-            Directory.Delete(dir, True)
-        End Try
+        End Sub)
     End Sub
 
     <Fact>
     Public Sub TuningShowsEachDatabasesTransactionsPerHour()
         OpenOrders()
-        Dim dir = Path.Combine(Path.GetTempPath(), "mon620_" & Guid.NewGuid.ToString("N")), port As Integer
-        Dim sql = StartSql(dir, "AnalyzerDB", "002_Analyzer620/AnalyzerDB/Upgrade to 13.0.sql", port)
-        Try
-            DBConString = $"Data Source=127.0.0.1,{port};Initial Catalog=AnalyzerDB;User ID=sa;Password=test"
+        WithAnalyzerDB(Sub()
             Using cn As New SqlClient.SqlConnection(DBConString)
                 cn.Open()
                 ' one snapshot of (PROD)ORDERS; a fixed DBTotalOperations (the Analyzer's sums the logic tables) gives 120,000 operations in 1 h 40 min
@@ -487,10 +481,7 @@ Public Class MonitorTests
             CallPrivate(f, "frmTuning_Load", f, EventArgs.Empty)
             Dim fg As Object = f.Controls.Find("fg", True)(0)
             Assert.Equal({"(PROD)ORDERS", "72000", "100"}, {fg(1, 0), CStr(fg(1, 1)), CStr(fg(1, 2))})
-        Finally
-            sql.Kill()
-            Directory.Delete(dir, True)
-        End Try
+        End Sub)
     End Sub
 
 End Class

@@ -17,6 +17,29 @@ Public Module StandIns
         End Get
     End Property
 
+    ''' <summary>Calls a private handler or method of a form the way its event would.</summary>
+    Public Sub CallPrivate(target As Object, name As String, ParamArray args() As Object)
+        target.GetType().GetMethod(name, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(target, args)
+    End Sub
+
+    ''' <summary>Closes every message box the program shows while body runs and returns their captions.</summary>
+    Public Function AnsweringMessageBoxes(body As Action) As List(Of String)
+        Dim captions As New List(Of String)
+        Dim t As New Windows.Forms.Timer With {.Interval = 100}
+        AddHandler t.Tick, Sub()
+                               For Each f In Windows.Forms.Application.OpenForms.Cast(Of Windows.Forms.Form)().Where(Function(x) x.GetType().Name.Contains("MessageBox")).ToList()
+                                   captions.Add(f.Text) : f.Close()
+                               Next
+                           End Sub
+        t.Start()
+        Try
+            body()
+        Finally
+            t.Stop()
+        End Try
+        Return captions
+    End Function
+
     Public Function FreePort() As Integer
         Dim l As New TcpListener(IPAddress.Loopback, 0)
         l.Start()
