@@ -16,7 +16,7 @@ Module Utilities
             DMSLogOpen = True
             Dim filedir As String = AppPath & "Logs"
             If Not Directory.Exists(filedir) Then Directory.CreateDirectory(filedir)
-            DMSLogFileName = filedir & "\DMSLog.txt"
+            DMSLogFileName = Path.Combine(filedir, "DMSLog.txt")
             ' FileShare.ReadWrite lets the program log report read the file while it is open here.
             DMSFs = New FileStream(DMSLogFileName, FileMode.Append, FileAccess.Write, FileShare.ReadWrite)
             DMSLogWriter = New StreamWriter(DMSFs)

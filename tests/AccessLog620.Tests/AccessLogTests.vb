@@ -97,6 +97,27 @@ Public Class AccessLogTests
     End Sub
 
     <Fact>
+    Public Sub SummaryReportShowsEachEntrysTime()
+        Db.Load(LogA(601))
+        Dim step1 As New frmQryRpt1
+        CallPrivate(step1, "ResetQryFields")
+        QryField(0) = 1 : QryType(0) = 1 : QryCondition(0) = 1 : QryValue1(0) = "601"
+        CallPrivate(step1, "ProcessQueries")
+        MainMenuForm = New frmMainMenu
+        Dim step3 As New frmQryRpt3
+        step3.lstReport.SelectedIndex = 0     ' Summary Report
+        step3.lstSort.SelectedIndex = 0
+        CallPrivate(step3, "btnRun_LinkClicked", Nothing, Nothing)
+        QryField(0) = 0
+        Dim preview = Application.OpenForms.OfType(Of frmPrintPreview)().Single()
+        Dim txt = Path.Combine(Db.DataDir, "summary.txt")
+        Call New GrapeCity.ActiveReports.Export.Xml.Section.TextExport().Export(preview.rptViewer.Document, txt)
+        preview.Close()
+        Dim row = File.ReadAllLines(txt).Single(Function(l) l.Contains("Insert"))   ' rec 3, INSERT EMPLOYEE
+        Assert.Contains("08:02:00", row)
+    End Sub
+
+    <Fact>
     Public Sub FieldDialogsShowWhichFiltersAreSet()
         ' Query fields: Log Nbr canceled, then set (button red); opened again to look and closed with the window's X.
         Dim step1 As New frmQryRpt1
@@ -134,15 +155,27 @@ Public Class AccessLogTests
 
     <Fact>
     Public Sub ProgramLogPreviewShowsTheLogAndEmptyClearsIt()
-        LoginDMS("ERROR - something to show")
-        Dim rpt As New arDMSLog
-        rpt.Run(False)
-        Dim txt = Path.Combine(Db.DataDir, "dmslog.txt")
-        Call New GrapeCity.ActiveReports.Export.Xml.Section.TextExport().Export(rpt.Document, txt)
-        Assert.Contains("ERROR - something to show", File.ReadAllText(txt))
-        ClearLogFile()
-        Assert.DoesNotContain("something to show", Db.ProgramLog())
-        Assert.Contains("Log was cleared", Db.ProgramLog())
+        ' As start.sh runs the program: MONO_IOMAP=all, AppPath "" and its folder the current one.
+        Assert.Equal("all", Environment.GetEnvironmentVariable("MONO_IOMAP"))
+        Dim cwd = Environment.CurrentDirectory
+        Environment.CurrentDirectory = Db.DataDir
+        AppPath = ""
+        Try
+            ClearLogFile()                     ' the log opens again where the program keeps it
+            LoginDMS("ERROR - something to show")
+            Dim rpt As New arDMSLog
+            rpt.Run(False)
+            Dim txt = Path.Combine(Db.DataDir, "dmslog.txt")
+            Call New GrapeCity.ActiveReports.Export.Xml.Section.TextExport().Export(rpt.Document, txt)
+            Assert.Contains("ERROR - something to show", File.ReadAllText(txt))
+            ClearLogFile()
+            Assert.DoesNotContain("something to show", Db.ProgramLog())
+            Assert.Contains("Log was cleared", Db.ProgramLog())
+        Finally
+            AppPath = Db.DataDir & "/"
+            ClearLogFile()
+            Environment.CurrentDirectory = cwd
+        End Try
     End Sub
 
     <Fact>
