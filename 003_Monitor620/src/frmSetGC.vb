@@ -470,7 +470,7 @@ Public Class frmSetGC
 
             MessageBox.Show(AnalyzerMinLevel, "Fatal Error Terminating OLGC", MessageBoxButtons.OK, MessageBoxIcon.Error)
             ErrorLogger(AnalyzerMinLevel)
-            Me.Close()
+            Return False
         End If
 
         'check to see if OLGCMAST exists

@@ -35,9 +35,9 @@ Public Class frmVDBS10
         Dim bCommaNeeded As Boolean
 
         bCommaNeeded = False
-        ' Log access is not counted here, so at least one of the other six options must be checked
-        ' before anything is sent.
-        If Me.ckBuffers.Checked = False And Me.ckMemoryRes.Checked = False And Me.ckPopIncr.Checked = False And Me.ckPopWarn.Checked = False And Me.ckReBlock.Checked = False And Me.ckReBlockFactor.Checked = False Then
+        ' At least one of the seven options, log access among them, must be checked before anything
+        ' is sent.
+        If Me.ckLogAccess.Checked = False And Me.ckBuffers.Checked = False And Me.ckMemoryRes.Checked = False And Me.ckPopIncr.Checked = False And Me.ckPopWarn.Checked = False And Me.ckReBlock.Checked = False And Me.ckReBlockFactor.Checked = False Then
             EP.SetError(btnSend, "You must check an option")
         Else
             EP.SetError(btnSend, "")

@@ -180,6 +180,41 @@ Public Class MonitorTests
     End Sub
 
     <Fact>
+    Public Sub StructureChangeSendsLogAccessAlone()
+        OpenOrders()
+        VDBSStatusShow = False
+        Dim form As New frmVDBS10
+        form.ckLogAccess.Checked = True
+        Dim t As New Timer With {.Interval = 100}                     ' ticks the first structure offered and selects it
+        AddHandler t.Tick, Sub()
+                               For Each s In Application.OpenForms.OfType(Of frmSelectStructs)().ToList()
+                                   s.ListView1.Items(0).Checked = True
+                                   CallPrivate(s, "btnSelect_LinkClicked", Nothing, Nothing)
+                               Next
+                           End Sub
+        t.Start()
+        CallPrivate(form, "btnSend_LinkClicked", Nothing, Nothing)
+        t.Stop()
+        Assert.True(VDBSStatusShow)
+        Assert.Equal("2 CUST-NAME-SET: LOGACCESS = SET (WAS NONE)", frmVDBSStatus.ResponseLines(frmVDBSStatus.ReadResponse())(0))
+    End Sub
+
+    <Fact>
+    Public Sub GarbageCollectionStopsOnAnAnalyzerDBBelow13_0_0_31()
+        LoadShippedOptions()
+        myForms.Clear() : MonitorForm = New dbaMONITOR : myForms.Add(MonitorForm, "dbamonitor")
+        WithAnalyzerDB(Sub()                                          ' the shipped script's level 12.1.0.9
+            SelectedHost = "MCPHOST" : SelectedDBName = "(PROD)ORDERS"
+            Dim f As New frmSetGC
+            AnsweringMessageBoxes(Sub() CallPrivate(f, "frmSetGC_Load", f, EventArgs.Empty))
+            Using cn As New SqlClient.SqlConnection(DBConString)
+                cn.Open()
+                Assert.False(New SqlClient.SqlCommand("SELECT * FROM sys.objects WHERE object_id = OBJECT_ID(N'[dbo].[olgcmast]') AND type in (N'U')", cn).ExecuteReader().HasRows)
+            End Using
+        End Sub)
+    End Sub
+
+    <Fact>
     Public Sub GarbageCollectStartsASetAndReadsItsStatus()
         OpenOrders()
         Dim gc As New frmSetGCAuto
