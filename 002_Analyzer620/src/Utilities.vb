@@ -131,8 +131,10 @@ Module Utilities
         DMSFs.Dispose()
         Try
             ' AllDialogs shows the shell's confirmation. A cancel or failure throws and leaves
-            ' here with the log closed.
-            My.Computer.FileSystem.DeleteFile(DMSLogFileName, _
+            ' here with the log closed. My.Computer.FileSystem.DeleteFile hands these arguments to
+            ' this member; Mono's hands them to DeleteDirectory instead, which finds no folder of
+            ' that name, so the log was never emptied.
+            Microsoft.VisualBasic.FileIO.FileSystem.DeleteFile(DMSLogFileName, _
                                  Microsoft.VisualBasic.FileIO.UIOption.AllDialogs, _
                                  Microsoft.VisualBasic.FileIO.RecycleOption.SendToRecycleBin)
         Catch e As Exception

@@ -588,6 +588,13 @@ Public Class frmGraph
                     Exit Sub
                 End If
                 dt.Load(dbsRdr1)
+                ' The procedure (as patch 13.0.0.12 defines it) returns Allowed as the whole declared
+                ' population; the bar stacks what is left of it, as the database graph's procedure
+                ' returns it, so it stops at the declared population.
+                dt.Columns("Allowed").ReadOnly = False
+                For Each r As DataRow In dt.Rows
+                    r("Allowed") = r("Allowed") - r("Population") - r("Deleted")
+                Next
                 Chart1.DataSource = dt
                 Chart1.DataSourceSettings.FillFromSchema()
                 ' Column 0 stays visible here, unlike most cases. Columns 1 to 3 are hidden.

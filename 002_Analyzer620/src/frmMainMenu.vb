@@ -739,6 +739,9 @@ Public Class frmMainMenu
         ' stays hidden. The global is still cleared first.
         If BlocksizeReturn > 0 Then Return
 
+        ' Back at the menu from a calculator: a structure view left behind it no longer holds the
+        ' database selector in structure-view mode.
+        ViewStructure = False
         Me.Show()
         If MyState = FormWindowState.Normal Then
             Me.Location = MyLoc
@@ -756,6 +759,7 @@ Public Class frmMainMenu
 
         If BlocksizeReturn > 0 Then Return
 
+        ViewStructure = False
         Me.Show()
         If MyState = FormWindowState.Normal Then
             Me.Location = MyLoc

@@ -528,10 +528,12 @@ Public Class frmPJMaint
     End Sub
     Private Sub ClearReports(ByVal aTreeView As TreeNode)
         Dim child As TreeNode
-        ' The root itself is not unchecked, only every node below it.
+        ' The root itself is not unchecked, only every node below it. The categories' last seen
+        ' states go with them, so the next tree click does not uncheck reports a loaded job ticks.
         For Each child In aTreeView.Nodes
             ResetReports(child)
         Next
+        ReDim CatChecked(5)
     End Sub
 
     Private Sub LoadPJInformation()

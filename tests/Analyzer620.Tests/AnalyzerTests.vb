@@ -163,6 +163,20 @@ Public Class SnapshotTests
     End Sub
 
     <Fact>
+    Public Sub StructurePopulationGrowthStopsAtTheDeclaredPopulation()
+        UseSnapshot("HOSTPGR")
+        SelectedStructNbr = 1 : SelectedStructSection = 0 : GraphControl = 2
+        graphRetainDate = True : graphBeginDate = #1/1/2000# : graphEndDate = #1/1/2100#
+        Using f As New frmGraph
+            f.Show()
+            f.cboSelectGraph.SelectedItem = f.cboSelectGraph.Items.Cast(Of Object).First(Function(i) i.ToString = "Population Growth")
+            ' EMPLOYEE: 75,000 records and 500 deleted of 100,000 declared.
+            Dim r = CType(f.Chart1.DataSource, DataTable).Rows(0)
+            Assert.Equal(100000L, CLng(r("Population")) + CLng(r("Deleted")) + CLng(r("Allowed")))
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub PrintJobRecalcFillsPopulationGrowth()
         UseSnapshot("HOSTGRW")
         Assert.Equal(0, Db.LoadSample("HOSTGRW", AddressOf WeekLater))
@@ -257,6 +271,14 @@ Public Class ScreenTests
         CallPrivate(target, handler, Nothing, Nothing)
     End Sub
 
+    ''' <summary>Picks the host and its first database on the menu's database list.</summary>
+    Private Shared Sub PickDatabase(mm As frmMainMenu, host As String)
+        Dim sel = mm.SelectDatabase
+        sel.lstHosts.SelectedItem = host : Click(sel, "lstHosts_Click")
+        sel.lstDatabases.SelectedIndex = 0
+        AnsweringMessageBoxes(Sub() Click(sel, "lstDatabases_Click"))
+    End Sub
+
     <Fact>
     Public Sub EditingAParameterFileAfterABuildReturnsToTheMenu()
         Dim out = Path.Combine(Db.DataDir, "params.txt")
@@ -299,24 +321,18 @@ Public Class ScreenTests
         Assert.Equal(0, Db.LoadSample("HOSTMENU"))
         Using mm As New frmMainMenu
             mm.Show()
-            Dim PickDatabase = Sub()
-                                   Dim sel = mm.SelectDatabase
-                                   sel.lstHosts.SelectedItem = "HOSTMENU" : Click(sel, "lstHosts_Click")
-                                   sel.lstDatabases.SelectedIndex = 0
-                                   AnsweringMessageBoxes(Sub() Click(sel, "lstDatabases_Click"))
-                               End Sub
             ' Graphs › Database Graphs, then Main Menu on the database list.
             Click(mm, "btnGraphs_LinkClicked") : Click(mm, "btnChoice1_LinkClicked")
             Click(mm.SelectDatabase, "cmdMM_LinkClicked")
             ' Graphs › Structure Graphs, a database, then Main Menu on the structure list.
             Click(mm, "btnGraphs_LinkClicked") : Click(mm, "btnChoice2_LinkClicked")
-            PickDatabase()
+            PickDatabase(mm, "HOSTMENU")
             Click(mm.SelectStructure, "cmdMainMenu_LinkClicked")
             Assert.True(mm.Visible)
             ' Database Reports and a database: the report list, not a graph or the structure list.
             mm.SelectStructure = Nothing
             Click(mm, "btnDBReports_Clicked")
-            PickDatabase()
+            PickDatabase(mm, "HOSTMENU")
             Assert.Null(mm.ShowGraph)
             Assert.Null(mm.SelectStructure)
             Assert.NotNull(mm.SelectDBReport)
@@ -353,5 +369,60 @@ Public Class ScreenTests
         End Using
         Assert.Equal("Level Detail", Db.Scalar("SELECT PJD_Report FROM PJDETAIL WHERE PJD_Name = 'PJB'").ToString())
         Assert.Equal(1, Db.Count("PJDETAIL", "PJD_Name = 'PJB'"))
+    End Sub
+
+    <Fact>
+    Public Sub EditingAJobAddedByCategoryKeepsThatCategorysReports()
+        Using f As New frmPJMaint
+            f.Show()
+            Dim reports = f.TreeView1.Nodes(0)
+            ' Add: job PJCAT with the Level category ticked, which ticks its three reports.
+            f.cboPJName.Text = "PJCAT" : Click(f, "cboPJName_LostFocus")
+            f.cboHost.Text = "All" : Click(f, "cboHost_LostFocus")
+            f.cboDB.Text = "All" : f.cboPrinter.Text = "TEXT" : f.txtPDFDirectory.Text = Db.DataDir
+            reports.Nodes(2).Checked = True : Click(f, "TreeView1_Click")
+            AnsweringMessageBoxes(Sub() Click(f, "cmdCreate_LinkClicked"))
+            ' Edit on the same screen: PJCAT, General Report ticked as well, Update.
+            f.rbEdit.Checked = True
+            Click(f, "cboPJName_GotFocus")
+            f.cboPJName.SelectedItem = "PJCAT"
+            reports.Nodes(0).Nodes(7).Checked = True : Click(f, "TreeView1_Click")
+            AnsweringMessageBoxes(Sub() Click(f, "cmdCreate_LinkClicked"))
+        End Using
+        Assert.Equal(4, Db.Count("PJDETAIL", "PJD_Name = 'PJCAT'"))
+    End Sub
+
+    <Fact>
+    Public Sub DatabaseGraphsAfterACalculatorLeftStructureViewDrawTheGraph()
+        Assert.Equal(0, Db.LoadSample("HOSTCALC"))
+        Using mm As New frmMainMenu
+            mm.Show()
+            ' Structure View and a database, then Tools › Set Blocksize Calculator and its Done.
+            Click(mm, "btnView_LinkClicked_1")
+            PickDatabase(mm, "HOSTCALC")
+            CallPrivate(AnalyzerForm, "mnuSetCalc_Click", Nothing, Nothing)
+            Click(mm.BlocksizeSet, "Button1_LinkClicked")
+            Assert.True(mm.Visible)
+            ' Graphs › Database Graphs and the database: the graph, not the structure list.
+            Click(mm, "btnGraphs_LinkClicked") : Click(mm, "btnChoice1_LinkClicked")
+            PickDatabase(mm, "HOSTCALC")
+            Assert.NotNull(mm.ShowGraph)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub EmptyLogFileEmptiesTheLogAndSaysSo()
+        LoginDMS("before the log was emptied")
+        Using mm As New frmMainMenu
+            mm.Show()
+            ' Utilities › Empty Log File.
+            Click(mm, "btnUtil_LinkClicked")
+            Assert.Single(AnsweringMessageBoxes(Sub() Click(mm, "btnChoice3_LinkClicked")))
+        End Using
+        Using r As New StreamReader(New FileStream(DMSLogFileName, FileMode.Open, FileAccess.Read, FileShare.ReadWrite))
+            Dim log = r.ReadToEnd()
+            Assert.DoesNotContain("before the log was emptied", log)
+            Assert.Contains("Log was cleared", log)
+        End Using
     End Sub
 End Class
