@@ -16,9 +16,10 @@ if ! up 14330; then
   for i in $(seq 50); do up 14330 && break; sleep 0.2; done
 fi
 db() { [ -f "data/$1.db" ] || mono "$(bin stubs/SqlServer)/SqlServer.exe" --run "$top/data" "$1" "$2" >"data/$1.log"; }
-# The list screens set printer margins before printing: Mono wants a printer, so a PDF queue stands in.
+# The list screens set printer margins before printing: Mono wants a printer, so a CUPS-PDF queue stands in
+# (not named PDF: Analyzer's print jobs list the formats PDF, EXCEL, TEXT, HTML, RTF, TIFF before the printers).
 if command -v cupsd >/dev/null && ! lpstat -d 2>/dev/null | grep -q :; then
-  { pgrep -x cupsd || cupsd; sleep 1; lpadmin -p PDF -v cups-pdf:/ -E -m lsb/usr/cups-pdf/CUPS-PDF_opt.ppd && lpoptions -d PDF; } >/dev/null 2>&1 || true
+  { pgrep -x cupsd || cupsd; sleep 1; lpadmin -p CUPS-PDF -v cups-pdf:/ -E -m lsb/usr/cups-pdf/CUPS-PDF_opt.ppd && lpoptions -d CUPS-PDF; } >/dev/null 2>&1 || true
 fi
 case $part in
   AccessLog620) dir=001_AccessLog620; db AccessLogDB 001_AccessLog620/AccessLogDB/AccessLogDB.sql ;;
