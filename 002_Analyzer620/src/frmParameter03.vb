@@ -64,7 +64,9 @@ Public Class frmParameter03
         End If
         Dim TempFile As Boolean
         TempFile = My.Computer.FileSystem.FileExists(Globals.ParamFileName)
-        If TempFile Then My.Computer.FileSystem.DeleteFile(Globals.ParamFileName, Microsoft.VisualBasic.FileIO.UIOption.OnlyErrorDialogs, Microsoft.VisualBasic.FileIO.RecycleOption.SendToRecycleBin)
+        ' My.Computer.FileSystem.DeleteFile hands these arguments to this member; Mono's hands them
+        ' to DeleteDirectory instead, which finds no folder of that name and ends the program.
+        If TempFile Then Microsoft.VisualBasic.FileIO.FileSystem.DeleteFile(Globals.ParamFileName, Microsoft.VisualBasic.FileIO.UIOption.OnlyErrorDialogs, Microsoft.VisualBasic.FileIO.RecycleOption.SendToRecycleBin)
         Me.Close()
     End Sub
 

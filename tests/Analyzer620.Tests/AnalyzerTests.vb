@@ -304,6 +304,21 @@ Public Class ScreenTests
     End Sub
 
     <Fact>
+    Public Sub CancellingAParameterFileBuildDeletesTheFile()
+        ParamFileName = Path.Combine(Db.DataDir, "VPARM1")
+        Using mm As New frmMainMenu
+            mm.Show()
+            ' Utilities › Build Parameter File: one command written, then Cancel on Select Command.
+            ParamOutFile = New StreamWriter(ParamFileName) : ParamOutFileOpened = True
+            ParamOutFile.WriteLine("ANALYZE (PROD)PAYROLL")
+            mm.Param03 = New frmParameter03 : mm.Param03.Show()
+            Click(mm.Param03, "btnCancel_Click")
+            Assert.True(mm.Visible, "menu after Cancel")
+            Assert.False(File.Exists(ParamFileName))
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub FailedPatch34IsReportedAsAFailure()
         ' On a database already at 13.0.0.37 the status procedures exist, so the CREATE of step 1 fails.
         DBConnection = New SqlClient.SqlConnection(Db.ConString)
