@@ -45,7 +45,7 @@ Public Class arDMSLog
 
     Private Sub NewActiveReport1_ReportEnd(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.ReportEnd
         ' Closing the reader also closes the file stream.
-        LogFileReader.Close()
+        If LogFileReader IsNot Nothing Then LogFileReader.Close()
         tempDMSFs = Nothing
     End Sub
 
