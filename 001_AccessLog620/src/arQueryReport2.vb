@@ -33,8 +33,13 @@ Public Class arQueryReport2
                 dt.Load(dr)
             End If
         Catch ex As Exception
-            ' After a query error the report still runs, bound to the empty table.
+            ' After a query error the report is cancelled, so no empty or partial report shows.
             MessageBox.Show(ex.ToString)
+            Me.Cancel()
+            Exit Sub
+        Finally
+            If dr IsNot Nothing Then dr.Close()
+            cn.Close()
         End Try
         ' Assign dt to the Report DataSource...
         Me.DataSource = dt
