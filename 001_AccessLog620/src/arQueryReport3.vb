@@ -33,6 +33,11 @@ Public Class arQueryReport3
         Catch ex As Exception
 
             MessageBox.Show(ex.ToString)
+            Me.Cancel()
+            Exit Sub
+        Finally
+            If dr IsNot Nothing Then dr.Close()
+            cn.Close()
         End Try
 
         Me.DataSource = dt
