@@ -67,7 +67,7 @@ Partial Class frmAbout
         '
         Me.btnClose.BackColor = System.Drawing.SystemColors.Info
         Me.btnClose.FlatStyle = System.Windows.Forms.FlatStyle.Flat
-        Me.btnClose.Location = New System.Drawing.Point(400, 428)
+        Me.btnClose.Location = New System.Drawing.Point(400, 362)
         Me.btnClose.Name = "btnClose"
         Me.btnClose.Size = New System.Drawing.Size(150, 43)
         Me.btnClose.TabIndex = 3
