@@ -41,6 +41,9 @@ Public Class frmDatabases
             End If
         Catch ex As Exception
             MessageBox.Show(ex.ToString)
+        Finally
+            If dr IsNot Nothing Then dr.Close()
+            cn.Close()
         End Try
         fg.DataSource = dt
 
