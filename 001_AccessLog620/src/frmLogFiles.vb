@@ -72,6 +72,8 @@ Public Class frmLogFiles
             ' Trims to one header row plus one per record, so five records leave six rows.
             fg.Rows.Count = nbr + 1
         End If
+        dr.Close()
+        cn.Close()
 
     End Sub
 
