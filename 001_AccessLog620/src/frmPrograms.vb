@@ -33,6 +33,9 @@ Public Class frmPrograms
             dt.Load(dr)
         Catch ex As Exception
             MessageBox.Show(ex.ToString)
+        Finally
+            If dr IsNot Nothing Then dr.Close()
+            cn.Close()
         End Try
         fg.DataSource = dt
     End Sub
