@@ -64,7 +64,7 @@ Public Class frmQryABSN
             If rb6.Checked = True Then
                 If IsNumeric(txtValue2.Text) Then
                     ' Equal values pass; only a first value above the second is an error.
-                    If CInt(txtValue1.Text) > CInt(txtValue2.Text) Then
+                    If CDbl(txtValue1.Text) > CDbl(txtValue2.Text) Then
                         SWError = True
                         ErrMsg += "Second Value must be greater than or equal to First Value" & vbCrLf
                     End If
@@ -77,8 +77,8 @@ Public Class frmQryABSN
             SWError = True
             ErrMsg += "First Value Field must be Numeric" & vbCrLf
             If rb6.Checked = True Then
-                ' This message is added for Between without checking the second box.
-                ErrMsg += "Second Value Field must be Numberic" & vbCrLf
+                ' This message is added for Between only when the second box is not numeric.
+                If Not IsNumeric(txtValue2.Text) Then ErrMsg += "Second Value Field must be Numberic" & vbCrLf
             End If
         End If
         If SWError = True Then
