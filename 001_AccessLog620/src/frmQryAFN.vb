@@ -61,7 +61,7 @@ Public Class frmQryAFN
             If rb6.Checked Then
                 If IsNumeric(txtValue2.Text) Then
                     ' Equal values pass, so Between 5 and 5 is accepted.
-                    If CInt(txtValue1.Text) > CInt(txtValue2.Text) Then
+                    If CDbl(txtValue1.Text) > CDbl(txtValue2.Text) Then
                         ErrFlag = True
                         ErrText += "Second Value must be greater than or equal to First Value" & ControlChars.NewLine
                     End If
@@ -73,9 +73,8 @@ Public Class frmQryAFN
         Else
             ErrFlag = True
             ErrText += "First Value Field must be Numeric" & ControlChars.NewLine
-            ' The second value is reported as well without being checked, so both errors show
-            ' together.
-            If rb6.Checked Then
+            ' A second value that is not numeric is reported as well, so both errors show together.
+            If rb6.Checked AndAlso Not IsNumeric(txtValue2.Text) Then
                 ErrText += "Second Value Field must be Numberic" & ControlChars.NewLine
             End If
         End If
