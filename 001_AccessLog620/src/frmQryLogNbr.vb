@@ -68,7 +68,7 @@ Public Class frmQryLogNbr
             If rb6.Checked Then
                 If IsNumeric(txtValue2.Text) Then
                     ' Equal values pass, so a Between range may cover a single log number.
-                    If CInt(txtValue1.Text) > CInt(txtValue2.Text) Then
+                    If CDbl(txtValue1.Text) > CDbl(txtValue2.Text) Then
                         blError = True
                         strError = strError + "Second Value must be greater than or equal to First Value" + vbCrLf
                     End If
@@ -80,7 +80,7 @@ Public Class frmQryLogNbr
         Else
             blError = True
             strError = strError + "First Value Field must be Numeric" + vbCrLf
-            If rb6.Checked Then
+            If rb6.Checked AndAlso Not IsNumeric(txtValue2.Text) Then
                 strError = strError + "Second Value Field must be Numberic" + vbCrLf
             End If
         End If
