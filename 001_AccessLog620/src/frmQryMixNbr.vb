@@ -62,8 +62,8 @@ Public Class frmQryMixNbr
         If IsNumeric(txtValue1.Text) Then
             If rb6.Checked Then
                 If IsNumeric(txtValue2.Text) Then
-                    ' CInt rounds before comparing, so "2.4" then "2.1" both become 2 and pass.
-                    If CInt(txtValue1.Text) > CInt(txtValue2.Text) Then
+                    ' CDbl keeps decimals and large values, so "2.4" then "2.1" is caught.
+                    If CDbl(txtValue1.Text) > CDbl(txtValue2.Text) Then
                         ErrorSw = True
                         mess = mess & "Second Value must be greater than or equal to First Value" & vbNewLine
                     End If
@@ -75,7 +75,7 @@ Public Class frmQryMixNbr
         Else
             ErrorSw = True
             mess = mess & "First Value Field must be Numeric" & vbNewLine
-            If rb6.Checked Then
+            If rb6.Checked AndAlso Not IsNumeric(txtValue2.Text) Then
                 mess = mess & "Second Value Field must be Numberic" & vbNewLine
             End If
         End If
