@@ -60,10 +60,10 @@ Public Class frmQryRecAddr
         If IsNumeric(txtValue1.Text) Then
             If rb6.Checked Then     ' if selected a Between, check for numeric and first less than second value
                 If IsNumeric(txtValue2.Text) Then
-                    ' IsNumeric also accepts decimals and values beyond the Integer range; CInt
-                    ' rounds the first and throws OverflowException on the second. Equal values
+                    ' IsNumeric also accepts decimals and values beyond the Integer range; both
+                    ' are compared as Double so they compare as entered. Equal values
                     ' pass.
-                    If CInt(txtValue1.Text) > CInt(txtValue2.Text) Then
+                    If CDbl(txtValue1.Text) > CDbl(txtValue2.Text) Then
                         DisplayError = True
                         ErrMsg = ErrMsg + "Second Value must be greater than or equal to First Value" + vbCrLf
                     End If
@@ -75,7 +75,7 @@ Public Class frmQryRecAddr
         Else
             DisplayError = True
             ErrMsg = ErrMsg + "First Value Field must be Numeric" + vbCrLf
-            If rb6.Checked Then     ' also throw error for second if Between is selected
+            If rb6.Checked AndAlso Not IsNumeric(txtValue2.Text) Then     ' also throw error for second if Between is selected and it is not numeric
                 ErrMsg = ErrMsg + "Second Value Field must be Numberic" + vbCrLf
             End If
         End If
