@@ -62,9 +62,9 @@ Public Class frmQryRecNbr
         If IsNumeric(txtValue1.Text) Then
             If rb6.Checked Then
                 If IsNumeric(txtValue2.Text) Then
-                    ' Values are compared after CInt, and equal values pass, so 5 to 5 is a valid
+                    ' Values are compared after CDbl, and equal values pass, so 5 to 5 is a valid
                     ' range.
-                    If CInt(txtValue1.Text) > CInt(txtValue2.Text) Then
+                    If CDbl(txtValue1.Text) > CDbl(txtValue2.Text) Then
                         Err1 = True
                         errMsg &= "Second Value must be greater than or equal to First Value" & vbCrLf
                     End If
@@ -76,9 +76,8 @@ Public Class frmQryRecNbr
         Else
             Err1 = True
             errMsg &= "First Value Field must be Numeric" & vbCrLf
-            ' When the first value fails, the second is not checked, and Between always adds its
-            ' message too.
-            If rb6.Checked Then errMsg &= "Second Value Field must be Numberic" & vbCrLf
+            ' When the first value fails, Between also reports a second value that is not numeric.
+            If rb6.Checked AndAlso Not IsNumeric(txtValue2.Text) Then errMsg &= "Second Value Field must be Numberic" & vbCrLf
         End If
         ' On error the form stays open and the saved filter is unchanged.
         If Err1 Then
