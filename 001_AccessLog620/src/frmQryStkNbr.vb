@@ -68,7 +68,7 @@ Public Class frmQryStkNbr
                 If IsNumeric(txtValue2.Text) Then       'Second Value must be Numeric
                     ' Compared as numbers, not text: "9" and "10" pass as 9 <= 10, where a text
                     ' comparison would reject them. Equal values pass.
-                    If CInt(txtValue1.Text) > CInt(txtValue2.Text) Then    'Second Value must be Greater than or Equal to First Value
+                    If CDbl(txtValue1.Text) > CDbl(txtValue2.Text) Then    'Second Value must be Greater than or Equal to First Value
                         Fnd = True
                         QryError = QryError & "Second Value must be greater than or equal to First Value" & vbCrLf
                     End If
@@ -78,11 +78,10 @@ Public Class frmQryStkNbr
                 End If
             End If
         Else
-            ' When Between is selected the second value is reported as well, without being
-            ' checked.
+            ' When Between is selected a second value that is not numeric is reported as well.
             Fnd = True                                  'Other errors
             QryError = QryError & "First Value Field must be Numeric" & vbCrLf
-            If rb6.Checked Then
+            If rb6.Checked AndAlso Not IsNumeric(txtValue2.Text) Then
                 QryError = QryError & "Second Value Field must be Numberic" & vbCrLf
             End If
         End If
