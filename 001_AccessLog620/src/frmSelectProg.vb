@@ -71,6 +71,8 @@ Public Class frmSelectProg
             DR = Comm.ExecuteReader
         Catch ex As Exception
             MessageBox.Show(ex.ToString)
+            Conn.Close()
+            Return
         End Try
 
         ' An empty Programs table is the no-snapshots case: only the warning label stays visible.
@@ -90,6 +92,7 @@ Public Class frmSelectProg
             lstHosts.Visible = False
         End If
         DR.Close()
+        Conn.Close()
         ToolTip1.SetToolTip(lstHosts, "Click on a Host")
         ToolTip1.SetToolTip(lstPrograms, "Click on a Program")
 
@@ -115,6 +118,8 @@ Public Class frmSelectProg
             ProgramDR = ProgramComm.ExecuteReader
         Catch ex As Exception
             MessageBox.Show(ex.ToString)
+            ProgramConn.Close()
+            Return
         End Try
 
         If ProgramDR.HasRows Then
@@ -130,6 +135,7 @@ Public Class frmSelectProg
             Utilities.LoginDMS("ERROR - Select Programs Hosts with no Programs")
         End If
         ProgramDR.Close()
+        ProgramConn.Close()
     End Sub
 
     Private Sub lstPrograms_Click(sender As Object, e As EventArgs) Handles lstPrograms.Click
