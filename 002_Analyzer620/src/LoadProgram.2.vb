@@ -16,6 +16,7 @@ Partial Module LoadProgram
         ' The connection is opened before the action code is checked, so an unrecognised code
         ' still opens and closes a connection.
         Dim cnsql As New SqlClient.SqlConnection(DBConString)
+        Try
         cnsql.Open()
 
         Dim command As SqlClient.SqlCommand
@@ -290,8 +291,10 @@ Partial Module LoadProgram
                 LoginDMS("DEBUG - Type_1_61 Update Audit New Type " & ChkDataAction.ToString)
         End Select
 
-        cnsql.Close()
-        cnsql = Nothing
+        Finally
+            cnsql.Close()
+            cnsql = Nothing
+        End Try
     End Sub
 
     ''' <summary>
