@@ -46,11 +46,6 @@ Partial Module LoadProgram
         Dim stmt As Integer
 
 
-        ' Here the physical record is created before the sequence checks, so it is created even
-        ' when the checks below reject this record.
-        If Create_Physical Then
-            Create_Type_2_0()
-        End If
         ' This is the same as Not Partition Or NewPartition. With partitioning on, only the record
         ' that opens a new partition is stored, and later partitions of the same structure are
         ' skipped without error.
@@ -69,15 +64,22 @@ Partial Module LoadProgram
                 stmt = 0
             End If
             If Not stmt = SnapStructSection Then
-                Utilities.LoginDMS("ERROR - Type_2_3 Structure Number out of sequence " & stmt.ToString & " " & SnapStructNbr.ToString)
+                Utilities.LoginDMS("ERROR - Type_2_3 Structure Number out of sequence " & stmt.ToString & " " & SnapStructSection.ToString)
                 LoadError = True
                 Exit Sub
+            End If
+
+            ' This runs after the sequence checks, so a rejected record creates no physical
+            ' record.
+            If Create_Physical Then
+                Create_Type_2_0()
             End If
 
             ' Each record opens its own connection and closes it before returning.
             Dim sqlConnection1 As New SqlClient.SqlConnection(DBConString)
             sqlConnection1.Open()
 
+            Try
             Dim cmd As New SqlClient.SqlCommand("AddSetLogicRecord", sqlConnection1)
             With cmd
                 .CommandType = CommandType.StoredProcedure
@@ -105,7 +107,9 @@ Partial Module LoadProgram
                 LoadError = True
             End If
 
-            sqlConnection1.Close()
+            Finally
+                sqlConnection1.Close()
+            End Try
             sqlConnection1 = Nothing
         End If
     End Sub
@@ -136,7 +140,7 @@ Partial Module LoadProgram
                 stmt = 0
             End If
             If Not stmt = SnapStructSection Then
-                Utilities.LoginDMS("ERROR - Type_2_4 Structure Number out of sequence " & stmt.ToString & " " & SnapStructNbr.ToString)
+                Utilities.LoginDMS("ERROR - Type_2_4 Structure Number out of sequence " & stmt.ToString & " " & SnapStructSection.ToString)
                 LoadError = True
                 Exit Sub
             End If
@@ -150,6 +154,7 @@ Partial Module LoadProgram
             Dim sqlConnection1 As New SqlClient.SqlConnection(DBConString)
             sqlConnection1.Open()
 
+            Try
             Dim cmd As New SqlClient.SqlCommand("UpdatePhysicalRecord24", sqlConnection1)
             With cmd
                 .CommandType = CommandType.StoredProcedure
@@ -178,7 +183,9 @@ Partial Module LoadProgram
                 LoadError = True
             End If
 
-            sqlConnection1.Close()
+            Finally
+                sqlConnection1.Close()
+            End Try
 
             sqlConnection1 = Nothing
 
@@ -251,7 +258,7 @@ Partial Module LoadProgram
             ' always carry a section token.
             stmt = CType(InputTokens(3), Integer)
             If Not stmt = SnapStructSection Then
-                Utilities.LoginDMS("ERROR - Type_2_43 Structure Number out of sequence " & stmt.ToString & " " & SnapStructNbr.ToString)
+                Utilities.LoginDMS("ERROR - Type_2_43 Structure Number out of sequence " & stmt.ToString & " " & SnapStructSection.ToString)
                 LoadError = True
                 Exit Sub
             End If
@@ -259,6 +266,7 @@ Partial Module LoadProgram
             Dim sqlConnection1 As New SqlClient.SqlConnection(DBConString)
             sqlConnection1.Open()
 
+            Try
             Dim cmd As New SqlClient.SqlCommand("AddStructLockRecord", sqlConnection1)
             With cmd
                 .CommandType = CommandType.StoredProcedure
@@ -295,7 +303,9 @@ Partial Module LoadProgram
                 LoadError = True
             End If
 
-            sqlConnection1.Close()
+            Finally
+                sqlConnection1.Close()
+            End Try
 
             sqlConnection1 = Nothing
 
@@ -329,7 +339,7 @@ Partial Module LoadProgram
             chk = 0
         End If
         If Not chk = SnapStructSection Then
-            Utilities.LoginDMS("ERROR - Type_2_5 Structure Number out of sequence " & chk.ToString & " " & SnapStructNbr.ToString)
+            Utilities.LoginDMS("ERROR - Type_2_5 Structure Number out of sequence " & chk.ToString & " " & SnapStructSection.ToString)
             LoadError = True
             Exit Sub
         End If
@@ -361,6 +371,7 @@ Partial Module LoadProgram
             sqlConnection1.Open()
 
 
+            Try
             Dim cmd As New SqlClient.SqlCommand("UpdatePhysicalRecord25", sqlConnection1)
             With cmd
                 .CommandType = CommandType.StoredProcedure
@@ -390,7 +401,9 @@ Partial Module LoadProgram
                 LoadError = True
             End If
 
-            sqlConnection1.Close()
+            Finally
+                sqlConnection1.Close()
+            End Try
 
             sqlConnection1 = Nothing
 
@@ -413,6 +426,7 @@ Partial Module LoadProgram
         ' The connection is opened before the checks, so every early exit below has to close it.
         Dim sqlConnection1 As New SqlClient.SqlConnection(DBConString)
         sqlConnection1.Open()
+        Try
 
         Dim dup As Boolean
         Dim chk As Integer
@@ -462,7 +476,7 @@ Partial Module LoadProgram
             ' Seg_DBNumber keys all segment rows for the rest of the load and is separate from
             ' DBnumber, which the statistics records use. It is read even when @Result is nonzero.
             Seg_DBNumber = CLng(cmd.Parameters("@DBNbr").Value)
-            Utilities.LoginDMS("SegMast Snapshot for # " & CStr(DBnumber) & " created for " & SnapDate.ToString & " " & SnapHostName & " " & SnapDBName)
+            Utilities.LoginDMS("SegMast Snapshot for # " & CStr(Seg_DBNumber) & " created for " & SnapDate.ToString & " " & SnapHostName & " " & SnapDBName)
         End If
 
         chk = CType(InputTokens(2), Integer)
@@ -479,7 +493,7 @@ Partial Module LoadProgram
             chk = 0
         End If
         If Not chk = SnapStructSection Then
-            Utilities.LoginDMS("ERROR - Type_2_6 Structure Number out of sequence " & chk.ToString & " " & SnapStructNbr.ToString)
+            Utilities.LoginDMS("ERROR - Type_2_6 Structure Number out of sequence " & chk.ToString & " " & SnapStructSection.ToString)
             LoadError = True
             sqlConnection1.Close()
             sqlConnection1 = Nothing
@@ -576,6 +590,9 @@ Partial Module LoadProgram
 
         sqlConnection1.Close()
         sqlConnection1 = Nothing
+        Finally
+            If sqlConnection1 IsNot Nothing Then sqlConnection1.Close()
+        End Try
 
     End Sub
 #End Region
