@@ -30,6 +30,7 @@ Partial Module LoadProgram
         Dim DBcon1 As SqlConnection
         DBcon1 = New SqlConnection(DBConString)
         DBcon1.Open()
+        Try
 
         Dim Rows_Affected As Integer
         Dim Result As Integer
@@ -44,6 +45,8 @@ Partial Module LoadProgram
             Dim dup1 As Boolean = CheckPopmastForDup()
             If dup1 = True Then
                 Ignore_Pop = True
+                DBcon1.Close()
+                DBcon1 = Nothing
                 Exit Sub
             End If
 
@@ -72,7 +75,7 @@ Partial Module LoadProgram
             ' read even when the result is nonzero.
             Pop_DBNumber = Comm1.Parameters("@DBNbr").Value
 
-            LoginDMS("Popmast Snapshot for # " & DBnumber & " created for " & SnapDate.ToString & " " & SnapHostName & " " & SnapDBName)
+            LoginDMS("Popmast Snapshot for # " & Pop_DBNumber & " created for " & SnapDate.ToString & " " & SnapHostName & " " & SnapDBName)
 
         End If
 
@@ -101,7 +104,7 @@ Partial Module LoadProgram
         End If
 
         If TempInt <> SnapStructSection Then
-            LoginDMS("ERROR - Type_2_7 Structure Section Number out of sequence " & TempInt.ToString & " " & SnapStructNbr.ToString)
+            LoginDMS("ERROR - Type_2_7 Structure Section Number out of sequence " & TempInt.ToString & " " & SnapStructSection.ToString)
             LoadError = True
             DBcon1.Close()
             DBcon1 = Nothing
@@ -225,8 +228,13 @@ Skip1:
             Pop_Deleted_Records = CLng(InputTokens(6))
             Pop_Unused_Records = CLng(InputTokens(7))
             Pop_Unallocated_Records = CLng(InputTokens(8))
+            DBcon1.Close()
+            DBcon1 = Nothing
 
         End If
+        Finally
+            If DBcon1 IsNot Nothing Then DBcon1.Close()
+        End Try
 
     End Sub
 
@@ -254,7 +262,7 @@ Skip1:
         'check section number
         TempInt = CInt(InputTokens(3))
         If TempInt <> SnapStructSection Then
-            LoginDMS("ERROR - Type_2_701 Structure Section Number out of sequence " & TempInt.ToString & " " & SnapStructNbr.ToString)
+            LoginDMS("ERROR - Type_2_701 Structure Section Number out of sequence " & TempInt.ToString & " " & SnapStructSection.ToString)
             LoadError = True
             Exit Sub
         End If
@@ -262,6 +270,7 @@ Skip1:
         Dim DBcon11 As SqlConnection
         DBcon11 = New SqlConnection(DBConString)
         DBcon11.Open()
+        Try
 
         Dim Comm11 As New SqlCommand("AddPopRecord1", DBcon11)
         With Comm11
@@ -300,7 +309,9 @@ Skip1:
 
         ' account for multiple 2_701 and 2_70 records
 
-        DBcon11.Close()
+        Finally
+            DBcon11.Close()
+        End Try
         DBcon11 = Nothing
         ' Clearing the flag lets a following Type_2_70 pass its pending-row check, and lets
         ' further 2_701/2_70 pairs be accepted for the same structure.
@@ -346,7 +357,7 @@ Skip1:
             TempInt = 0
         End If
         If TempInt <> SnapStructSection Then
-            LoginDMS("ERROR - Type_2_70 Structure Number out of Sequence " & TempInt.ToString & " " & SnapStructNbr.ToString)
+            LoginDMS("ERROR - Type_2_70 Structure Number out of Sequence " & TempInt.ToString & " " & SnapStructSection.ToString)
             LoadError = True
             Exit Sub
         End If
@@ -370,6 +381,7 @@ Skip1:
         Dim DBcon10 As SqlConnection
         DBcon10 = New SqlConnection(DBConString)
         DBcon10.Open()
+        Try
 
         Dim Comm10 As New SqlCommand("UpdatePopRecord", DBcon10)
         With Comm10
@@ -378,9 +390,8 @@ Skip1:
             .Parameters.Add("@Pop_StrNbr", SqlDbType.SmallInt).Value = SnapStructNbr
             .Parameters.Add("@Pop_Section", SqlDbType.SmallInt).Value = SnapStructSection
             .Parameters.Add("@Pop_RecordCnt_Flag", SqlDbType.Int).Value = CInt(InputTokens(6))
-            ' CInt limits the record count to 2147483647 even though the parameter is BigInt. A
-            ' larger token throws OverflowException.
-            .Parameters.Add("@Pop_RecordCnt", SqlDbType.BigInt).Value = CInt(InputTokens(4))
+            ' CLng reads the record count to the full range of the BigInt parameter.
+            .Parameters.Add("@Pop_RecordCnt", SqlDbType.BigInt).Value = CLng(InputTokens(4))
             .Parameters.Add("@Pop_RecordCnt_DT", SqlDbType.DateTime).Value = RecDT
             .Parameters.Add("@Pop_MaxSections", SqlDbType.Int).Value = CInt(InputTokens(7))
             .Parameters.Add("@Result", SqlDbType.Int).Direction = ParameterDirection.ReturnValue
@@ -393,7 +404,9 @@ Skip1:
             LoadError = True
         End If
 
-        DBcon10.Close()
+        Finally
+            DBcon10.Close()
+        End Try
         DBcon10 = Nothing
         Exit Sub
 
@@ -426,7 +439,7 @@ Skip1:
             TempInt = 0
         End If
         If TempInt <> SnapStructSection Then
-            LoginDMS("ERROR - Type_2_71 Structure Number out of Sequence " & TempInt.ToString & " " & SnapStructNbr.ToString)
+            LoginDMS("ERROR - Type_2_71 Structure Number out of Sequence " & TempInt.ToString & " " & SnapStructSection.ToString)
             LoadError = True
             Exit Sub
         End If
@@ -434,6 +447,7 @@ Skip1:
         Dim DBcon18 As SqlConnection
         DBcon18 = New SqlConnection(DBConString)
         DBcon18.Open()
+        Try
 
         Dim Comm18 As New SqlCommand("AddPopVFmastRecord", DBcon18)
         With Comm18
@@ -459,7 +473,9 @@ Skip1:
             LoadError = True
         End If
 
-        DBcon18.Close()
+        Finally
+            DBcon18.Close()
+        End Try
         DBcon18 = Nothing
 
     End Sub
@@ -493,7 +509,7 @@ Skip1:
         End If
 
         If TempInt <> SnapStructSection Then
-            LoginDMS("ERROR - Type_2_72 Structure Number out of Sequence " & TempInt.ToString & " " & SnapStructNbr.ToString)
+            LoginDMS("ERROR - Type_2_72 Structure Number out of Sequence " & TempInt.ToString & " " & SnapStructSection.ToString)
             LoadError = True
             Exit Sub
         End If
@@ -501,6 +517,7 @@ Skip1:
         Dim DBcon19 As SqlConnection
         DBcon19 = New SqlConnection(DBConString)
         DBcon19.Open()
+        Try
 
         Dim Comm19 As New SqlCommand("AddPopVFTypeRecord", DBcon19)
         With Comm19
@@ -523,7 +540,9 @@ Skip1:
             LoadError = True
         End If
 
-        DBcon19.Close()
+        Finally
+            DBcon19.Close()
+        End Try
         DBcon19 = Nothing
 
     End Sub
