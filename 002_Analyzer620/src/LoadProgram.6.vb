@@ -43,13 +43,14 @@ Public Sub Type_2_73()
     ' The section must match the current structure section. In files without sections,
     ' SnapStructSection must therefore also be 0.
     If Section <> SnapStructSection Then
-        LoginDMS("ERROR - Type_2_73 Structure Number out of Sequence " & Section.ToString & " " & SnapStructNbr.ToString)
+        LoginDMS("ERROR - Type_2_73 Structure Number out of Sequence " & Section.ToString & " " & SnapStructSection.ToString)
         LoadError = True
         Exit Sub
     End If
 
     cn = New SqlConnection(DBConString)
     cn.Open()
+    Try
 
     cmd = New SqlCommand("AddPopOrderRecord", cn)
     With cmd
@@ -91,7 +92,9 @@ Public Sub Type_2_73()
         LoadError = True
     End If
 
-    cn.Close()
+    Finally
+        cn.Close()
+    End Try
     cn = Nothing
 
     Exit Sub
@@ -129,13 +132,14 @@ Public Sub Type_2_74()
     End If
 
     If Section <> SnapStructSection Then
-        LoginDMS("ERROR - Type_2_74 Structure Number out of Sequence " & Section.ToString & " " & SnapStructNbr.ToString)
+        LoginDMS("ERROR - Type_2_74 Structure Number out of Sequence " & Section.ToString & " " & SnapStructSection.ToString)
         LoadError = True
         Exit Sub
     End If
 
     cn = New SqlConnection(DBConString)
     cn.Open()
+    Try
 
     cmd = New SqlCommand("AddPopDirectRecord", cn)
     With cmd
@@ -158,7 +162,9 @@ Public Sub Type_2_74()
         LoadError = True
     End If
 
-    cn.Close()
+    Finally
+        cn.Close()
+    End Try
     cn = Nothing
 
     Exit Sub
@@ -196,13 +202,14 @@ Public Sub Type_2_75()
     End If
 
     If Section <> SnapStructSection Then
-        LoginDMS("ERROR - Type_2_75 Structure Number out of Sequence " & Section.ToString & " " & SnapStructNbr.ToString)
+        LoginDMS("ERROR - Type_2_75 Structure Number out of Sequence " & Section.ToString & " " & SnapStructSection.ToString)
         LoadError = True
         Exit Sub
     End If
 
     cn = New SqlConnection(DBConString)
     cn.Open()
+    Try
 
     cmd = New SqlCommand("AddPopRandomRecord", cn)
     With cmd
@@ -231,7 +238,9 @@ Public Sub Type_2_75()
         LoadError = True
     End If
 
-    cn.Close()
+    Finally
+        cn.Close()
+    End Try
     cn = Nothing
 
     Exit Sub
@@ -269,13 +278,14 @@ Public Sub Type_2_76()
     End If
 
     If Section <> SnapStructSection Then
-        LoginDMS("ERROR - Type_2_76 Structure Number out of Sequence " & Section.ToString & " " & SnapStructNbr.ToString)
+        LoginDMS("ERROR - Type_2_76 Structure Number out of Sequence " & Section.ToString & " " & SnapStructSection.ToString)
         LoadError = True
         Exit Sub
     End If
 
     cn = New SqlConnection(DBConString)
     cn.Open()
+    Try
 
     cmd = New SqlCommand("AddPopCompactRecord", cn)
     With cmd
@@ -306,7 +316,9 @@ Public Sub Type_2_76()
         LoadError = True
     End If
 
-    cn.Close()
+    Finally
+        cn.Close()
+    End Try
     cn = Nothing
 
     Exit Sub
@@ -336,6 +348,7 @@ Public Sub Type_2_8()
     ' it. Each early exit below closes it again.
     cn = New SqlConnection(DBConString)
     cn.Open()
+    Try
 
     ' The first level record of a load creates the Levmast header once. The flag is cleared before
     ' the duplicate check, so a duplicate snapshot is checked only once and later records rely on
@@ -376,7 +389,7 @@ Public Sub Type_2_8()
         ' Levels row of this load is keyed on Level_DBNumber, not on Pop_DBNumber.
         Level_DBNumber = CLng(cmd.Parameters("@DBNbr").Value)
 
-        LoginDMS("Levmast Snapshot for # " & DBnumber & " created for " & SnapDate.ToString & " " & SnapHostName & " " & SnapDBName)
+        LoginDMS("Levmast Snapshot for # " & Level_DBNumber & " created for " & SnapDate.ToString & " " & SnapHostName & " " & SnapDBName)
 
     End If
 
@@ -396,7 +409,7 @@ Public Sub Type_2_8()
     End If
 
     If Section <> SnapStructSection Then
-        LoginDMS("ERROR - Type_2_8 Structure Number out of sequence " & Section.ToString & " " & SnapStructNbr.ToString)
+        LoginDMS("ERROR - Type_2_8 Structure Number out of sequence " & Section.ToString & " " & SnapStructSection.ToString)
         LoadError = True
         cn.Close()
         cn = Nothing
@@ -474,7 +487,9 @@ Public Sub Type_2_8()
         LoginDMS(RecordCount.ToString & " " & InputLine)
         LoadError = True
     End If
-    cn.Close()
+    Finally
+        If cn IsNot Nothing Then cn.Close()
+    End Try
     cn = Nothing
 
     Exit Sub
