@@ -23,6 +23,7 @@ Partial Module LoadProgram
 
         Dim DBConnection As New SqlConnection(DBConString)
         DBConnection.Open()
+        Try
 
         Dim rc As Integer
         If First_Load = True Then
@@ -88,7 +89,7 @@ Partial Module LoadProgram
         End If
 
         If sNbr <> SnapStructSection Then
-            LoginDMS("ERROR - Type_2_9 Structure Number out of sequence " & sNbr.ToString & " " & SnapStructNbr.ToString)
+            LoginDMS("ERROR - Type_2_9 Structure Number out of sequence " & sNbr.ToString & " " & SnapStructSection.ToString)
             LoadError = True
             DBConnection.Close()
             DBConnection = Nothing
@@ -180,6 +181,9 @@ Partial Module LoadProgram
         End If
         DBConnection.Close()
         DBConnection = Nothing
+        Finally
+            If DBConnection IsNot Nothing Then DBConnection.Close()
+        End Try
     End Sub
 
     ''' <summary>
@@ -264,6 +268,7 @@ Partial Module LoadProgram
 
         Dim DBConnection As New SqlConnection(DBConString)
         DBConnection.Open()
+        Try
 
         Dim command As New SqlCommand("CheckDiskutilizationforDups", DBConnection)
         With command
@@ -283,6 +288,7 @@ Partial Module LoadProgram
             MessageBox.Show(ex.ToString)
             LoginDMS("ERROR - " & ex.ToString)
             LoadError = True
+            Exit Sub
         End Try
 
         Dim ctr As Integer = CInt(command.Parameters("@RowCount").Value)
@@ -333,5 +339,8 @@ Partial Module LoadProgram
         LoginDMS("DiskUtilization Snapshot # " & DBNbr.ToString & " created for " & SnapDate.ToString & " " & SnapHostName & " " & SnapDBName)
         DBConnection.Close()
         DBConnection = Nothing
+        Finally
+            If DBConnection IsNot Nothing Then DBConnection.Close()
+        End Try
     End Sub
 End Module
