@@ -266,7 +266,7 @@ Module MainModule
         If DateStr.Substring(0, 2) = "31" Then DateType = DateTypes.DDMMYY
         ' The three tests are separate Ifs, so a later match overrides an earlier one. If none
         ' match, DateType keeps its previous value.
-        If DateStr.Substring(0, 2) = "19" Or DateStr.Substring(1, 2) = "93" Then DateType = DateTypes.YYMMDD
+        If DateStr.Substring(0, 2) = "19" Or DateStr.Substring(0, 2) = "93" Then DateType = DateTypes.YYMMDD
 
         'allowed formats are "1,111.22", "1111.22" and "1 111,22"
         If IsNumeric("1,111.22") Then ' PC assumes the comma is the thousand separator
