@@ -313,6 +313,7 @@ Module ReportModule
     ' message box. Either way, rpt itself is never previewed.
     If ReportNoData Then
       ReportNoData = False
+      frmPreview.Dispose()
       If SiteInfo.EmptyReport Then
         ProduceEmptyReport("Audit Report")
       Else
@@ -339,6 +340,7 @@ Module ReportModule
     rpt.Run(False)
     If ReportNoData Then
       ReportNoData = False
+      frmPreview.Dispose()
       If SiteInfo.EmptyReport Then
         ProduceEmptyReport("Audit Lock Statisitics Report")
       Else
@@ -360,6 +362,7 @@ Module ReportModule
     rpt.Run(False)
     If ReportNoData Then
       ReportNoData = False
+      frmPreview.Dispose()
       If SiteInfo.EmptyReport Then
         ProduceEmptyReport("General Information")
       Else
@@ -381,6 +384,7 @@ Module ReportModule
     rpt.Run(False)
     If ReportNoData Then
       ReportNoData = False
+      frmPreview.Dispose()
       If SiteInfo.EmptyReport Then
         ProduceEmptyReport("Allowedcore Usage Report")
       Else
@@ -402,6 +406,7 @@ Module ReportModule
     rpt.Run(False)
     If ReportNoData Then
       ReportNoData = False
+      frmPreview.Dispose()
       If SiteInfo.EmptyReport Then
         ProduceEmptyReport("Structure Attribute")
       Else
@@ -423,6 +428,7 @@ Module ReportModule
     rpt.Run(False)
     If ReportNoData Then
       ReportNoData = False
+      frmPreview.Dispose()
       If SiteInfo.EmptyReport Then
         ProduceEmptyReport("Dataset Average I/O Wait")
       Else
@@ -444,6 +450,7 @@ Module ReportModule
     rpt.Run(False)
     If ReportNoData Then
       ReportNoData = False
+      frmPreview.Dispose()
       If SiteInfo.EmptyReport Then
         ProduceEmptyReport("Dataset Logical I/O")
       Else
@@ -465,6 +472,7 @@ Module ReportModule
     rpt.Run(False)
     If ReportNoData Then
       ReportNoData = False
+      frmPreview.Dispose()
       If SiteInfo.EmptyReport Then
         ProduceEmptyReport("Dataset vs Set Finds")
       Else
@@ -486,6 +494,7 @@ Module ReportModule
     rpt.Run(False)
     If ReportNoData Then
       ReportNoData = False
+      frmPreview.Dispose()
       If SiteInfo.EmptyReport Then
         ProduceEmptyReport("Physical I/O vs Logical I/O")
       Else
@@ -517,6 +526,7 @@ Module ReportModule
     rpt.Run(False)
     If ReportNoData Then
       ReportNoData = False
+      frmPreview.Dispose()
       If SiteInfo.EmptyReport Then
         ProduceEmptyReport("Reblock Analysis")
       Else
@@ -538,6 +548,7 @@ Module ReportModule
     rpt.Run(False)
     If ReportNoData Then
       ReportNoData = False
+      frmPreview.Dispose()
       If SiteInfo.EmptyReport Then
         ProduceEmptyReport("Set Average I/O Wait")
       Else
@@ -559,6 +570,7 @@ Module ReportModule
     rpt.Run(False)
     If ReportNoData Then
       ReportNoData = False
+      frmPreview.Dispose()
       If SiteInfo.EmptyReport Then
         ProduceEmptyReport("Set Logical I/O")
       Else
@@ -580,6 +592,7 @@ Module ReportModule
     rpt.Run(False)
     If ReportNoData Then
       ReportNoData = False
+      frmPreview.Dispose()
       If SiteInfo.EmptyReport Then
         ProduceEmptyReport("Structure Lock Statistics")
       Else
@@ -601,6 +614,7 @@ Module ReportModule
     rpt.Run(False)
     If ReportNoData Then
       ReportNoData = False
+      frmPreview.Dispose()
       If SiteInfo.EmptyReport Then
         ProduceEmptyReport("Detailed Physical I/O")
       Else
@@ -622,6 +636,7 @@ Module ReportModule
     rpt.Run(False)
     If ReportNoData Then
       ReportNoData = False
+      frmPreview.Dispose()
       If SiteInfo.EmptyReport Then
         ProduceEmptyReport("Task Information")
       Else
@@ -643,6 +658,7 @@ Module ReportModule
     rpt.Run(False)
     If ReportNoData Then
       ReportNoData = False
+      frmPreview.Dispose()
       If SiteInfo.EmptyReport Then
         ProduceEmptyReport("Wasted Block Space")
       Else
@@ -665,6 +681,7 @@ Module ReportModule
 
     If ReportNoData Then
       ReportNoData = False
+      frmPreview.Dispose()
       If SiteInfo.EmptyReport Then
         ProduceEmptyReport("Compact Dataset Population")
       Else
@@ -687,6 +704,7 @@ Module ReportModule
 
     If ReportNoData Then
       ReportNoData = False
+      frmPreview.Dispose()
       If SiteInfo.EmptyReport Then
         ProduceEmptyReport("LimitError Projection")
       Else
@@ -708,6 +726,7 @@ Module ReportModule
     rpt.Run(False)
     If ReportNoData Then
       ReportNoData = False
+      frmPreview.Dispose()
       If SiteInfo.EmptyReport Then
         ProduceEmptyReport("Dataset Percentage of Population")
       Else
@@ -728,6 +747,7 @@ Module ReportModule
     rpt.Run(False)
     If ReportNoData Then
       ReportNoData = False
+      frmPreview.Dispose()
       If SiteInfo.EmptyReport Then
         ProduceEmptyReport("Dataset Percent Deleted")
       Else
@@ -748,6 +768,7 @@ Module ReportModule
     rpt.Run(False)
     If ReportNoData Then
       ReportNoData = False
+      frmPreview.Dispose()
       If SiteInfo.EmptyReport Then
         ProduceEmptyReport("Population Detail Report")
       Else
@@ -768,6 +789,7 @@ Module ReportModule
     rpt.Run(False)
     If ReportNoData Then
       ReportNoData = False
+      frmPreview.Dispose()
       If SiteInfo.EmptyReport Then
         ProduceEmptyReport("Variable Format Dataset Population Detail")
       Else
@@ -789,6 +811,7 @@ Module ReportModule
     rpt.Run(False)
     If ReportNoData Then
       ReportNoData = False
+      frmPreview.Dispose()
       If SiteInfo.EmptyReport Then
         ProduceEmptyReport("Direct Dataset Population")
       Else
@@ -809,6 +832,7 @@ Module ReportModule
     rpt.Run(False)
     If ReportNoData Then
       ReportNoData = False
+      frmPreview.Dispose()
       If SiteInfo.EmptyReport Then
         ProduceEmptyReport("Ordered Dataset Population Detail")
       Else
@@ -830,6 +854,7 @@ Module ReportModule
     rpt.Run(False)
     If ReportNoData Then
       ReportNoData = False
+      frmPreview.Dispose()
       If SiteInfo.EmptyReport Then
         ProduceEmptyReport("Random Dataset Population Detail")
       Else
@@ -854,6 +879,7 @@ Module ReportModule
     rpt.Run(False)
     If ReportNoData Then
       ReportNoData = False
+      frmPreview.Dispose()
       If SiteInfo.EmptyReport Then
         ProduceEmptyReport("Population Detail Report")
       Else
@@ -874,6 +900,7 @@ Module ReportModule
     rpt.Run(False)
     If ReportNoData Then
       ReportNoData = False
+      frmPreview.Dispose()
       If SiteInfo.EmptyReport Then
         ProduceEmptyReport("Population Detail Report")
       Else
@@ -894,6 +921,7 @@ Module ReportModule
     rpt.Run(False)
     If ReportNoData Then
       ReportNoData = False
+      frmPreview.Dispose()
       If SiteInfo.EmptyReport Then
         ProduceEmptyReport("Record Count Detail Report")
       Else
@@ -914,6 +942,7 @@ Module ReportModule
     rpt.Run(False)
     If ReportNoData Then
       ReportNoData = False
+      frmPreview.Dispose()
       If SiteInfo.EmptyReport Then
         ProduceEmptyReport("Level Block Analysis Report")
       Else
@@ -934,6 +963,7 @@ Module ReportModule
     rpt.Run(False)
     If ReportNoData Then
       ReportNoData = False
+      frmPreview.Dispose()
       If SiteInfo.EmptyReport Then
         ProduceEmptyReport("Level Detail Report")
       Else
@@ -955,6 +985,7 @@ Module ReportModule
     rpt.Run(False)
     If ReportNoData Then
       ReportNoData = False
+      frmPreview.Dispose()
       If SiteInfo.EmptyReport Then
         ProduceEmptyReport("Index Sequential Set Bias")
       Else
@@ -976,6 +1007,7 @@ Module ReportModule
     rpt.Run(False)
     If ReportNoData Then
       ReportNoData = False
+      frmPreview.Dispose()
       If SiteInfo.EmptyReport Then
         ProduceEmptyReport("Index Sequential Set Loading")
       Else
@@ -996,6 +1028,7 @@ Module ReportModule
     rpt.Run(False)
     If ReportNoData Then
       ReportNoData = False
+      frmPreview.Dispose()
       If SiteInfo.EmptyReport Then
         ProduceEmptyReport("Areas Percent Used")
       Else
@@ -1016,6 +1049,7 @@ Module ReportModule
     rpt.Run(False)
     If ReportNoData Then
       ReportNoData = False
+      frmPreview.Dispose()
       If SiteInfo.EmptyReport Then
         ProduceEmptyReport("Disk Segment Usage")
       Else
@@ -1036,6 +1070,7 @@ Module ReportModule
     rpt.Run(False)
     If ReportNoData Then
       ReportNoData = False
+      frmPreview.Dispose()
       If SiteInfo.EmptyReport Then
         ProduceEmptyReport("Set LimitError")
       Else
@@ -1058,6 +1093,7 @@ Module ReportModule
     rpt.Run(False)
     If ReportNoData Then
       ReportNoData = False
+      frmPreview.Dispose()
       If SiteInfo.EmptyReport Then
         ProduceEmptyReport("File LimitError Projection")
       Else
@@ -1078,6 +1114,7 @@ Module ReportModule
     rpt.Run(False)
     If ReportNoData Then
       ReportNoData = False
+      frmPreview.Dispose()
       If SiteInfo.EmptyReport Then
         ProduceEmptyReport("File Segment Size")
       Else
@@ -1098,6 +1135,7 @@ Module ReportModule
     rpt.Run(False)
     If ReportNoData Then
       ReportNoData = False
+      frmPreview.Dispose()
       If SiteInfo.EmptyReport Then
         ProduceEmptyReport("Maximum Levels Equal Current Levels")
       Else
@@ -1216,6 +1254,7 @@ Module ReportModule
     rpt.Run(False)
     If ReportNoData Then
       ReportNoData = False
+      frmPreview.Dispose()
       If SiteInfo.EmptyReport Then
         ProduceEmptyReport("Multiple DB LimitError Projection")
       Else
@@ -1237,6 +1276,7 @@ Module ReportModule
     rpt.Run(False)
     If ReportNoData Then
       ReportNoData = False
+      frmPreview.Dispose()
       If SiteInfo.EmptyReport Then
         ProduceEmptyReport("Multiple DB Dataset Percentage of Population")
       Else
@@ -1257,6 +1297,7 @@ Module ReportModule
     rpt.Run(False)
     If ReportNoData Then
       ReportNoData = False
+      frmPreview.Dispose()
       If SiteInfo.EmptyReport Then
         ProduceEmptyReport("Multiple DB Dataset Percent Deleted")
       Else
@@ -1281,6 +1322,7 @@ Module ReportModule
     rpt.Run(False)
     If ReportNoData Then
       ReportNoData = False
+      frmPreview.Dispose()
       If SiteInfo.EmptyReport Then
         ProduceEmptyReport("Multiple DB Set LimitError")
       Else
@@ -1305,6 +1347,7 @@ Module ReportModule
     rpt.Run(False)
     If ReportNoData Then
       ReportNoData = False
+      frmPreview.Dispose()
       If SiteInfo.EmptyReport Then
         ProduceEmptyReport("Variable Format Dataset Population Detail")
       Else
@@ -1326,6 +1369,7 @@ Module ReportModule
 
     If ReportNoData Then
       ReportNoData = False
+      frmPreview.Dispose()
       If SiteInfo.EmptyReport Then
         ProduceEmptyReport("Multiple DB Compact Dataset Population")
       Else
@@ -1366,6 +1410,7 @@ Module ReportModule
       ' report, not before. So ProduceEmptyReport runs here while ReportNoData is still True.
       ReportNoData = False
       ReportSQLError = False
+      frmPreview.Dispose()
     Else
       frmPreview.rptViewer.Document = rpt.Document
       frmPreview.Show()
@@ -1382,6 +1427,7 @@ Module ReportModule
     rpt.Run(False)
     If ReportNoData Then
       ReportNoData = False
+      frmPreview.Dispose()
       If SiteInfo.EmptyReport Then
         ProduceEmptyReport("Multiple DB Areas Percent Used")
       Else
@@ -1402,6 +1448,7 @@ Module ReportModule
     rpt.Run(False)
     If ReportNoData Then
       ReportNoData = False
+      frmPreview.Dispose()
       If SiteInfo.EmptyReport Then
         ProduceEmptyReport("Multiple DB Maximum Levels Equal Current")
       Else
@@ -1426,6 +1473,7 @@ Module ReportModule
     rpt.Run(False)
     If ReportNoData Then
       ReportNoData = False
+      frmPreview.Dispose()
       If SiteInfo.EmptyReport Then
         ProduceEmptyReport("Multiple DB File LimitError Projection")
       Else
@@ -1446,6 +1494,7 @@ Module ReportModule
     rpt.Run(False)
     If ReportNoData Then
       ReportNoData = False
+      frmPreview.Dispose()
       If SiteInfo.EmptyReport Then
         ProduceEmptyReport("Multiple DB File Segment Size")
       Else
@@ -1470,6 +1519,7 @@ Module ReportModule
     rpt.Run(False)
     If ReportNoData Then
       ReportNoData = False
+      frmPreview.Dispose()
       If DisplayReportError Then
         If SiteInfo.EmptyReport Then
           ProduceEmptyReport("Multiple DB Record Count Population")
@@ -1498,6 +1548,7 @@ Module ReportModule
     rpt.Run(False)
     If ReportNoData Then
       ReportNoData = False
+      frmPreview.Dispose()
       If DisplayReportError Then
         If SiteInfo.EmptyReport Then
           ProduceEmptyReport("Database Status Report")
