@@ -138,6 +138,7 @@ Module Utilities
                                  Microsoft.VisualBasic.FileIO.UIOption.AllDialogs, _
                                  Microsoft.VisualBasic.FileIO.RecycleOption.SendToRecycleBin)
         Catch e As Exception
+            DMSLogOpen = False
             Exit Sub
         End Try
         ' With the flag cleared, LoginDMS creates a new DMSLog.txt and writes the header again.
@@ -328,9 +329,15 @@ Module Utilities
             PopDateRS = cm3.ExecuteReader()
         Catch ex As Exception
             MessageBox.Show(ex.ToString)
+            CN3.Close()
+            Popgrowth = False
+            Application.UseWaitCursor = False
+            Exit Sub
         End Try
 
         If PopDateRS.HasRows = False Then
+            PopDateRS.Close()
+            CN3.Close()
             If CalculateGrowth() = False Then
                 Popgrowth = False
                 Application.UseWaitCursor = False
@@ -357,6 +364,8 @@ Module Utilities
                     Application.UseWaitCursor = False
                 End If
             Else
+                PopDateRS.Close()
+                CN3.Close()
                 Popgrowth = True
                 Application.UseWaitCursor = False
             End If
@@ -366,7 +375,7 @@ Module Utilities
     ''' <summary>
     ''' Replaces the stored population growth for PopHost and PopDBName. DeletePopGrow runs first,
     ''' then AddPopGrowth between the newest snapshot and the one PopGrowthSetSnaps selects. Returns
-    ''' False only when PopGrowthSetSnaps does.
+    ''' False when PopGrowthSetSnaps does or when AddPopGrowth fails.
     ''' </summary>
     Public Function CalculateGrowth() As Boolean
 
@@ -440,6 +449,9 @@ Module Utilities
             RowsADD = cM2.ExecuteNonQuery()
         Catch ex As Exception
             MessageBox.Show(ex.ToString)
+            CN2.Close()
+            AnalyzerForm.StatusBarPanel1.Text = ""
+            Return False
         End Try
         CN2.Close()
         CalculateGrowth = True
@@ -499,6 +511,7 @@ Module Utilities
 
         pRows = CInt(CMD.Parameters("@Rows").Value)
         If pRows < 2 Then
+            CN.Close()
             Return False
         End If
         CN.Close()
@@ -582,6 +595,10 @@ Module Utilities
             SegDateRS = cm3.ExecuteReader()
         Catch ex As Exception
             MessageBox.Show(ex.ToString)
+            CN3.Close()
+            Areagrowth = False
+            Application.UseWaitCursor = False
+            Exit Sub
         End Try
 
         ' With no stored area growth the connection is closed, then growth is calculated.
@@ -610,6 +627,8 @@ Module Utilities
                     Application.UseWaitCursor = False
                 End If
             Else
+                SegDateRS.Close()
+                CN3.Close()
                 Areagrowth = True
                 Application.UseWaitCursor = False
             End If
@@ -618,7 +637,7 @@ Module Utilities
 
     ''' <summary>
     ''' Replaces stored area growth for SegHost and SegDBName: DeleteAreaGrow first, then
-    ''' AddAreaGrowth. Returns False only when AreaGrowthSetSnaps does.
+    ''' AddAreaGrowth. Returns False when AreaGrowthSetSnaps does or when AddAreaGrowth fails.
     ''' </summary>
     Public Function CalculateAreaGrowth() As Boolean
 
@@ -685,6 +704,9 @@ Module Utilities
             RowsADD = cM3.ExecuteNonQuery()
         Catch ex As Exception
             MessageBox.Show(ex.ToString)
+            CN2.Close()
+            AnalyzerForm.StatusBarPanel1.Text = ""
+            Return False
         End Try
         CN2.Close()
         CalculateAreaGrowth = True
@@ -739,6 +761,7 @@ Module Utilities
 
         pRows = CInt(CMD.Parameters("@Rows").Value)
         If pRows < 2 Then
+            CN.Close()
             Return False
         End If
         CN.Close()
@@ -813,9 +836,15 @@ Module Utilities
             SegDateRS = cm3.ExecuteReader()
         Catch ex As Exception
             MessageBox.Show(ex.ToString)
+            CN3.Close()
+            SegGrowth = False
+            Application.UseWaitCursor = False
+            Exit Sub
         End Try
 
         If SegDateRS.HasRows = False Then
+            SegDateRS.Close()
+            CN3.Close()
             If CalculateSegGrowth = False Then
                 SegGrowth = False
                 Application.UseWaitCursor = False
@@ -839,6 +868,8 @@ Module Utilities
                     Application.UseWaitCursor = False
                 End If
             Else
+                SegDateRS.Close()
+                CN3.Close()
                 SegGrowth = True
                 Application.UseWaitCursor = False
             End If
@@ -847,7 +878,7 @@ Module Utilities
 
     ''' <summary>
     ''' Replaces stored segment growth for SegHost and SegDBName: DeleteSegGrow first, then
-    ''' AddSegGrowth. Returns False only when SegGrowthSetSnaps does.
+    ''' AddSegGrowth. Returns False when SegGrowthSetSnaps does or when AddSegGrowth fails.
     ''' </summary>
     Public Function CalculateSegGrowth() As Boolean
 
@@ -915,6 +946,9 @@ Module Utilities
             RowsADD = cM3.ExecuteNonQuery()
         Catch ex As Exception
             MessageBox.Show(ex.ToString)
+            CN2.Close()
+            AnalyzerForm.StatusBarPanel1.Text = ""
+            Return False
         End Try
         CN2.Close()
         CalculateSegGrowth = True
@@ -969,6 +1003,7 @@ Module Utilities
 
         pRows = CInt(CMD.Parameters("@Rows").Value)
         If pRows < 2 Then
+            CN.Close()
             Return False
         End If
         CN.Close()
@@ -1146,6 +1181,7 @@ Module Utilities
         End If
         RS.Close()
         dt.Clear()
+        aCN.Close()
     End Sub
 
     ''' <summary>
@@ -1193,6 +1229,7 @@ Module Utilities
         End If
         RS.Close()
         dt.Clear()
+        aCN.Close()
     End Sub
 
     ''' <summary>
@@ -1240,6 +1277,7 @@ Module Utilities
         End If
         RS.Close()
         dt.Clear()
+        aCN.Close()
     End Sub
 
     ''' <summary>
@@ -1287,6 +1325,7 @@ Module Utilities
         End If
         RS.Close()
         dt.Clear()
+        aCN.Close()
     End Sub
 
     ''' <summary>
@@ -1320,7 +1359,7 @@ Module Utilities
     Public Sub Delete_Specific()
         ' Delete snaps from tmpDeleteSpecific
         Dim vTable As New DataTable
-        Dim CN2 As SqlClient.SqlConnection
+        Dim CN2 As SqlClient.SqlConnection = Nothing
         Dim cm3 As SqlClient.SqlCommand
         Dim Result As Integer
         Dim SQL_Text As String
@@ -1592,6 +1631,8 @@ Module Utilities
 
         Catch ex As Exception
             MessageBox.Show(ex.ToString)
+        Finally
+            If CN2 IsNot Nothing Then CN2.Close()
         End Try
     End Sub
 
@@ -1924,6 +1965,8 @@ Module Utilities
         End Try
 
         If rdr.HasRows = False Then
+            rdr.Close()
+            CN.Close()
             Exit Sub
         End If
         If PrintJobRequest Then
@@ -1934,6 +1977,8 @@ Module Utilities
             WarnResult = MessageBox.Show(MsgString, MSgCaption, _
                                          MessageBoxButtons.YesNo)
             If WarnResult = Windows.Forms.DialogResult.No Then
+                rdr.Close()
+                CN.Close()
                 Exit Sub
             End If
         End If
@@ -2002,6 +2047,8 @@ Module Utilities
         End Try
 
         If rdr.HasRows = False Then
+            rdr.Close()
+            CN.Close()
             Exit Sub
         End If
         If PrintJobRequest Then
@@ -2012,6 +2059,8 @@ Module Utilities
             WarnResult = MessageBox.Show(MsgString, MSgCaption, _
                                          MessageBoxButtons.YesNo)
             If WarnResult = Windows.Forms.DialogResult.No Then
+                rdr.Close()
+                CN.Close()
                 Exit Sub
             End If
         End If
@@ -2047,6 +2096,8 @@ Module Utilities
         End Try
 
         If rdr.HasRows = False Then
+            rdr.Close()
+            CN.Close()
             Exit Sub
         End If
         If PrintJobRequest Then
@@ -2057,6 +2108,8 @@ Module Utilities
             WarnResult = MessageBox.Show(MsgString, MSgCaption, _
                                          MessageBoxButtons.YesNo)
             If WarnResult = Windows.Forms.DialogResult.No Then
+                rdr.Close()
+                CN.Close()
                 Exit Sub
             End If
         End If
