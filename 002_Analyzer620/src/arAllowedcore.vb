@@ -36,6 +36,12 @@ Public Class arAllowedcore
             End If
         Catch ex As Exception
             MessageBox.Show(ex.ToString)
+            ReportNoData = True
+            Me.Cancel()
+            Exit Sub
+        Finally
+            If dr IsNot Nothing Then dr.Close()
+            cn.Close()
         End Try
 
         Me.DataSource = dt
@@ -95,18 +101,18 @@ Public Class arAllowedcore
 
 
         ' For example, 100 buffers of block size 4,096 use 409,600 core.
-        txtBuffersTot.Value = CInt(txtBuffers.Value) * CInt(Me.Fields("Phy_StructBlockSize").Value)
-        txtBigBuffersTot.Value = CInt(txtBigBuffers.Value) * BigBuff
+        txtBuffersTot.Value = CLng(txtBuffers.Value) * CLng(Me.Fields("Phy_StructBlockSize").Value)
+        txtBigBuffersTot.Value = CLng(txtBigBuffers.Value) * BigBuff
         ' This is a count of buffers, not of core.
         txtTotal.Value = CInt(txtBuffers.Value) + CInt(txtBigBuffers.Value)
-        txtTotalCore.Value = CInt(txtBuffersTot.Value) + CInt(txtBigBuffersTot.Value)
+        txtTotalCore.Value = CLng(txtBuffersTot.Value) + CLng(txtBigBuffersTot.Value)
 
-        sumTotalCore += CInt(txtTotalCore.Value)
+        sumTotalCore += CLng(txtTotalCore.Value)
 
         ' Guards the division when the in-use core is zero. The result is a fraction, not a
         ' percentage: 5,000 core out of 20,000 in use gives 0.25.
         If rpInUseCore > 0 Then
-            txtPerUse.Value = CInt(txtTotalCore.Value) / rpInUseCore
+            txtPerUse.Value = CLng(txtTotalCore.Value) / rpInUseCore
         Else
             txtPerUse.Value = 0
         End If
