@@ -28,10 +28,15 @@ Partial Class arAttributes
             End If
         Catch ex As Exception
             MessageBox.Show(ex.ToString)
+            ReportNoData = True
+            Me.Cancel()
+            Exit Sub
+        Finally
+            If dr IsNot Nothing Then dr.Close()
+            cn.Close()
         End Try
         ' The group header starts a new group whenever FamilyNbr changes, so the procedure must
-        ' return rows ordered by family. After a caught error this still binds dt, which may be
-        ' empty.
+        ' return rows ordered by family.
         Me.DataSource = dt
         ' Any value other than "US" gets the 8.3 by 11.7 inch page.
         If SiteInfo.PaperSize = "US" Then
