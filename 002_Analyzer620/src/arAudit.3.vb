@@ -74,9 +74,15 @@ Partial Public Class arAudit
             End If
 
         Catch exp As Exception
-            ' Any failure in the call or the load is only shown in a message box; the report then
-            ' still binds dt and sets up the page.
+            ' Any failure in the call or the load is shown in a message box; the report is then
+            ' cancelled and does not bind dt or set up the page.
             MessageBox.Show(exp.ToString)
+            ReportNoData = True
+            Me.Cancel()
+            Exit Sub
+        Finally
+            If dr IsNot Nothing Then dr.Close()
+            cn.Close()
         End Try
 
         Me.DataSource = dt
