@@ -28,9 +28,14 @@ Public Class arAuditLockStats
             End If
             dt.Load(dr)
         Catch ex As Exception
-            ' After an error the message is shown, and the report still binds to whatever rows dt
-            ' holds.
+            ' After an error the message is shown and the report is cancelled as with no rows.
             MessageBox.Show(ex.ToString)
+            ReportNoData = True
+            Me.Cancel()
+            Exit Sub
+        Finally
+            If dr IsNot Nothing Then dr.Close()
+            cn.Close()
         End Try
 
         Me.DataSource = dt
