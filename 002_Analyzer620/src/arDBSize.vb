@@ -49,6 +49,11 @@ Public Class arDBSize
 
         Catch ex As Exception
             MessageBox.Show(ex.ToString)
+            Globals.ReportSQLError = True
+            Me.Cancel()
+            Return
+        Finally
+            cn.Close()
         End Try
 
         Me.DataSource = dt
