@@ -27,6 +27,11 @@ Public Class arDBStatus
 
         Catch ex As Exception
             MessageBox.Show(ex.ToString)
+            ReportNoData = True
+            MyBase.Cancel()
+            Exit Sub
+        Finally
+            cn.Close()
         End Try
 
 
