@@ -44,6 +44,12 @@ Public Class arDSLogIO
 
         Catch EX As Exception
             MessageBox.Show(EX.ToString)
+            Globals.ReportNoData = True
+            Me.Cancel()
+            Exit Sub
+        Finally
+            If dr IsNot Nothing Then dr.Close()
+            cn.Close()
         End Try
 
         Me.DataSource = dt
