@@ -35,6 +35,12 @@ Public Class arDSvsSetFinds
 
         Catch ex As Exception
             MessageBox.Show(ex.ToString)
+            ReportNoData = True
+            Cancel()
+            Exit Sub
+
+        Finally
+            cn.Close()
 
         End Try
 
@@ -84,9 +90,9 @@ Public Class arDSvsSetFinds
             dsPrevious = Field6.Value.ToString
         End If
 
-        ' Dataset finds repeat on each set row of a dataset; a count equal to the row before is
-        ' hidden.
-        If Field8.Value.ToString = findsPrevious Then
+        ' Dataset finds repeat on each set row of a dataset; a count equal to the row before in
+        ' the same dataset is hidden.
+        If Field6.Visible = False AndAlso Field8.Value.ToString = findsPrevious Then
             Field8.Visible = False
         Else
             Field8.Visible = True
