@@ -28,8 +28,14 @@ Public Class arDirectDet
             dt.Load(dr)
 
         Catch ex As Exception
-            ' After an error the report still binds dt, which may be empty or partly loaded.
+            ' After an error the report is cancelled as with no rows.
             MessageBox.Show(ex.ToString)
+            ReportNoData = True
+            Me.Cancel()
+            Exit Sub
+        Finally
+            If dr IsNot Nothing Then dr.Close()
+            cn.Close()
         End Try
         'Bind the report to the data set
         Me.DataSource = dt
