@@ -45,8 +45,14 @@ Public Class arDiskSegUse
             dt.Load(dr)
 
         Catch ex As Exception
-            ' After an error the report still binds to whatever dt holds, which may be empty.
+            ' After an error the report is cancelled as with no rows.
             MessageBox.Show(ex.ToString)
+            ReportNoData = True
+            Me.Cancel()
+            Return
+        Finally
+            If dr IsNot Nothing Then dr.Close()
+            cn.Close()
         End Try
         ' END OF SQL SETUP 
 
