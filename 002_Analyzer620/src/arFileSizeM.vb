@@ -35,6 +35,12 @@ Public Class arFileSizeM
 
         Catch exp As Exception
             MessageBox.Show(exp.ToString)
+            ReportNoData = True
+            Me.Cancel()
+            Exit Sub
+        Finally
+            If dr IsNot Nothing Then dr.Close()
+            cn.Close()
         End Try
 
         Me.DataSource = dt
