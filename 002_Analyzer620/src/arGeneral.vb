@@ -27,6 +27,12 @@ Public Class arGeneral
             dt.Load(dr)
         Catch ex As Exception
             MessageBox.Show(ex.ToString)
+            ReportNoData = True
+            Me.Cancel()
+            Exit Sub
+        Finally
+            If dr IsNot Nothing Then dr.Close()
+            cn.Close()
         End Try
 
         ' Replaces the designer's fixed-query SqlDBDataSource with the stored procedure result.
