@@ -31,6 +31,11 @@ Public Class arISPop
             End If
         Catch ex As Exception
             MessageBox.Show(ex.ToString())
+            Globals.ReportNoData = True
+            Cancel()
+            Exit Sub
+        Finally
+            cn.Close()
         End Try
         DataSource = dt
         ' Any value other than "US" gets the metric page size.
