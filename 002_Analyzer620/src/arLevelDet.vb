@@ -44,6 +44,12 @@ Partial Public Class arLevelDet
 
         Catch ex As Exception
             MessageBox.Show(ex.ToString)
+            Globals.ReportNoData = True
+            Me.Cancel()
+            Return
+        Finally
+            If dr IsNot Nothing Then dr.Close()
+            cn.Close()
         End Try
 
         'Set the report data source
