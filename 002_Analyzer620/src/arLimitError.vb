@@ -32,9 +32,13 @@ Public Class arLimitError
             End If
             dt.Load(dr)
         Catch ex As Exception
-            ' After an error the report still binds dt, holding whatever rows loaded before the
-            ' failure.
+            ' After an error the report is cancelled as with no rows.
             MessageBox.Show(ex.ToString)
+            ReportNoData = True
+            Me.Cancel()
+            Exit Sub
+        Finally
+            cn.Close()
         End Try
         Me.DataSource = dt
 
