@@ -37,6 +37,11 @@ Public Class arLimitErrorM
             End If
         Catch ex As Exception
             MessageBox.Show(ex.ToString)
+            ReportNoData = True
+            Me.Cancel()
+            Exit Sub
+        Finally
+            cn.Close()
         End Try
 
         Me.DataSource = dt
