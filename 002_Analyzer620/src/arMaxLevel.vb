@@ -37,9 +37,13 @@ Public Class arMaxLevel
             End If
 
         Catch ex As Exception
-            ' A failed query only shows the error; the report still runs, bound to whatever dt
-            ' holds, possibly nothing.
+            ' A failed query shows the error and cancels the report as with no rows.
             MessageBox.Show(ex.ToString)
+            ReportNoData = True
+            Me.Cancel()
+            Exit Sub
+        Finally
+            cn.Close()
         End Try
 
         Me.DataSource = dt
