@@ -28,6 +28,11 @@ Public Class arMaxLevelM
             dt.Load(dr)
         Catch ex As System.Exception
             MessageBox.Show(ex.ToString)
+            Globals.ReportNoData = True
+            Me.Cancel()
+            Exit Sub
+        Finally
+            cn.Close()
         End Try
         Me.DataSource = dt
         ' Any PaperSize other than "US" gets A4 dimensions in inches, 8.3 by 11.7.
