@@ -27,8 +27,13 @@ Public Class arPerAreasUsed
             dt.Load(dr)
         Catch exp As Exception
             MessageBox.Show(exp.ToString)
+            Globals.ReportNoData = True
+            Me.Cancel()
+            Exit Sub
+        Finally
+            If dr IsNot Nothing Then dr.Close()
+            cn.Close()
         End Try
-        ' Also reached after a caught error, so dt may be empty or partly loaded.
         Me.DataSource = dt
 
         ' Any PaperSize other than "US", including Nothing, gets A4.
