@@ -45,6 +45,12 @@ Public Class arPerAreasUsedM
             End If
         Catch ex As Exception
             MessageBox.Show(ex.ToString)
+            ReportNoData = True
+            Cancel()
+            Exit Sub
+        Finally
+            If dr IsNot Nothing Then dr.Close()
+            cn.Close()
         End Try
 
         'If passed all checks then load report
