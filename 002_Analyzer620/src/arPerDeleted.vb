@@ -24,6 +24,10 @@ Public Class arPerDeleted
             dt.Load(dr)
         Catch ex As Exception
             MessageBox.Show(ex.ToString)
+            ReportNoData = True : Me.Cancel() : Exit Sub
+        Finally
+            If dr IsNot Nothing Then dr.Close()
+            cn.Close()
         End Try
         Me.DataSource = dt
 
