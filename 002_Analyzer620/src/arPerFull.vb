@@ -35,10 +35,16 @@ Public Class arPerFull
             dt.Load(dr)
         Catch ex As Exception
             MessageBox.Show(ex.ToString)
+            ReportNoData = True
+            Cancel()
+            Exit Sub
+        Finally
+            If dr IsNot Nothing Then dr.Close()
+            cn.Close()
         End Try
 
-        ' After an exception this is still reached, so the report runs on whatever rows were
-        ' loaded, possibly none.
+        ' After an exception the report is cancelled, so this is only reached once the rows
+        ' have loaded.
         Me.DataSource = dt
 
         'Set the report's page size 
