@@ -643,9 +643,14 @@ Public Class arPerFullM
             End If
             dt.Load(dr)
         Catch ex As Exception
-            ' On failure the report still continues with whatever rows dt already holds, possibly
-            ' none.
+            ' On failure the report is cancelled as with no rows.
             MessageBox.Show(ex.ToString)
+            ReportNoData = True
+            Me.Cancel()
+            Exit Sub
+        Finally
+            If dr IsNot Nothing Then dr.Close()
+            cn.Close()
         End Try
 
         Me.DataSource = dt
