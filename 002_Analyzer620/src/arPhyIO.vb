@@ -34,9 +34,14 @@ Public Class arPhyIO
                 dt.Load(dr)
             End If
         Catch ex As Exception
-            ' An error is only shown here. Binding and page setup still run, using whatever dt
-            ' holds.
+            ' An error is shown here, then the report is cancelled as with no rows.
             MessageBox.Show(ex.ToString)
+            ReportNoData = True        '--indicate no data to be printed
+            Me.Cancel()
+            Exit Sub
+        Finally
+            If dr IsNot Nothing Then dr.Close()
+            cn.Close()
         End Try
 
         MyBase.DataSource = dt
