@@ -33,6 +33,12 @@ Public Class arPhyvsLogIO
 
         Catch ex As Exception
             MessageBox.Show(ex.ToString)
+            ReportNoData = True
+            Me.Cancel()
+            Return
+        Finally
+            If dr IsNot Nothing Then dr.Close()
+            cn.Close()
         End Try
 
         ' Set the data source for the report
