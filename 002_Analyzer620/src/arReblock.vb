@@ -22,8 +22,7 @@ Public Class arReblock
         End With
         Try
             dr = cmd.ExecuteReader()
-            ' No rows sets ReportNoData and cancels, so callers can tell an empty period from a
-            ' failed query.
+            ' No rows sets ReportNoData and cancels.
             If dr.HasRows = False Then
                 Globals.ReportNoData = True
                 Me.Cancel()
@@ -35,8 +34,13 @@ Public Class arReblock
 
         Catch ex As Exception
             MessageBox.Show(ex.ToString)
+            Globals.ReportNoData = True
+            Me.Cancel()
+            Exit Sub
+        Finally
+            If dr IsNot Nothing Then dr.Close()
+            cn.Close()
         End Try
-        ' After a caught error, dt is still empty and the report runs with no rows.
         Me.DataSource = dt
 
         If SiteInfo.PaperSize = "US" Then
