@@ -24,8 +24,14 @@ Public Class arSegLimitError
                 dt.Load(dr)
             End If
         Catch ex As Exception
-            ' On a query error the message is shown and the report still runs on the empty table.
+            ' On a query error the message is shown and the report is cancelled as with no rows.
             MessageBox.Show(ex.ToString)
+            ReportNoData = True
+            Me.Cancel()
+            Exit Sub
+        Finally
+            If dr IsNot Nothing Then dr.Close()
+            cn.Close()
         End Try
         Me.DataSource = dt
         ' Any value other than "US" gets an 8.3 by 11.7 inch page.
