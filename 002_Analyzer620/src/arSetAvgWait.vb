@@ -33,6 +33,12 @@ Partial Public Class arSetAvgWait
             dt.Load(dr)
         Catch ex As Exception
             MessageBox.Show(ex.ToString())
+            Globals.ReportNoData = True
+            Me.Cancel()
+            Exit Sub
+        Finally
+            If dr IsNot Nothing Then dr.Close()
+            cn.Close()
         End Try
 
         'Pass the data to the report object
@@ -78,6 +84,7 @@ Partial Public Class arSetAvgWait
         If IsDBNull(Me.Fields("Phy_NbrReads").Value) Or _
             IsDBNull(Me.Fields("Phy_NbrWrites").Value) Or _
             IsDBNull(Me.Fields("Phy_TotIOTime").Value) Then
+            Me.Field13.Value = ""
             Me.Field14.Value = ""
         Else
             Me.Field13.Value = CLng(Me.Fields("Phy_NbrReads").Value) + CLng(Me.Fields("Phy_NbrWrites").Value)
