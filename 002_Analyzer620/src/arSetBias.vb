@@ -36,8 +36,14 @@ Public Class arSetBias
             End If
             dt.Load(dr)
         Catch ex As Exception
-            ' After an error the report still binds whatever the table holds.
+            ' After an error the report is cancelled as with no rows.
             MessageBox.Show(ex.ToString)
+            ReportNoData = True
+            Cancel()
+            Exit Sub
+        Finally
+            If dr IsNot Nothing Then dr.Close()
+            cn.Close()
         End Try
         Me.DataSource = dt
 
