@@ -29,6 +29,12 @@ Partial Public Class arSetLimitErrorM
 
         Catch ex As Exception
             MessageBox.Show(ex.ToString)
+            ReportNoData = True
+            Me.Cancel()
+            Exit Sub
+        Finally
+            If dr IsNot Nothing Then dr.Close()
+            cn.Close()
         End Try
         Me.DataSource = dt
 
