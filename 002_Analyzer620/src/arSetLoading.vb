@@ -26,6 +26,11 @@ Public Class arSetLoading
             End If
         Catch ex As Exception
             MessageBox.Show(ex.ToString)
+            Globals.ReportNoData = True
+            Me.Cancel()
+            Exit Sub
+        Finally
+            cn.Close()
         End Try
         Me.DataSource = dt
         ' Any value other than "US" gets 8.3 by 11.7 inch paper, replacing the designer's 8.5 by
