@@ -32,6 +32,12 @@ Public Class arSetLogIO
             End If
         Catch ex As Exception
             MessageBox.Show(ex.ToString)
+            ReportNoData = True
+            Me.Cancel()
+            Exit Sub
+        Finally
+            If dr IsNot Nothing Then dr.Close()
+            cn.Close()
         End Try
         ' set the datasource
         Me.DataSource = dt
