@@ -34,9 +34,14 @@ Public Class arStructLockStats
             End If
         Catch ex As Exception
             MessageBox.Show(ex.ToString)
+            Globals.ReportNoData = True
+            Me.Cancel()
+            Return
+        Finally
+            If dr IsNot Nothing Then dr.Close()
+            cn.Close()
         End Try
 
-        ' If the query throws, the error is shown and the report binds the still-empty table.
         Me.DataSource = dt
 
         ' Set page size based on paper size required
