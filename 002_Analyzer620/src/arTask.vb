@@ -27,6 +27,12 @@ Partial Public Class arTask
 			dt.Load(dr)
 		Catch ex As Exception
 			MessageBox.Show(ex.ToString)
+			ReportNoData = True
+			Me.Cancel()
+			Exit Sub
+		Finally
+			If dr IsNot Nothing Then dr.Close()
+			cn.Close()
 		End Try
 		Me.DataSource = dt
 
