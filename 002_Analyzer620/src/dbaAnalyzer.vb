@@ -70,6 +70,11 @@ Public Class dbaAnalyzer
         'Save the user settings
         My.Settings.Save()
 
+        'Save the dataset when the main window's closing handler has not already done so
+        If e.CloseReason <> System.Windows.Forms.CloseReason.MdiFormClosing Then
+            MyDataSet.WriteXml(SiteInfoTitle, XmlWriteMode.WriteSchema)
+        End If
+
         'Set form object to nothing and end the application
         MainMenuForm = Nothing
         End
