@@ -40,6 +40,14 @@ Public Class frmBlocksizeDS
             DisplayStatusLine("Records per Block is blank, Calculation not performed")
             Exit Sub
         End If
+        If Not IsNumeric(Me.txtRecordsize.Text) Then
+            DisplayStatusLine("Record Size is not numeric, Calculation not performed")
+            Exit Sub
+        End If
+        If Not IsNumeric(Me.txtRecordsperblock.Text) Then
+            DisplayStatusLine("Records per Block is not numeric, Calculation not performed")
+            Exit Sub
+        End If
         Dim Recordsize_User As Long = CLng(txtRecordsize.Text)
         Dim Fraction As Double
         If Me.rbWords.Checked Then
@@ -64,11 +72,6 @@ Public Class frmBlocksizeDS
             End If
         End If
         Blocksize_Words = Recordsize_Words * CLng(txtRecordsperblock.Text)
-        ' The limit is checked on record words alone, before the overhead words below are added.
-        If Blocksize_Words > MAXIMUM_BLOCKSIZE Then
-            DisplayStatusLine("Maximum Blocksize of 65,535 Exceeded, Calculation not performed")
-            Exit Sub
-        End If
         If Me.ckChecksum.Checked Then
             Blocksize_Words = Blocksize_Words + 1
         End If
@@ -77,6 +80,11 @@ Public Class frmBlocksizeDS
         End If
         If Me.ckDumpStamp.Checked Then
             Blocksize_Words = Blocksize_Words + 1
+        End If
+        ' The limit is checked on the whole block, including the overhead words above.
+        If Blocksize_Words > MAXIMUM_BLOCKSIZE Then
+            DisplayStatusLine("Maximum Blocksize of 65,535 Exceeded, Calculation not performed")
+            Exit Sub
         End If
         ' Segments round up. For example, 95 words gives 3.17, which becomes 4 segments.
         Fraction = Blocksize_Words / Seg_Size
@@ -106,6 +114,10 @@ Public Class frmBlocksizeDS
         End If
     End Sub
     Private Sub Calc_Wasted_Space()
+        If Me.txtMaxBlock.Text <> "" AndAlso Not IsNumeric(Me.txtMaxBlock.Text) Then
+            DisplayStatusLine("Maximum Block Size is not numeric, Calculation not performed")
+            Exit Sub
+        End If
         DisplayStatusLine("Calculating Best Records per Block......")
         Application.UseWaitCursor = True
         ' Waste always lies between 0 and 29, so starting at Seg_Size makes the first count always
@@ -127,6 +139,11 @@ Public Class frmBlocksizeDS
             End If
             If Me.ckDumpStamp.Checked Then
                 Maximum_Blocksize = Maximum_Blocksize + 1
+            End If
+            ' Me. is needed: VB names ignore case, so MAXIMUM_BLOCKSIZE alone is the local above.
+            If Maximum_Blocksize > Me.MAXIMUM_BLOCKSIZE Then
+                uplimit = i - 1
+                Exit For
             End If
             ' Blank is treated as 0, which means no maximum.
             If Me.txtMaxBlock.Text = "" Then
