@@ -10,7 +10,7 @@ Public Class frmConsolidate
         Me.Location = InitPoint
         MainMenuForm.SelectDatabase.Hide()
 
-        Dim cn As New SqlConnection(DBConString)
+        Using cn As New SqlConnection(DBConString)
         cn.Open()
 
 
@@ -32,6 +32,7 @@ Public Class frmConsolidate
             RowCount = cmd.ExecuteNonQuery
         Catch ex As Exception
             LoginDMS("ERROR - Get Consolidate Snaps  " & ex.ToString)
+            Exit Sub
         End Try
 
         ' For example, "A,B," splits into "A", "B" and "", and the empty piece is skipped when
@@ -44,6 +45,7 @@ Public Class frmConsolidate
         For I As Integer = 0 To SnapList.Length - 1
             If SnapList(I) <> "" Then cboType.Items.Add(SnapList(I))
         Next
+        End Using
 
     End Sub
 
