@@ -73,6 +73,7 @@ Public Class frmDBStatus
 
         Catch ex As Exception
             MessageBox.Show("Status Table Problem exiting Status Report", "Status Table Error")
+            cn.Close()
             Me.Close()
             Exit Sub
         End Try
@@ -187,6 +188,7 @@ Public Class frmDBStatus
             rs = cmd.ExecuteReader
         Catch ex As Exception
             MessageBox.Show(ex.ToString)
+            Return StaDSLimitEr
         End Try
         If rs.HasRows = False Then
             'no rows returned
@@ -242,6 +244,7 @@ Public Class frmDBStatus
             rs = cmd.ExecuteReader
         Catch ex As Exception
             MessageBox.Show(ex.ToString)
+            Return StaSetLimitEr
         End Try
         If rs.HasRows = False Then
             'no rows returned
@@ -297,6 +300,7 @@ Public Class frmDBStatus
             rs = cmd.ExecuteReader
         Catch ex As Exception
             MessageBox.Show(ex.ToString)
+            Return StaFileLimitEr
         End Try
         If rs.HasRows = False Then
             'no rows returned
@@ -354,6 +358,7 @@ Public Class frmDBStatus
             rs = cmd.ExecuteReader
         Catch ex As Exception
             MessageBox.Show(ex.ToString)
+            Return StaLevelLimitEr
         End Try
         If rs.HasRows = False Then
             'no rows returned
@@ -383,7 +388,6 @@ Public Class frmDBStatus
     Private Sub linkProduceRpt_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles linkProduceRpt.LinkClicked
 
         Dim rptDoc As arDBStatus = New arDBStatus()
-        f = New frmPrintPreview
 
         ' Only closing this form clears the flag. It stays set even when the report finds no data,
         ' so the report opens at most once per form instance.
@@ -391,6 +395,7 @@ Public Class frmDBStatus
             MessageBox.Show("Database Status Report is alreay open", "Already Open", MessageBoxButtons.OK)
         Else
             StatusRptOpen = True
+            f = New frmPrintPreview
             f.MdiParent = MainMenuForm.MdiParent
 
             Call rptDoc.Run(False)
