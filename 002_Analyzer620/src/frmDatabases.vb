@@ -37,6 +37,9 @@ Public Class frmDatabases
             dt.Load(dr)
         Catch ex As Exception
             MessageBox.Show(ex.ToString)
+        Finally
+            If dr IsNot Nothing Then dr.Close()
+            cn.Close()
         End Try
 
         fg.DataSource = dt
