@@ -63,6 +63,8 @@ Public Class frmDeleteSnapshots
         "Check DMS Log in dbaTOOLS Logs Directory or" & ControlChars.CrLf &
         "From Main Menu Utilities View Log", "Delete Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
       Exit Sub
+    Finally
+      DMSConnection.Close()
     End Try
     Call LoginDMS("All Snapshots Deleted " & Now.ToString)
     MessageBox.Show("All Snapshots Deleted", "Delete Snapshots", MessageBoxButtons.OK)
@@ -141,6 +143,9 @@ Public Class frmDeleteSnapshots
       result = DMSCommand.ExecuteNonQuery()
     Catch ex As Exception
       MessageBox.Show(ex.ToString)
+      Exit Sub
+    Finally
+      DMSConnection.Close()
     End Try
 
     ' The procedure above prepares the matching snapshots, and the review window shows them.
