@@ -81,6 +81,7 @@ Public Class frmGraph
         Dim dbsCon As SqlClient.SqlConnection
         dbsCon = New SqlClient.SqlConnection(DBConString)
         dbsCon.Open()
+        Try
 
         ' Each of the seven @List parameters carries either its own number or 0, as GraphListCheck
         ' decides. The procedure receives which snapshot kinds currently have data.
@@ -106,7 +107,7 @@ Public Class frmGraph
             LoginDMS("ERROR - Can't Find Graphs" & vbCrLf & ex.ToString)
         End Try
 
-        If dbsRdr.HasRows = True Then
+        If dbsRdr IsNot Nothing AndAlso dbsRdr.HasRows = True Then
             Do While dbsRdr.Read
 
                 ' Column mapping: 1 is the name shown in the combo, 0 is the GraphId, 4 is the
@@ -120,10 +121,14 @@ Public Class frmGraph
                                 CInt(dbsRdr(7))))
             Loop
         End If
-        ' The reader is closed before the connection; nothing else holds this connection.
-        dbsRdr.Close()
+        Finally
+            ' The reader is closed before the connection; nothing else holds this connection.
+            If dbsRdr IsNot Nothing Then
+                dbsRdr.Close()
+            End If
 
-        dbsCon.Close()
+            dbsCon.Close()
+        End Try
     End Sub
     ''' <summary>
     ''' Returns iGraphSource itself when that source is present, otherwise 0. Sources 1 to 5 count
@@ -240,6 +245,7 @@ Public Class frmGraph
         ' on its no-data exit, and the end of the method closes it on the normal path.
         dbsCon = New SqlClient.SqlConnection(DBConString)
         dbsCon.Open()
+        Try
         ' Each case follows the same order: run the procedure, stop with a message if it returned
         ' no rows, then load the table, bind it, build the fields from its schema, and only then
         ' hide fields and set the style. Fields can only be hidden after FillFromSchema has
@@ -258,8 +264,7 @@ Public Class frmGraph
                 dbsRdr1 = dbsCmd1.ExecuteReader
                 ' With no rows the fields and data are cleared and the chart refreshed, so the
                 ' previous graph is not left on screen under the new titles. The reader and
-                ' connection are closed before Exit Sub, because the cleanup at the end of the
-                ' method is skipped.
+                ' connection are closed before Exit Sub.
                 If dbsRdr1.HasRows = False Then
                     Chart1.DataSourceSettings.DataFields.Clear()
                     Chart1.Data.Clear()
@@ -1050,6 +1055,7 @@ Public Class frmGraph
 
         End Select
 
+        Finally
         ' The reader is still open only on the normal path. It is Nothing when no case opened one,
         ' such as for a GraphId not handled above, in which case the chart shows just the titles
         ' left after Reset.
@@ -1060,6 +1066,7 @@ Public Class frmGraph
         ' loading.
         dt = Nothing
         dbsCon.Close()
+        End Try
 
 
     End Sub
