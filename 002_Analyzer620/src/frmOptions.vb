@@ -62,6 +62,26 @@ Public Class frmOptions
     End Sub
 
     Private Sub cmdUpdate_LinkClicked(sender As Object, e As LinkLabelLinkClickedEventArgs) Handles cmdUpdate.LinkClicked
+        ' Every number is converted and checked before anything is copied into SiteInfo, so a
+        ' rejected entry leaves the settings as they were.
+        Dim newAverageLimit, newRegendays, newPopRptDays, newPopPerLimit, newPopDelPerLimit, newLevelLimit As Integer
+        Dim newFileLimit As Long
+        Try
+            newAverageLimit = CInt(txtAverageLimit.Text)
+            newRegendays = CInt(txtRegendays.Text)
+            newPopRptDays = CInt(txtPopRptDays.Text)
+            newPopPerLimit = CInt(txtPopPerLimit.Text)
+            newPopDelPerLimit = CInt(txtPopDelPerLimit.Text)
+            newLevelLimit = CInt(txtLevelLimit.Text)
+            newFileLimit = CLng(txtFileLimit.Text)
+        Catch ex As Exception When TypeOf ex Is InvalidCastException OrElse TypeOf ex Is OverflowException
+            MessageBox.Show("Each limit and day count must be a whole number.", "Invalid Value")
+            Exit Sub
+        End Try
+        If newFileLimit > 268435455 Then
+            MessageBox.Show("File Size must be less than " & Format$(268435455, "###,###,###"), "Invalid Value for File Size Limit")
+            Exit Sub
+        End If
         ' The load handler always selects an item in every combo box, so SelectedItem is not
         ' Nothing here.
         If cboMegaByte.SelectedItem.ToString = "1024" Then
@@ -89,21 +109,14 @@ Public Class frmOptions
             RightMargin = 0.3
             LeftMargin = 0.3
         End If
-        SiteInfo.AverageLimit = CInt(txtAverageLimit.Text)
-        SiteInfo.Regendays = CInt(txtRegendays.Text)
-        SiteInfo.Poprptdays = CInt(txtPopRptDays.Text)
-        SiteInfo.PopPerLimit = CInt(txtPopPerLimit.Text)
-        SiteInfo.PopDelPerLimit = CInt(txtPopDelPerLimit.Text)
-        SiteInfo.LevelLimit = CInt(txtLevelLimit.Text)
-        ' The limit is checked only after the fields above are already copied into SiteInfo, so
-        ' rejecting it leaves those in memory and writes nothing to the file. Text that is empty
-        ' or not a number makes CInt or CLng throw.
-        If CLng(txtFileLimit.Text) > 268435455 Then
-            MessageBox.Show("File Size must be less than " & Format$(268435455, "###,###,###"), "Invalid Value for File Size Limit")
-            Exit Sub
-        Else
-            SiteInfo.FileLimit = CLng(txtFileLimit.Text)
-        End If
+        SiteInfo.AverageLimit = newAverageLimit
+        SiteInfo.Regendays = newRegendays
+        SiteInfo.Poprptdays = newPopRptDays
+        SiteInfo.PopPerLimit = newPopPerLimit
+        SiteInfo.PopDelPerLimit = newPopDelPerLimit
+        SiteInfo.LevelLimit = newLevelLimit
+        ' The limit was already checked before any field was copied into SiteInfo.
+        SiteInfo.FileLimit = newFileLimit
 
         ' A trailing backslash is always added, so an empty folder entry is saved as "\".
         SiteInfo.InputFileDir = txtInputFileDir.Text.Trim
