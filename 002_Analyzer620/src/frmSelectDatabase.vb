@@ -26,6 +26,8 @@ Public Class frmSelectDatabase
             Reader = Command.ExecuteReader
         Catch ex As System.Exception
             MessageBox.Show(ex.ToString)
+            Conn.Close()
+            Exit Sub
         End Try
         ' When HostUnion returns no rows, only the no-snapshots message stays visible. Otherwise
         ' the database list stays hidden until a host is clicked.
@@ -45,6 +47,7 @@ Public Class frmSelectDatabase
             lstHosts.Visible = False
         End If
         Reader.Close()
+        Conn.Close()
         ToolTip1.SetToolTip(lstHosts, "Click on a Host")
         ToolTip1.SetToolTip(lstDatabases, "Click on a Database")
     End Sub
@@ -78,6 +81,8 @@ Public Class frmSelectDatabase
             Reader = Command.ExecuteReader
         Catch ex As System.Exception
             MessageBox.Show(ex.ToString)
+            Conn.Close()
+            Exit Sub
         End Try
         If Reader.HasRows Then
             lstDatabases.Items.Clear()
@@ -90,10 +95,12 @@ Public Class frmSelectDatabase
             lstDatabases.Visible = True
         Else
             ' No Database Records for the Time Period were found
+            lstDatabases.Items.Clear()
             MessageBox.Show("No Database Records Found")
             Call LoginDMS("ERROR - Select Databases Hosts with not Databases")
         End If
         Reader.Close()
+        Conn.Close()
     End Sub
 
     Private Sub lstDatabases_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles lstDatabases.Click
@@ -126,6 +133,8 @@ Public Class frmSelectDatabase
                 Reader = Command.ExecuteReader
             Catch ex As System.Exception
                 MessageBox.Show(ex.ToString)
+                Conn.Close()
+                Exit Sub
             End Try
             ' A database with no snapshot of this kind gets -1 in that snapshot number, and its
             ' fields are not loaded. The same convention holds for the Popmast, Levelmast,
@@ -157,6 +166,8 @@ Public Class frmSelectDatabase
                 Reader = Command.ExecuteReader
             Catch ex As System.Exception
                 MessageBox.Show(ex.ToString)
+                Conn.Close()
+                Exit Sub
             End Try
             If Reader.HasRows Then
                 Reader.Read()
@@ -182,6 +193,8 @@ Public Class frmSelectDatabase
                 Reader = Command.ExecuteReader
             Catch ex As System.Exception
                 MessageBox.Show(ex.ToString)
+                Conn.Close()
+                Exit Sub
             End Try
             If Reader.HasRows Then
                 Reader.Read()
@@ -207,6 +220,8 @@ Public Class frmSelectDatabase
                 Reader = Command.ExecuteReader
             Catch ex As System.Exception
                 MessageBox.Show(ex.ToString)
+                Conn.Close()
+                Exit Sub
             End Try
             If Reader.HasRows Then
                 Reader.Read()
@@ -232,6 +247,8 @@ Public Class frmSelectDatabase
                 Reader = Command.ExecuteReader
             Catch ex As System.Exception
                 MessageBox.Show(ex.ToString)
+                Conn.Close()
+                Exit Sub
             End Try
             If Reader.HasRows Then
                 Reader.Read()
@@ -243,6 +260,7 @@ Public Class frmSelectDatabase
                 Reader.Close()
                 SegsNbr = -1
             End If
+            Conn.Close()
             '==================================================================================
             Command = Nothing
             PopDisplayError = False
