@@ -27,8 +27,10 @@ Public Class frmSelectMultiple
    End Sub
 
    Private Sub lstReports_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles lstReports.Click
-      ' A click on blank space below the entries leaves no selection, so nothing runs.
+      ' A click on blank space below the entries keeps the last selection, so only a click on an
+      ' entry runs a report.
       If Me.lstReports.SelectedIndex = -1 Then Exit Sub
+      If Me.lstReports.IndexFromPoint(Me.lstReports.PointToClient(Control.MousePosition)) = ListBox.NoMatches Then Exit Sub
       ' MultiType must be set before RunMultiReport, which takes no arguments.
       MultiType = Me.lstReports.SelectedIndex
       RunMultiReport()
