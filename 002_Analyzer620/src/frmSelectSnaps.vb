@@ -36,6 +36,7 @@ Public Class frmSelectSnaps
                 Catch ex As Exception
                     LoginDMS("ERROR - Consolidate " & ex.ToString)
                     MessageBox.Show("No Analyze Snapshots Were Found")
+                    conn.Close()
                     Exit Sub
                 End Try
                 If dRead.HasRows Then
@@ -70,6 +71,7 @@ Public Class frmSelectSnaps
                 Catch ex As Exception
                     LoginDMS("ERROR - Consolidate " & ex.ToString)
                     MessageBox.Show("No Stats Snapshots Were Found")
+                    conn.Close()
                     Exit Sub
                 End Try
                 If dRead.HasRows Then
@@ -100,6 +102,7 @@ Public Class frmSelectSnaps
                 Catch ex As Exception
                     LoginDMS("ERROR - Consolidate " & ex.ToString)
                     MessageBox.Show("No Level Snapshots Were Found")
+                    conn.Close()
                     Exit Sub
                 End Try
                 If dRead.HasRows Then
@@ -130,6 +133,7 @@ Public Class frmSelectSnaps
                 Catch ex As Exception
                     LoginDMS("ERROR - Consolidate " & ex.ToString)
                     MessageBox.Show("No Load Snapshots Were Found")
+                    conn.Close()
                     Exit Sub
                 End Try
                 If dRead.HasRows Then
@@ -160,6 +164,7 @@ Public Class frmSelectSnaps
                 Catch ex As Exception
                     LoginDMS("ERROR - Consolidate " & ex.ToString)
                     MessageBox.Show("No Pop Snapshots Were Found")
+                    conn.Close()
                     Exit Sub
                 End Try
                 If dRead.HasRows Then
@@ -191,6 +196,7 @@ Public Class frmSelectSnaps
                 Catch ex As Exception
                     LoginDMS("ERROR - Consolidate " & ex.ToString)
                     MessageBox.Show("No Seg Snapshots Were Found")
+                    conn.Close()
                     Exit Sub
                 End Try
                 If dRead.HasRows Then
@@ -244,6 +250,8 @@ Public Class frmSelectSnaps
             chkUpdate = comm.ExecuteNonQuery
         Catch ex As Exception
             LoginDMS("ERROR - Clear Conlist " & ex.ToString)
+            MessageBox.Show(ex.ToString)
+            conn.Close()
             Exit Sub
         End Try
         conn.Close()
@@ -277,6 +285,7 @@ Public Class frmSelectSnaps
                 Catch ex As Exception
                     LoginDMS("ERROR - Conlist Add Entry " & ex.ToString)
                     MessageBox.Show(ex.ToString)
+                    conn.Close()
                     Exit Sub
                 End Try
                 ' Only rows whose insert succeeded are counted toward the minimum of two.
@@ -324,6 +333,9 @@ Public Class frmSelectSnaps
                 chkUpdate = comm.ExecuteNonQuery
             Catch ex As Exception
                 LoginDMS("ERROR - Levels Consolidation " & ex.ToString)
+                conn.Close()
+                Application.UseWaitCursor = False
+                MessageBox.Show(ex.ToString)
                 Exit Sub
             End Try
             conn.Close()
@@ -333,6 +345,7 @@ Public Class frmSelectSnaps
         If strSubProcess = "STATS" Or strSubProcess = "ANALYZE" Then
             conn = New SqlConnection(DBConString)
             conn.Open()
+            conn.Close()
             conn = New SqlConnection(DBConString)
             conn.Open()
             ' Each procedure receives only @ConDate, so it depends on the entries placed in the
@@ -346,17 +359,22 @@ Public Class frmSelectSnaps
                 chkUpdate = comm.ExecuteNonQuery
             Catch ex As Exception
                 LoginDMS("ERROR - Stats Consolidation " & ex.ToString)
+                conn.Close()
+                Application.UseWaitCursor = False
+                MessageBox.Show(ex.ToString)
                 Exit Sub
             End Try
             conn.Close()
             conn = Nothing
             conn = New SqlConnection(DBConString)
             conn.Open()
+            conn.Close()
         End If
         'Consolidate the Segments
         If strSubProcess = "SEGS" Or strSubProcess = "ANALYZE" Then
             conn = New SqlConnection(DBConString)
             conn.Open()
+            conn.Close()
             conn = New SqlConnection(DBConString)
             conn.Open()
             comm = New SqlCommand("ConsolidateSegs", conn)
@@ -368,16 +386,21 @@ Public Class frmSelectSnaps
                 chkUpdate = comm.ExecuteNonQuery
             Catch ex As Exception
                 LoginDMS("ERROR - Segs Consolidation " & ex.ToString)
+                conn.Close()
+                Application.UseWaitCursor = False
+                MessageBox.Show(ex.ToString)
                 Exit Sub
             End Try
             conn.Close()
             conn = Nothing
             conn = New SqlConnection(DBConString)
             conn.Open()
+            conn.Close()
         End If
         If strSubProcess = "LOADING" Or strSubProcess = "ANALYZE" Then
             conn = New SqlConnection(DBConString)
             conn.Open()
+            conn.Close()
             conn = New SqlConnection(DBConString)
             conn.Open()
             comm = New SqlCommand("ConsolidateLoads", conn)
@@ -389,16 +412,21 @@ Public Class frmSelectSnaps
                 chkUpdate = comm.ExecuteNonQuery
             Catch ex As Exception
                 LoginDMS("ERROR - Loading Consolidation " & ex.ToString)
+                conn.Close()
+                Application.UseWaitCursor = False
+                MessageBox.Show(ex.ToString)
                 Exit Sub
             End Try
             conn.Close()
             conn = Nothing
             conn = New SqlConnection(DBConString)
             conn.Open()
+            conn.Close()
         End If
         If strSubProcess = "POP" Or strSubProcess = "ANALYZE" Then
             conn = New SqlConnection(DBConString)
             conn.Open()
+            conn.Close()
             conn = New SqlConnection(DBConString)
             conn.Open()
             comm = New SqlCommand("ConsolidatePops", conn)
@@ -410,12 +438,16 @@ Public Class frmSelectSnaps
                 chkUpdate = comm.ExecuteNonQuery
             Catch ex As Exception
                 LoginDMS("ERROR - Pop Consolidation " & ex.ToString)
+                conn.Close()
+                Application.UseWaitCursor = False
+                MessageBox.Show(ex.ToString)
                 Exit Sub
             End Try
             conn.Close()
             conn = Nothing
             conn = New SqlConnection(DBConString)
             conn.Open()
+            conn.Close()
         End If
         Application.UseWaitCursor = False
 
