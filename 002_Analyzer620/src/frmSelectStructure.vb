@@ -26,6 +26,7 @@ Public Class frmSelectStructure
       Dim DMSCmd As SqlCommand
       Dim Rsr As SqlDataReader = Nothing
       DMSCon = New SqlConnection(DBConString)
+      Try
       DMSCon.Open()
       DMSCmd = New SqlCommand("GetPhysicalwithDBNbr", DMSCon)
       With DMSCmd
@@ -35,8 +36,9 @@ Public Class frmSelectStructure
       Try
          Rsr = DMSCmd.ExecuteReader
       Catch ex As Exception
-         ' A failed query is only logged. Rsr stays Nothing and the list is left empty.
+         ' A failed query is logged and reported. Rsr stays Nothing and the list is left empty.
          LoginDMS("ERROR - Structures not found for Structure Select" & vbCrLf & ex.ToString) '5.1.1 added
+         MessageBox.Show("Structures could not be read." & vbCrLf & ex.Message, "Structure Select", MessageBoxButtons.OK, MessageBoxIcon.Error)
       End Try
 
       If Rsr Is Nothing OrElse Rsr.HasRows = False Then
@@ -58,9 +60,11 @@ Public Class frmSelectStructure
             End If
          Loop                                              '5.1.1 added
       End If
+      Finally
       If Rsr IsNot Nothing Then Rsr.Close()                   '5.1.1 replaced Rsr.close
       DMSCon.Close()
       Application.UseWaitCursor = False                                   '6.3.1.5            
+      End Try
    End Sub
 
    ''' <summary>
