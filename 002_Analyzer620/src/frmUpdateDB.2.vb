@@ -471,6 +471,8 @@ Partial Public Class frmUpdateDB
                 vbLf & _
                 "FETCH NEXT from C into @StrNbr, @Section, @Partitionkey, @PartitionNbr, @growth " & vbLf & _
                 "End " & vbLf & _
+                "CLOSE C " & vbLf & _
+                "DEALLOCATE C " & vbLf & _
                 "Set @Rowcount = @Rows " & vbLf & _
                 "End"
 
