@@ -578,8 +578,8 @@ Partial Public Class frmUpdateDB
             "BEGIN " & vbCrLf & _
             "SET NOCOUNT ON; " & vbCrLf & _
             "SELECT TOP 15 Pop_DBNbr, Ps_Structure_Type, Ps_StrName AS Structure, " & vbCrLf & _
-            "SUM(cast(Pop_Current_Population as bigint)) AS [Population], SUM(Pop_Deleted_Records) AS Deleted, " & vbCrLf & _
-            "SUM([Pop_DASDL_Population] - [Pop_Current_Population] - [Pop_Deleted_Records]) AS Allowed " & vbCrLf & _
+            "SUM(cast(Pop_Current_Population as bigint)) AS [Population], SUM(cast(Pop_Deleted_Records as bigint)) AS Deleted, " & vbCrLf & _
+            "SUM(cast([Pop_DASDL_Population] as bigint) - [Pop_Current_Population] - [Pop_Deleted_Records]) AS Allowed " & vbCrLf & _
             "FROM POP LEFT JOIN POPSTR ON (Pop_StrNbr = Ps_StrNbr) AND (POP_DBNbr = Ps_DBNbr) " & vbCrLf & _
             "AND (POP_DASDL_Population) > 0 GROUP BY POP_DBNbr, Ps_StrName, Ps_Structure_Type " & vbCrLf & _
             "HAVING ((sum(cast(Pop_Current_Population as bigint))>0) AND ((POP_DBNbr)=@PopNbr) AND ((Ps_Structure_Type)='D')) " & vbCrLf & _
