@@ -156,9 +156,9 @@ Partial Public Class frmUpdateDB
                 "BEGIN " & vbCr & vbLf &
                 "SET NOCOUNT ON; " & vbCr & vbLf &
                 "SELECT TOP 15 Pop_DBNbr, Ps_Structure_Type, Ps_StrName AS Structure, " & vbCr & vbLf &
-                "SUM(cast(Pop_Current_Population as bigint)) AS [Population], SUM(Pop_Deleted_Records) AS Deleted, " &
+                "SUM(cast(Pop_Current_Population as bigint)) AS [Population], SUM(cast(Pop_Deleted_Records as bigint)) AS Deleted, " &
                 vbCr & vbLf &
-                "SUM([Pop_DASDL_Population] - [Pop_Current_Population] - [Pop_Deleted_Records]) AS Allowed " & vbCr & vbLf &
+                "SUM(cast([Pop_DASDL_Population] as bigint) - [Pop_Current_Population] - [Pop_Deleted_Records]) AS Allowed " & vbCr & vbLf &
                 "FROM POP LEFT JOIN POPSTR ON (Pop_StrNbr = Ps_StrNbr) AND (POP_DBNbr = Ps_DBNbr) " & vbCr & vbLf &
                 "AND (POP_DASDL_Population) > 0 GROUP BY POP_DBNbr, Ps_StrName, Ps_Structure_Type " & vbCr & vbLf &
                 "HAVING ((sum(cast(Pop_Current_Population as bigint))>0) AND ((POP_DBNbr)=@PopNbr) AND ((Ps_Structure_Type)='D')) " &
@@ -497,8 +497,8 @@ Partial Public Class frmUpdateDB
             SqlCmd = Nothing
 
             CurrMethod = "Patch 31 Update 11"
-            ' Returns the percent used as a float. When @PopIncrVal is positive and @UsePopIncr is
-            ' 1, the divisor is @MaxPop: 500 of 2000 gives 25.0. Otherwise the divisor is
+            ' Returns the percent used as a float. When @PopIncrVal and @MaxPop are positive and
+            ' @UsePopIncr is 1, the divisor is @MaxPop: 500 of 2000 gives 25.0. Otherwise the divisor is
             ' @DASDL_Pop when it is positive: 300 of 1200 gives 25.0. When @DASDL_Pop is 0 or
             ' less, the result is 0. @CurrPop stays Int while both divisors are BigInt.
             SQLQuery =
@@ -515,7 +515,7 @@ Partial Public Class frmUpdateDB
                 $"AS " & vbLf &
                 $"BEGIN" & vbLf &
                 $"{vbTab}DECLARE @PerUsed as float " & vbLf &
-                $"{vbTab}IF @PopIncrVal > 0 AND @UsePopIncr = 1 " & vbLf &
+                $"{vbTab}IF @PopIncrVal > 0 AND @UsePopIncr = 1 AND @MaxPop > 0 " & vbLf &
                 $"{vbTab}BEGIN " & vbLf &
                 $"{vbTab}{vbTab}Set @PerUsed =  cast(@CurrPop as float)  /  cast(@MaxPop as float) * 100 " & vbLf &
                 $"{vbTab}END " & vbLf &
