@@ -179,14 +179,16 @@ Partial Public Class frmUpdateDB
                 ' row is read. SetDBLevel writes to that same column on record 1.
                 DBLevel = dt.Rows(0).Item("Si_SiteName").ToString()
             Else
-                ' With no rows, or with any exception below (including a missing GetSiteInfo), the
-                ' fallback level is used. It is then compared against the minimum like any level
-                ' read from the table.
+                ' With no rows, the fallback level is used. It is then compared against the minimum
+                ' like any level read from the table. An exception below stops the update instead.
                 DBLevel = "12.1.0.0"
             End If
             DBReader.Close()
         Catch ex As Exception
-            DBLevel = "12.1.0.0"
+            ErrorLogger("GetSiteInfo exception " & ex.ToString())
+            ListBoxError("Reading the DB Level caused an error")
+            cmdExit.Visible = True      ' Allow Exit
+            Exit Sub
         End Try
 
         msg = "DB Current Level: " & DBLevel
@@ -249,10 +251,11 @@ Partial Public Class frmUpdateDB
             End If
             ' The level is recorded only after its patch succeeds. A failed step is therefore
             ' retried on the next run, while completed steps are skipped. A failure inside
-            ' SetDBLevel is only reported in the list and does not stop later steps.
+            ' SetDBLevel also stops later steps.
             If Not PatchUpdateError Then
                 SetDBLevel(UpdateDBLevel)
-            Else
+            End If
+            If PatchUpdateError Then
                 ErrorLogger(UpdateErrorMsg)
                 cmdExit.Visible = True      ' Allow Exit
                 Exit Sub
@@ -271,7 +274,8 @@ Partial Public Class frmUpdateDB
             End If
             If Not PatchUpdateError Then
                 SetDBLevel(UpdateDBLevel)
-            Else
+            End If
+            If PatchUpdateError Then
                 ErrorLogger(UpdateErrorMsg)
                 cmdExit.Visible = True      ' Allow Exit
                 Exit Sub
@@ -290,7 +294,8 @@ Partial Public Class frmUpdateDB
             End If
             If Not PatchUpdateError Then
                 SetDBLevel(UpdateDBLevel)
-            Else
+            End If
+            If PatchUpdateError Then
                 ErrorLogger(UpdateErrorMsg)
                 cmdExit.Visible = True      ' Allow Exit
                 Exit Sub
@@ -312,7 +317,8 @@ Partial Public Class frmUpdateDB
             End If
             If Not PatchUpdateError Then
                 SetDBLevel(UpdateDBLevel)
-            Else
+            End If
+            If PatchUpdateError Then
                 ErrorLogger(UpdateErrorMsg)
                 cmdExit.Visible = True      ' Allow Exit
                 Exit Sub
@@ -334,7 +340,8 @@ Partial Public Class frmUpdateDB
             End If
             If Not PatchUpdateError Then
                 SetDBLevel(UpdateDBLevel)
-            Else
+            End If
+            If PatchUpdateError Then
                 ErrorLogger(UpdateErrorMsg)
                 cmdExit.Visible = True      ' Allow Exit
                 Exit Sub
@@ -356,7 +363,8 @@ Partial Public Class frmUpdateDB
             End If
             If Not PatchUpdateError Then
                 SetDBLevel(UpdateDBLevel)
-            Else
+            End If
+            If PatchUpdateError Then
                 ErrorLogger(UpdateErrorMsg)
                 cmdExit.Visible = True      ' Allow Exit
                 Exit Sub
@@ -378,7 +386,8 @@ Partial Public Class frmUpdateDB
             End If
             If Not PatchUpdateError Then
                 SetDBLevel(UpdateDBLevel)
-            Else
+            End If
+            If PatchUpdateError Then
                 ErrorLogger(UpdateErrorMsg)
                 cmdExit.Visible = True      ' Allow Exit
                 Exit Sub
@@ -400,7 +409,8 @@ Partial Public Class frmUpdateDB
             End If
             If Not PatchUpdateError Then
                 SetDBLevel(UpdateDBLevel)
-            Else
+            End If
+            If PatchUpdateError Then
                 ErrorLogger(UpdateErrorMsg)
                 cmdExit.Visible = True      ' Allow Exit
                 Exit Sub
@@ -422,7 +432,8 @@ Partial Public Class frmUpdateDB
             End If
             If Not PatchUpdateError Then
                 SetDBLevel(UpdateDBLevel)
-            Else
+            End If
+            If PatchUpdateError Then
                 ErrorLogger(UpdateErrorMsg)
                 cmdExit.Visible = True      ' Allow Exit
                 Exit Sub
@@ -444,7 +455,8 @@ Partial Public Class frmUpdateDB
             End If
             If Not PatchUpdateError Then
                 SetDBLevel(UpdateDBLevel)
-            Else
+            End If
+            If PatchUpdateError Then
                 ErrorLogger(UpdateErrorMsg)
                 cmdExit.Visible = True      ' Allow Exit
                 Exit Sub
@@ -466,7 +478,8 @@ Partial Public Class frmUpdateDB
             End If
             If Not PatchUpdateError Then
                 SetDBLevel(UpdateDBLevel)
-            Else
+            End If
+            If PatchUpdateError Then
                 ErrorLogger(UpdateErrorMsg)
                 cmdExit.Visible = True      ' Allow Exit
                 Exit Sub
@@ -488,7 +501,8 @@ Partial Public Class frmUpdateDB
             End If
             If Not PatchUpdateError Then
                 SetDBLevel(UpdateDBLevel)
-            Else
+            End If
+            If PatchUpdateError Then
                 ErrorLogger(UpdateErrorMsg)
                 cmdExit.Visible = True      ' Allow Exit
                 Exit Sub
@@ -517,7 +531,8 @@ Partial Public Class frmUpdateDB
             End If
             If Not PatchUpdateError Then
                 SetDBLevel(UpdateDBLevel)
-            Else
+            End If
+            If PatchUpdateError Then
                 ErrorLogger(UpdateErrorMsg)
                 cmdExit.Visible = True      ' Allow Exit
                 Exit Sub
@@ -538,6 +553,11 @@ Partial Public Class frmUpdateDB
                 msg = UpdateErrorMsg2 + " caused an error"
                 ListBoxError(msg)
             End If
+            If PatchUpdateError Then
+                ErrorLogger(UpdateErrorMsg)
+                cmdExit.Visible = True      ' Allow Exit
+                Exit Sub
+            End If
 
             Patch_25()
             If Not PatchUpdateError Then
@@ -549,7 +569,8 @@ Partial Public Class frmUpdateDB
 
             If Not PatchUpdateError Then
                 SetDBLevel(UpdateDBLevel)
-            Else
+            End If
+            If PatchUpdateError Then
                 ErrorLogger(UpdateErrorMsg)
                 cmdExit.Visible = True      ' Allow Exit
                 Exit Sub
@@ -571,7 +592,8 @@ Partial Public Class frmUpdateDB
             End If
             If Not PatchUpdateError Then
                 SetDBLevel(UpdateDBLevel)
-            Else
+            End If
+            If PatchUpdateError Then
                 ErrorLogger(UpdateErrorMsg)
                 cmdExit.Visible = True      ' Allow Exit
                 Exit Sub
@@ -593,7 +615,8 @@ Partial Public Class frmUpdateDB
             End If
             If Not PatchUpdateError Then
                 SetDBLevel(UpdateDBLevel)
-            Else
+            End If
+            If PatchUpdateError Then
                 ErrorLogger(UpdateErrorMsg)
                 cmdExit.Visible = True      ' Allow Exit
                 Exit Sub
@@ -618,7 +641,8 @@ Partial Public Class frmUpdateDB
             End If
             If Not PatchUpdateError Then
                 SetDBLevel(UpdateDBLevel)
-            Else
+            End If
+            If PatchUpdateError Then
                 ErrorLogger(UpdateErrorMsg)
                 cmdExit.Visible = True      ' Allow Exit
                 Exit Sub
@@ -640,7 +664,8 @@ Partial Public Class frmUpdateDB
             End If
             If Not PatchUpdateError Then
                 SetDBLevel(UpdateDBLevel)
-            Else
+            End If
+            If PatchUpdateError Then
                 ErrorLogger(UpdateErrorMsg)
                 cmdExit.Visible = True      ' Allow Exit
                 Exit Sub
@@ -663,7 +688,8 @@ Partial Public Class frmUpdateDB
             End If
             If Not PatchUpdateError Then
                 SetDBLevel(UpdateDBLevel)
-            Else
+            End If
+            If PatchUpdateError Then
                 ErrorLogger(UpdateErrorMsg)
                 cmdExit.Visible = True      ' Allow Exit
                 Exit Sub
@@ -685,7 +711,8 @@ Partial Public Class frmUpdateDB
             End If
             If Not PatchUpdateError Then
                 SetDBLevel(UpdateDBLevel)
-            Else
+            End If
+            If PatchUpdateError Then
                 ErrorLogger(UpdateErrorMsg)
                 cmdExit.Visible = True      ' Allow Exit
                 Exit Sub
@@ -707,7 +734,8 @@ Partial Public Class frmUpdateDB
             End If
             If Not PatchUpdateError Then
                 SetDBLevel(UpdateDBLevel)
-            Else
+            End If
+            If PatchUpdateError Then
                 ErrorLogger(UpdateErrorMsg)
                 cmdExit.Visible = True      ' Allow Exit
                 Exit Sub
@@ -730,7 +758,8 @@ Partial Public Class frmUpdateDB
             End If
             If Not PatchUpdateError Then
                 SetDBLevel(UpdateDBLevel)
-            Else
+            End If
+            If PatchUpdateError Then
                 ErrorLogger(UpdateErrorMsg)
                 cmdExit.Visible = True      ' Allow Exit
                 Exit Sub
@@ -752,7 +781,8 @@ Partial Public Class frmUpdateDB
             End If
             If Not PatchUpdateError Then
                 SetDBLevel(UpdateDBLevel)
-            Else
+            End If
+            If PatchUpdateError Then
                 ErrorLogger(UpdateErrorMsg)
                 cmdExit.Visible = True      ' Allow Exit
                 Exit Sub
@@ -774,7 +804,8 @@ Partial Public Class frmUpdateDB
             End If
             If Not PatchUpdateError Then
                 SetDBLevel(UpdateDBLevel)
-            Else
+            End If
+            If PatchUpdateError Then
                 ErrorLogger(UpdateErrorMsg)
                 cmdExit.Visible = True      ' Allow Exit
                 Exit Sub
@@ -803,6 +834,8 @@ Partial Public Class frmUpdateDB
 
         If Not PatchUpdateError Then
             SetDBLevel("13.0.0.37")     ' Set to Base DBLevel
+        End If
+        If Not PatchUpdateError Then
             DBLevel = UpdateDBLevel
         Else
             ErrorLogger(UpdateErrorMsg)
@@ -836,13 +869,16 @@ Partial Public Class frmUpdateDB
             .Parameters.AddWithValue("@PatchNumber", If(PatchNumber, ""))
         End With
 
-        ' On failure the exception is shown and the method returns, but PatchUpdateError is not
-        ' set. The caller cannot tell this call failed.
+        ' On failure the exception is shown, PatchUpdateError is set and the method returns, so
+        ' the caller can tell this call failed.
         Try
             rows = DBCmd.ExecuteNonQuery()
         Catch ex As Exception
             MessageBox.Show(ex.ToString())
             ListBox1.Items.Add("DB Level Set Exception")
+            PatchUpdateError = True
+            UpdateErrorMsg = "DB Level Set " & PatchNumber & vbCrLf & ex.ToString()
+            UpdateErrorMsg2 = "DB Level Set " & PatchNumber
             Return
         End Try
 
