@@ -168,7 +168,7 @@ Public Class frmViewSet
                 LoginDMS("ERROR - View Set")
                 LoginDMS(ex.ToString)
             End Try
-            myReader.Close()
+            If myReader IsNot Nothing Then myReader.Close()
             myConn.Close()
             myCmd = Nothing
             row = Nothing
@@ -220,7 +220,7 @@ Public Class frmViewSet
                 LoginDMS("ERROR - View Set")
                 LoginDMS(ex.ToString)
             End Try
-            myReader.Close()
+            If myReader IsNot Nothing Then myReader.Close()
             myConn.Close()
             myCmd = Nothing
         End If
@@ -302,7 +302,7 @@ Public Class frmViewSet
             LoginDMS("ERROR - View Structures")
             LoginDMS(ex.ToString)
         End Try
-        myReader.Close()
+        If myReader IsNot Nothing Then myReader.Close()
         myConn.Close()
         myCmd = Nothing
 
