@@ -803,8 +803,8 @@ Partial Module Globals
 
         Dim HourRate As Double
 
-        Dim tempCurVal As Single
-        Dim tempLastVal As Single
+        Dim tempCurVal As Double
+        Dim tempLastVal As Double
 
         Dim AlertTrue As Boolean = False
 
@@ -919,11 +919,8 @@ Partial Module Globals
 
                                         Else
                                             'Process Rate Alert
-                                            tempLastVal = CSng(rValue)
-                                            ' Single holds whole numbers exactly only up to
-                                            ' 16,777,216, so the difference between large counters
-                                            ' is rounded.
-                                            tempCurVal = (CSng(NewValue) - tempLastVal)
+                                            tempLastVal = CDbl(rValue)
+                                            tempCurVal = (CDbl(NewValue) - tempLastVal)
                                             ' Scales the change to one hour using alElapseTime,
                                             ' not the stored LastTime. A rise of 120 over 30
                                             ' minutes (1,800,000 ms) gives 120 / 1,800,000 *
@@ -971,10 +968,10 @@ Partial Module Globals
                                         Else
 
                                             'Process Delta Alert
-                                            tempLastVal = CSng(rValue)
-                                            tempCurVal = (CSng(NewValue) - tempLastVal)
-                                            ' tempCurVal is a Single, so Alert_Test takes its
-                                            ' Single branch and converts TestValue with CSng.
+                                            tempLastVal = CDbl(rValue)
+                                            tempCurVal = (CDbl(NewValue) - tempLastVal)
+                                            ' tempCurVal is a Double, so Alert_Test takes its
+                                            ' Double branch and converts TestValue with CDbl.
                                             AlertTrue = Alert_Test(Condition, tempCurVal, rValue2)
 
                                             If AlertTrue Then
@@ -1091,8 +1088,8 @@ Partial Module Globals
 
                                         Else
                                             'Process Rate Alert
-                                            tempLastVal = CSng(rValue)
-                                            tempCurVal = (CSng(NewValue) - tempLastVal)
+                                            tempLastVal = CDbl(rValue)
+                                            tempCurVal = (CDbl(NewValue) - tempLastVal)
                                             HourRate = tempCurVal / alElapseTime.TotalMilliseconds
                                             HourRate = HourRate * 60 * 60 * 1000
                                             AlertTrue = Alert_Test(Condition, HourRate, rValue2)
@@ -1131,8 +1128,8 @@ Partial Module Globals
                                         Else
 
                                             'Process Delta Alert
-                                            tempLastVal = CSng(rValue)
-                                            tempCurVal = (CSng(NewValue) - tempLastVal)
+                                            tempLastVal = CDbl(rValue)
+                                            tempCurVal = (CDbl(NewValue) - tempLastVal)
                                             AlertTrue = Alert_Test(Condition, tempCurVal, rValue2)
 
                                             If AlertTrue Then
@@ -1249,8 +1246,8 @@ Partial Module Globals
 
                                         Else
                                             'Process Rate Alert
-                                            tempLastVal = CSng(rValue)
-                                            tempCurVal = (CSng(NewValue) - tempLastVal)
+                                            tempLastVal = CDbl(rValue)
+                                            tempCurVal = (CDbl(NewValue) - tempLastVal)
                                             HourRate = tempCurVal / alElapseTime.TotalMilliseconds
                                             HourRate = HourRate * 60 * 60 * 1000
                                             AlertTrue = Alert_Test(Condition, HourRate, rValue2)
@@ -1290,8 +1287,8 @@ Partial Module Globals
                                         Else
 
                                             'Process Delta Alert
-                                            tempLastVal = CSng(rValue)
-                                            tempCurVal = (CSng(NewValue) - tempLastVal)
+                                            tempLastVal = CDbl(rValue)
+                                            tempCurVal = (CDbl(NewValue) - tempLastVal)
                                             AlertTrue = Alert_Test(Condition, tempCurVal, rValue2)
 
                                             If AlertTrue Then
@@ -1405,8 +1402,8 @@ Partial Module Globals
 
                                         Else
                                             'Process Rate Alert
-                                            tempLastVal = CSng(rValue)
-                                            tempCurVal = (CSng(NewValue) - tempLastVal)
+                                            tempLastVal = CDbl(rValue)
+                                            tempCurVal = (CDbl(NewValue) - tempLastVal)
                                             HourRate = tempCurVal / alElapseTime.TotalMilliseconds
                                             HourRate = HourRate * 60 * 60 * 1000
                                             AlertTrue = Alert_Test(Condition, HourRate, rValue2)
@@ -1446,8 +1443,8 @@ Partial Module Globals
                                         Else
 
                                             'Process Delta Alert
-                                            tempLastVal = CSng(rValue)
-                                            tempCurVal = (CSng(NewValue) - tempLastVal)
+                                            tempLastVal = CDbl(rValue)
+                                            tempCurVal = (CDbl(NewValue) - tempLastVal)
                                             AlertTrue = Alert_Test(Condition, tempCurVal, rValue2)
 
                                             If AlertTrue Then
@@ -2966,7 +2963,7 @@ EndProcess:
                                             'Set Current Value and Time
                                             am38.LastValue = NewValue
                                             am38.LastTime = GraphCurrentTime
-                                            le.Value_311(e) = am38
+                                            le.Value_311(mElement) = am38
 
                                         Else
 
