@@ -330,7 +330,7 @@ Class DBStructure
             Return m_Struct_AddressCheck
         End Get
         Set(ByVal Value As Boolean)
-            m_Struct_AddressCheck = False
+            m_Struct_AddressCheck = Value
         End Set
     End Property
 
