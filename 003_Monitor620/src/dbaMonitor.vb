@@ -265,11 +265,11 @@ Public Class dbaMONITOR
 
         ' Declare needed local variables for alert processing
         Dim r As Object                 ' Used for value returned from monitored element
-        ' Single stores whole numbers exactly only up to 16,777,216. Larger counters are rounded
+        ' Double stores whole numbers exactly up to 2^53, so large counters keep their precision
         ' when LastValue and r are converted, before the difference is taken.
         Dim s As Object                 ' Used for an alerts trigger value
-        Dim t As Single                 ' Used for running double conversions
-        Dim u As Single                 ' Used for running double conversions
+        Dim t As Double                 ' Used for running double conversions
+        Dim u As Double                 ' Used for running double conversions
         Dim v As Double                 ' Used for running double conversions
         Dim dbstat As frmDBStatus = Nothing
         Dim rdbstat As frmRDBStatus = Nothing
@@ -337,6 +337,7 @@ Public Class dbaMONITOR
 
             ' Stop the timer to prevent admin processing anomolies
             Timer1.Stop()
+            Try
 
             ' Use local variables to try and prevent someone moving the monitor ahead in time and 
             ' expecting a timer alert to process
@@ -417,15 +418,15 @@ Public Class dbaMONITOR
                                     Case "Per Hour"
                                         ' The first sample only stores a baseline. No test happens
                                         ' until the next pass. LastValue is kept as text and read
-                                        ' back with Single.Parse under the same culture.
+                                        ' back with Double.Parse under the same culture.
                                         If IsDBNull(myrow.Item("LastValue")) Then
                                             myrow.Item("LastValue") = r.ToString
                                         Else
                                             ' Per Hour example: LastValue 1000, current 1600,
                                             ' 300,000 ms elapsed gives u = 600 and v = 600 /
                                             ' 300,000 × 3,600,000 = 7,200 per hour.
-                                            t = Single.Parse(myrow.Item("LastValue").ToString)
-                                            u = CType(r, Single) - t
+                                            t = Double.Parse(myrow.Item("LastValue").ToString)
+                                            u = CType(r, Double) - t
                                             ' U represents the changes in values in the elapsed time since 
                                             ' the last sample (in Milliseconds) so need to extrapolate that to
                                             ' an hour by multiplying it by 3,600,000 which is the number of
@@ -452,10 +453,10 @@ Public Class dbaMONITOR
                                         If IsDBNull(myrow.Item("LastValue")) Then
                                             myrow.Item("LastValue") = r.ToString
                                         Else
-                                            t = Single.Parse(myrow.Item("LastValue").ToString)
+                                            t = Double.Parse(myrow.Item("LastValue").ToString)
                                             ' Delta example: LastValue 1000 and current 1600 give
                                             ' u = 600. A counter that drops gives a negative u.
-                                            u = CType(r, Single) - t
+                                            u = CType(r, Double) - t
                                             ' U represents the changes in values in the elapsed time since the last sample
                                             Condition_Met = Alert_Test(mytitle2, u, s)
                                             If Condition_Met Then
@@ -587,8 +588,8 @@ Public Class dbaMONITOR
                                                 If IsDBNull(myrow.Item("LastValue")) Then
                                                     myrow.Item("LastValue") = r.ToString
                                                 Else
-                                                    t = Single.Parse(myrow.Item("LastValue").ToString)
-                                                    u = CType(r, Single) - t
+                                                    t = Double.Parse(myrow.Item("LastValue").ToString)
+                                                    u = CType(r, Double) - t
                                                     ' U represents the changes in values in the elapsed time since 
                                                     ' the last sample (in Milliseconds) so need to extrapolate that to
                                                     ' an hour by multiplying it by 3,600,000 which is the number of
@@ -613,8 +614,8 @@ Public Class dbaMONITOR
                                                 If IsDBNull(myrow.Item("LastValue")) Then
                                                     myrow.Item("LastValue") = r.ToString
                                                 Else
-                                                    t = Single.Parse(myrow.Item("LastValue").ToString)
-                                                    u = CType(r, Single) - t
+                                                    t = Double.Parse(myrow.Item("LastValue").ToString)
+                                                    u = CType(r, Double) - t
                                                     ' U represents the changes in values in the elapsed time since the last sample
                                                     RDBCondition_Met = Alert_Test(mytitle2, u, s)
                                                     If RDBCondition_Met Then
@@ -654,6 +655,13 @@ Public Class dbaMONITOR
                     admActive = True
                 End If
             End If
+            Catch exp As Exception
+                Globals.ExceptionLogger(exp)
+                If admTemp Then
+                    admTemp = False
+                    admActive = True
+                End If
+            End Try
             ' Restart the timer
             Timer1.Start()
         End If
@@ -723,6 +731,7 @@ Public Class dbaMONITOR
 
             ' Stop the timer to prevent admin processing anomolies
             Timer1.Stop()
+            Try
 
             ' Use local variables to try and prevent someone moving the monitor ahead in time and 
             ' expecting a timer graph update to process
@@ -781,8 +790,8 @@ Public Class dbaMONITOR
                                             If IsDBNull(myrow.Item("LastValue")) Then
                                                 myrow.Item("LastValue") = r.ToString
                                             Else
-                                                t = Single.Parse(myrow.Item("LastValue").ToString)
-                                                u = CType(r, Single) - t
+                                                t = Double.Parse(myrow.Item("LastValue").ToString)
+                                                u = CType(r, Double) - t
                                                 ' U represents the changes in values in the elapsed time since 
                                                 ' the last sample (in Milliseconds) so need to extrapolate that to
                                                 ' an hour by multiplying it by 3,600,000 which is the number of
@@ -798,8 +807,8 @@ Public Class dbaMONITOR
                                             If IsDBNull(myrow.Item("LastValue")) Then
                                                 myrow.Item("LastValue") = r.ToString
                                             Else
-                                                t = Single.Parse(myrow.Item("LastValue").ToString)
-                                                u = CType(r, Single) - t
+                                                t = Double.Parse(myrow.Item("LastValue").ToString)
+                                                u = CType(r, Double) - t
                                                 GraphItemValues(graphcol) = u
                                                 ' Don't forget to update the last value
                                                 myrow.Item("LastValue") = r.ToString
@@ -862,8 +871,8 @@ Public Class dbaMONITOR
                                                 If IsDBNull(myrow.Item("LastValue")) Then
                                                     myrow.Item("LastValue") = r.ToString
                                                 Else
-                                                    t = Single.Parse(myrow.Item("LastValue").ToString)
-                                                    u = CType(r, Single) - t
+                                                    t = Double.Parse(myrow.Item("LastValue").ToString)
+                                                    u = CType(r, Double) - t
                                                     ' U represents the changes in values in the elapsed time since 
                                                     ' the last sample (in Milliseconds) so need to extrapolate that to
                                                     ' an hour by multiplying it by 3,600,000 which is the number of
@@ -877,8 +886,8 @@ Public Class dbaMONITOR
                                                 If IsDBNull(myrow.Item("LastValue")) Then
                                                     myrow.Item("LastValue") = r.ToString
                                                 Else
-                                                    t = Single.Parse(myrow.Item("LastValue").ToString)
-                                                    u = CType(r, Single) - t
+                                                    t = Double.Parse(myrow.Item("LastValue").ToString)
+                                                    u = CType(r, Double) - t
                                                     GraphItemValues(graphcol) = u
                                                     ' Don't forget to update the last value
                                                     myrow.Item("LastValue") = r.ToString
@@ -909,6 +918,13 @@ Public Class dbaMONITOR
                     admActive = True
                 End If
             End If
+            Catch exp As Exception
+                Globals.ExceptionLogger(exp)
+                If admTemp Then
+                    admTemp = False
+                    admActive = True
+                End If
+            End Try
             ' Restart the timer
             Timer1.Start()
         End If
