@@ -1,5 +1,6 @@
 Public Class frmAddAlert
     Private EditRow As DataRow
+    Private EditError As Boolean = False
 
     Private Sub frmAddAlert_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' The lists are filled before the edit fields are loaded, since the DropDownList combos
@@ -46,6 +47,7 @@ Public Class frmAddAlert
                     TT.SetToolTip(btnAdd, "Click to Save Edit")
                     TT.SetToolTip(btnCancel, "Click to Cancel Edit")
                 Catch ex As Exception
+                    EditError = True
                     MsgBox(ex.Message)
                 End Try
         End Select
@@ -105,6 +107,7 @@ Public Class frmAddAlert
         If MyError Then
             Exit Sub
         End If
+        If EditError Then Exit Sub
         Dim currentRow As DataRow
         Select Case AlertAdd
             Case 0
@@ -134,9 +137,9 @@ Public Class frmAddAlert
                     currentRow = MyDataSet.Tables("Alerts").Rows(I%)
                     ' Columns 0 to 3 are compared by position, so the table must keep Host,
                     ' UserName, Database and Family as its first four columns.
-                    If currentRow(0).ToString = SelectedHost And currentRow(1).ToString = SelectedUsercode And currentRow(2).ToString = SelectedName And currentRow(3).ToString = SelectedFamily And currentRow("Element").ToString = cboElement.Text Then
+                    If currentRow(0).ToString = SelectedHost.ToUpper And currentRow(1).ToString = SelectedUsercode.ToUpper And currentRow(2).ToString = SelectedName.ToUpper And currentRow(3).ToString = SelectedFamily.ToUpper And currentRow("Element").ToString = cboElement.Text Then
                         ' duplicate check level and structure (if needed)
-                        If currentRow("Level").ToString = "Database" Then
+                        If currentRow("Level").ToString = cboLevel.Text And cboLevel.Text <> "Structure" Then
                             ' duplicate
                             MessageBox.Show("Duplicate Alert Element, Not Added", "Duplicate Entry", MessageBoxButtons.OK, MessageBoxIcon.Error)
                             ' In the add case the new row is not in the table yet, so
@@ -144,7 +147,7 @@ Public Class frmAddAlert
                             MyDataSet.Tables("Alerts").RejectChanges()
                             Exit Sub
                         End If
-                        If currentRow("Level").ToString = "Structure" And currentRow("Structure").ToString = cboStructure.Text Then
+                        If currentRow("Level").ToString = "Structure" And cboLevel.Text = "Structure" And currentRow("Structure").ToString = cboStructure.Text Then
                             ' duplicate
                             MessageBox.Show("Duplicate Alert Element, Not Added", "Duplicate Entry", MessageBoxButtons.OK, MessageBoxIcon.Error)
                             MyDataSet.Tables("Alerts").RejectChanges()
@@ -183,9 +186,9 @@ Public Class frmAddAlert
                 For I% = 0 To MyDataSet.Tables("Alerts").Rows.Count - 1
                     currentRow = MyDataSet.Tables("Alerts").Rows(I%)
                     ' The row being edited is skipped by AlertID so it does not match itself.
-                    If currentRow(0).ToString = SelectedHost And currentRow(1).ToString = SelectedUsercode And currentRow(2).ToString = SelectedName And currentRow(3).ToString = SelectedFamily And currentRow("Element").ToString = cboElement.Text And CInt(currentRow("AlertID")) <> EditingRow Then
+                    If currentRow(0).ToString = SelectedHost.ToUpper And currentRow(1).ToString = SelectedUsercode.ToUpper And currentRow(2).ToString = SelectedName.ToUpper And currentRow(3).ToString = SelectedFamily.ToUpper And currentRow("Element").ToString = cboElement.Text And CInt(currentRow("AlertID")) <> EditingRow Then
                         ' duplicate check level and structure (if needed)
-                        If currentRow("Level").ToString = "Database" Then
+                        If currentRow("Level").ToString = cboLevel.Text And cboLevel.Text <> "Structure" Then
                             ' duplicate
                             MessageBox.Show("Duplicate Alert Element, Not Added", "Duplicate Entry", MessageBoxButtons.OK, MessageBoxIcon.Error)
                             ' RejectChanges reverts the values written into MyRow above. This is
@@ -194,7 +197,7 @@ Public Class frmAddAlert
                             MyDataSet.Tables("Alerts").RejectChanges()
                             Exit Sub
                         End If
-                        If currentRow("Level").ToString = "Structure" And currentRow("Structure").ToString = cboStructure.Text Then
+                        If currentRow("Level").ToString = "Structure" And cboLevel.Text = "Structure" And currentRow("Structure").ToString = cboStructure.Text Then
                             ' duplicate
                             MessageBox.Show("Duplicate Alert Element, Not Added", "Duplicate Entry", MessageBoxButtons.OK, MessageBoxIcon.Error)
                             MyDataSet.Tables("Alerts").RejectChanges()
@@ -308,7 +311,7 @@ Public Class frmAddAlert
             cboRate.Items.Add("Value")
             Exit Sub
         End If
-        ' Any level other than Database, RDB included, looks its element up in MonStruct.
+        ' The RDB level looks its element up in MonRDB, any other level except Database in MonStruct.
         If cboLevel.Text = "Database" Then
             I = MonDB.IndexOfKey(cboElement.Text)
             If I = -1 Then
@@ -329,12 +332,20 @@ Public Class frmAddAlert
                 End If
             End If
         Else
-            I = MonStruct.IndexOfKey(cboElement.Text)
+            If cboLevel.Text = "RDB" Then
+                I = MonRDB.IndexOfKey(cboElement.Text)
+            Else
+                I = MonStruct.IndexOfKey(cboElement.Text)
+            End If
             If I = -1 Then
                 cboRate.Items.Clear()
                 cboRate.Items.Add("Value")
             Else
-                MyElem = MonStruct.GetByIndex(I)
+                If cboLevel.Text = "RDB" Then
+                    MyElem = MonRDB.GetByIndex(I)
+                Else
+                    MyElem = MonStruct.GetByIndex(I)
+                End If
                 If MyElem.ValueOnly = 0 Then
                     cboRate.Items.Clear()
                     cboRate.Items.Add("Value")
