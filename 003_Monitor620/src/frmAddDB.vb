@@ -107,6 +107,7 @@ Public Class frmAddDB
 
 
                 MyRow = MyDataSet.Tables("Databases").Rows(EditingRow)
+                MyRow.BeginEdit()
                 MyRow.Item("DBHost") = txtHost.Text.ToUpper
                 MyRow.Item("DBUsercode") = txtUserCode.Text.ToUpper
                 MyRow.Item("DBName") = txtName.Text.ToUpper
@@ -121,6 +122,13 @@ Public Class frmAddDB
                     txtRDBFunc.Text = ""
                 End If
                 MyRow.Item("RDBLibFunctionName") = txtRDBFunc.Text.ToUpper
+                Try
+                    MyRow.EndEdit()
+                Catch ex As ConstraintException
+                    MyRow.CancelEdit()
+                    MessageBox.Show("Duplicate Database, Not Updated", "Duplicate Entry")
+                    Exit Sub
+                End Try
                 ' This marks every row in the table as unchanged, not just the edited one.
                 MyDataSet.Tables("Databases").AcceptChanges()
         End Select
