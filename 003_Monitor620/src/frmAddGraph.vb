@@ -73,6 +73,7 @@ Public Class frmAddGraph
                     Me.TT.SetToolTip(Me.btnAdd, "Click to Save Edit")
                     Me.TT.SetToolTip(Me.btnCancel, "Click to Cancel Edit")
                 Catch ex As Exception
+                    EditError = True
                     MsgBox(ex.Message)
                 End Try
 
@@ -155,17 +156,16 @@ Public Class frmAddGraph
                     Tmp = MyDataSet.Tables("Graphs").Rows(i)
                     ' Columns 0 to 3 are taken to be Host, UserName, Database and Family, in the
                     ' same order they are written above.
-                    If Tmp.Item(0).ToString = Globals.SelectedHost And Tmp.Item(1).ToString = SelectedUsercode And Tmp.Item(2).ToString = SelectedName And Tmp.Item(3).ToString = SelectedFamily And Tmp.Item("Element").ToString = cboElement.Text Then
-                        ' A Database-level row clashes on element alone; a Structure-level row
-                        ' clashes only on the same structure too. RDB rows match neither branch
-                        ' and are never refused here.
-                        If Tmp.Item("Level").ToString = "Database" Then
+                    If Tmp.Item(0).ToString = Globals.SelectedHost.ToUpper And Tmp.Item(1).ToString = SelectedUsercode.ToUpper And Tmp.Item(2).ToString = SelectedName.ToUpper And Tmp.Item(3).ToString = SelectedFamily.ToUpper And Tmp.Item("Element").ToString = cboElement.Text Then
+                        ' A Database or RDB row clashes on element alone at its own level; a
+                        ' Structure-level row clashes only on the same structure too.
+                        If Tmp.Item("Level").ToString = cboLevel.Text And cboLevel.Text <> "Structure" Then
                             MessageBox.Show("Duplicate Graph Element, Not Added", "Duplicate Entry", MessageBoxButtons.OK, MessageBoxIcon.Error)
                             ' RejectChanges undoes every uncommitted change in the whole table,
                             ' not just this item's.
                             MyDataSet.Tables("Graphs").RejectChanges()
                             Exit Sub
-                        ElseIf Tmp.Item("Level").ToString = "Structure" And Tmp.Item("Structure").ToString = cboStructure.Text Then
+                        ElseIf Tmp.Item("Level").ToString = "Structure" And cboLevel.Text = "Structure" And Tmp.Item("Structure").ToString = cboStructure.Text Then
                             MyDataSet.Tables("Graphs").RejectChanges()
                             MessageBox.Show("Duplicate Graph Element, Not Added", "Duplicate Entry", MessageBoxButtons.OK, MessageBoxIcon.Error)
                             Exit Sub
@@ -207,12 +207,12 @@ Public Class frmAddGraph
                     Tmp = MyDataSet.Tables("Graphs").Rows(i)
                     ' The row being edited is skipped by GraphId, which must convert to an integer
                     ' in every row.
-                    If Tmp.Item(0).ToString = Globals.SelectedHost And Tmp.Item(1).ToString = SelectedUsercode And Tmp.Item(2).ToString = SelectedName And Tmp.Item(3).ToString = SelectedFamily And Tmp.Item("Element").ToString = cboElement.Text And Not (CInt(Tmp.Item("GraphId")) = Globals.EditingRow) Then
-                        If Tmp.Item("Level").ToString = "Database" Then
+                    If Tmp.Item(0).ToString = Globals.SelectedHost.ToUpper And Tmp.Item(1).ToString = SelectedUsercode.ToUpper And Tmp.Item(2).ToString = SelectedName.ToUpper And Tmp.Item(3).ToString = SelectedFamily.ToUpper And Tmp.Item("Element").ToString = cboElement.Text And Not (CInt(Tmp.Item("GraphId")) = Globals.EditingRow) Then
+                        If Tmp.Item("Level").ToString = cboLevel.Text And cboLevel.Text <> "Structure" Then
                             MessageBox.Show("Duplicate Graph Element, Not Added", "Duplicate Entry", MessageBoxButtons.OK, MessageBoxIcon.Error)
                             MyDataSet.Tables("Graphs").RejectChanges()
                             Exit Sub
-                        ElseIf Tmp.Item("Level").ToString = "Structure" And Tmp.Item("Structure").ToString = cboStructure.Text Then
+                        ElseIf Tmp.Item("Level").ToString = "Structure" And cboLevel.Text = "Structure" And Tmp.Item("Structure").ToString = cboStructure.Text Then
                             MyDataSet.Tables("Graphs").RejectChanges()
                             MessageBox.Show("Duplicate Graph Element, Not Added", "Duplicate Entry", MessageBoxButtons.OK, MessageBoxIcon.Error)
                             Exit Sub
@@ -319,8 +319,8 @@ Public Class frmAddGraph
 
     ''' <summary>
     ''' Rebuilds the rate list, which discards any rate already chosen. Elements with ValueOnly =
-    ''' True get Value, Per Hour and Delta; False gets only Value. Every level except Database looks
-    ''' elements up in MonStruct.
+    ''' True get Value, Per Hour and Delta; False gets only Value. The RDB level looks elements up in
+    ''' MonRDB, the Structure level in MonStruct.
     ''' </summary>
     Private Sub SetCalc()
         If Me.cboElement.Text = "" Then
@@ -350,13 +350,21 @@ Public Class frmAddGraph
         Else
             Dim x As Integer
             Dim DB As MonElement
-            x = MonStruct.IndexOfKey(Me.cboElement.Text)
+            If Me.cboLevel.Text = "RDB" Then
+                x = MonRDB.IndexOfKey(Me.cboElement.Text)
+            Else
+                x = MonStruct.IndexOfKey(Me.cboElement.Text)
+            End If
             If x = -1 Then
                 Me.cboRate.Items.Clear()
                 Me.cboRate.Items.Add("Value")
                 Exit Sub
             Else
-                DB = MonStruct.GetByIndex(x)
+                If Me.cboLevel.Text = "RDB" Then
+                    DB = MonRDB.GetByIndex(x)
+                Else
+                    DB = MonStruct.GetByIndex(x)
+                End If
                 If DB.ValueOnly = False Then
                     Me.cboRate.Items.Clear()
                     Me.cboRate.Items.Add("Value")
