@@ -301,8 +301,8 @@ Public Class frmAlerts
 
     Private Sub cmdTestEmail_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles cmdTestEmail.LinkClicked
         ' Try to send a test email message
-        Dim m As MailMessage
-        Dim c As SmtpClient
+        Dim m As MailMessage = Nothing
+        Dim c As SmtpClient = Nothing
         Dim Mycredential As System.Net.NetworkCredential
         Dim mail_to, mail_from As MailAddress
         Dim mailBody As String = ""
@@ -340,6 +340,9 @@ Public Class frmAlerts
         Catch ex As Exception
             ' The full exception text, including inner SMTP errors, is shown to the user.
             MessageBox.Show(ex.ToString)
+        Finally
+            If m IsNot Nothing Then m.Dispose()
+            If c IsNot Nothing Then c.Dispose()
         End Try
     End Sub
 End Class
