@@ -149,6 +149,7 @@ Public Class frmGetOptions
         'opens form so that the user can select a different Analyzer Database used for tuning
         Me.ChangeAnalyzer = New frmChangeAnalyzer
         Me.ChangeAnalyzer.ShowDialog()
+        Me.ChangeAnalyzer.Dispose()
     End Sub
 
     Private Sub ChangeAnalyzer_Closed(ByVal sender As Object, ByVal e As System.EventArgs) Handles ChangeAnalyzer.Closed
