@@ -137,6 +137,10 @@ Public Class frmGraphs
         End If
         ' IntervalError is set by txtInterval_Validating and blocks Start until the text parses.
         If IntervalError Then Exit Sub
+        If txtPriMin.Text <> "" AndAlso Not IsNumeric(txtPriMin.Text) Then EP.SetError(txtPriMin, "Y Axis Primary Minimum value must be numeric") : Exit Sub
+        If txtPriMax.Text <> "" AndAlso Not IsNumeric(txtPriMax.Text) Then EP.SetError(txtPriMax, "Y Axis Primary Maximum value must be numeric") : Exit Sub
+        If txtSecMin.Text <> "" AndAlso Not IsNumeric(txtSecMin.Text) Then EP.SetError(txtSecMin, "Y Axis Secondary Minimum value must be numeric") : Exit Sub
+        If txtSecMax.Text <> "" AndAlso Not IsNumeric(txtSecMax.Text) Then EP.SetError(txtSecMax, "Y Axis Secondary Maximum value must be numeric") : Exit Sub
 
         '  Interval is OK so save the graph interval
 
