@@ -67,7 +67,7 @@ Public Class frmQryRSN
             If rb6.Checked Then
                 If IsNumeric(txtValue2.Text) Then
                     ' Equal bounds pass, so 5 to 5 is accepted while 10 to 5 is rejected.
-                    If CInt(txtValue1.Text) > CInt(txtValue2.Text) Then
+                    If CDbl(txtValue1.Text) > CDbl(txtValue2.Text) Then
                         Err = True
                         ErrStr &= "Second Value must be greater than or equal to First Value" & vbCrLf
                     End If
@@ -79,7 +79,7 @@ Public Class frmQryRSN
         Else
             Err = True
             ErrStr &= "First Value Field must be Numeric" & vbCrLf
-            If rb6.Checked Then
+            If rb6.Checked AndAlso Not IsNumeric(txtValue2.Text) Then
                 ErrStr &= "Second Value Field must be Numberic" & vbCrLf
             End If
         End If
