@@ -204,22 +204,23 @@ Public Class frmQryRpt1
     Private Sub ProcessIntegers(ByVal i As Integer)
         Select Case QryCondition(i)
             Case 1        ' case 1: = number
-                ' CInt converts the stored text and writes it back as a plain number, so only a
-                ' numeric value reaches the clause; text that is not numeric or does not fit in an
-                ' Integer throws here. A decimal value is rounded, e.g. "7.5" becomes 8.
-                QryStr &= " = " & CInt(QryValue1(i)).ToString & " "
+                ' CLng converts the stored text and writes it back as a plain number, so only a
+                ' numeric value reaches the clause; text that is not numeric throws here. Long holds
+                ' the bigint columns (EntRecAddr, EntRSN, EntABSN). A decimal value is rounded, e.g.
+                ' "7.5" becomes 8.
+                QryStr &= " = " & CLng(QryValue1(i)).ToString & " "
             Case 2        ' case 2: > number
-                QryStr &= " > " & CInt(QryValue1(i)).ToString & " "
+                QryStr &= " > " & CLng(QryValue1(i)).ToString & " "
             Case 3        ' case 3: >= number
-                QryStr &= " >= " & CInt(QryValue1(i)).ToString & " "
+                QryStr &= " >= " & CLng(QryValue1(i)).ToString & " "
             Case 4        ' case 4: < number
-                QryStr &= " < " & CInt(QryValue1(i)).ToString & " "
+                QryStr &= " < " & CLng(QryValue1(i)).ToString & " "
             Case 5        ' case 5: <= number
-                QryStr &= " <= " & CInt(QryValue1(i)).ToString & " "
+                QryStr &= " <= " & CLng(QryValue1(i)).ToString & " "
             Case 6        ' case 6: between two integers
                 ' Between includes both ends; if the first value is larger than the second the
                 ' range matches no rows.
-                QryStr &= " Between " & CInt(QryValue1(i)).ToString & " and " & CInt(QryValue2(i)).ToString
+                QryStr &= " Between " & CLng(QryValue1(i)).ToString & " and " & CLng(QryValue2(i)).ToString
         End Select
     End Sub
 
