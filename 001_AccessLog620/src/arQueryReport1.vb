@@ -29,9 +29,12 @@ Public Class arQueryReport1
             dt.Load(dr)
         Catch ex As Exception
             MessageBox.Show(ex.ToString)
+            Me.Cancel()
+            Exit Sub
+        Finally
+            If dr IsNot Nothing Then dr.Close()
+            cn.Close()
         End Try
-        ' If the query threw, the table is still bound with whatever it holds, so the report can
-        ' run without rows.
         Me.DataSource = dt
         If AccessLogInfo.PaperSize = "US" Then
             Me.PageSettings.PaperHeight = 11
