@@ -227,7 +227,7 @@ Partial Public Class frmUpdateDB
                     vbLf & "	    BEGIN " & vbLf & "	        SET @AvgGrowth = CAST(@Growth AS FLOAT) / CAST(@NbrofDays AS FLOAT) " & vbLf & "	    END " & vbLf & "	    INSERT INTO POPGROW " &
                     vbLf & "	        (Pg_Hostname, Pg_DBName, Pg_StrNbr, Pg_Section, Pg_Growth, Pg_Date, Pg_Partitionkey, Pg_PartitionNbr) " & vbLf & "	    VALUES " & vbLf &
                     "	        (@PopHost,@PopDBName,@StrNbr,@Section,@AvgGrowth,@PopDate,@Partitionkey,@PartitionNbr) " & vbLf & "	" & vbLf & "	    FETCH NEXT from C into @StrNbr, @Section, " &
-                    "@Partitionkey, @PartitionNbr, @growth " & vbLf & "	END " & vbLf & "	Set @Rowcount = @Rows " & vbLf & "END "
+                    "@Partitionkey, @PartitionNbr, @growth " & vbLf & "	END " & vbLf & "	CLOSE C " & vbLf & "	DEALLOCATE C " & vbLf & "	Set @Rowcount = @Rows " & vbLf & "END "
                 sqlCommand1 = New SqlCommand(CommandString, DBConnection)
                 With sqlCommand1
                     .CommandType = CommandType.Text
