@@ -28,6 +28,12 @@ Public Class arPerDeletedM
 			dt.Load(dr)
 		Catch ex As Exception
 			MessageBox.Show(ex.ToString)
+			ReportNoData = True
+			Me.Cancel()
+			Exit Sub
+		Finally
+			If dr IsNot Nothing Then dr.Close()
+			cn.Close()
 		End Try
 		Me.DataSource = dt
 		' Any value other than "US" gives 8.3 by 11.7 inches.
