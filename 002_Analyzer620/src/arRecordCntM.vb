@@ -28,8 +28,14 @@ Public Class arRecordCntM
             End If
 
         Catch w As Exception
-            ' An error is only shown; the report still binds to dt, which may be empty.
+            ' An error is shown and the report is cancelled as with no rows.
             MessageBox.Show(w.ToString)
+            ReportNoData = True
+            Me.Cancel()
+            Exit Sub
+        Finally
+            If dr IsNot Nothing Then dr.Close()
+            cn.Close()
         End Try
 
         Me.DataSource = dt
