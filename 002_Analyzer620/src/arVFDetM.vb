@@ -33,6 +33,12 @@ Public Class arVFDetM
         Catch exc As Exception
 
             MessageBox.Show(exc.ToString)
+            ReportNoData = True
+            Me.Cancel()
+            Exit Sub
+        Finally
+            If dr IsNot Nothing Then dr.Close()
+            cn.Close()
         End Try
         Me.DataSource = dt
 
