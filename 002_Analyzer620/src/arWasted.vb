@@ -34,6 +34,12 @@ Public Class arWasted
         Catch exc As Exception
 
             MessageBox.Show(exc.ToString)
+            ReportNoData = True
+            Me.Cancel()
+            Exit Sub
+        Finally
+            If dr IsNot Nothing Then dr.Close()
+            cn.Close()
         End Try
         Me.DataSource = dt
 
