@@ -351,6 +351,10 @@ Public Class frmBlocksizeSet
         'a tablesize that will utilize all available memory without wasting
         'disk space.
 
+        If txtMaxTable.Text <> "" AndAlso Not IsNumeric(txtMaxTable.Text) Then
+            DisplayStatusLine("Maximum Table Size is not numeric, Calculation not performed")
+            Exit Sub
+        End If
         Application.UseWaitCursor = True
         ' Waste per tablesize is always 0 to 29, so starting at Seg_Size makes the first tablesize
         ' set the minimum. The strict comparison below keeps the smallest tablesize for ties.
@@ -374,6 +378,10 @@ Public Class frmBlocksizeSet
             ' Example: key 32 with Addresscheck and Checksum gives 32*T + 4; T = 1 gives 36 words,
             ' 36 mod 30 = 6, so 24 words are wasted.
             Total_Block_Size += 2 'Always include the Block header
+            If Total_Block_Size > MAXIMUM_BLOCKSIZE Then
+                Max_Tablesize = Tablesize - 1
+                Exit For
+            End If
             ' if that number is bigger than the max then exit routine
             If txtMaxTable.Text <> "" Then
                 If CLng(txtMaxTable.Text) > 0 Then
@@ -431,6 +439,10 @@ Public Class frmBlocksizeSet
         ' the user and exit the routine.
         If txtKeysize.Text = "" Then
             MsgBox("Not enough information to perform calculation")
+            Exit Sub
+        End If
+        If Not IsNumeric(txtKeysize.Text) Then
+            DisplayStatusLine("Key Size is not numeric, Calculation not performed")
             Exit Sub
         End If
         'Inform the user what is going on.
