@@ -115,6 +115,9 @@ Public Class frmSelectDBReport
 
     Private Sub lstReports_Click(sender As Object, e As EventArgs) Handles lstReports.Click
 
+        ' A click on blank space below the entries keeps the last selection, so only a click on an
+        ' entry runs a report.
+        If lstReports.IndexFromPoint(lstReports.PointToClient(Control.MousePosition)) = ListBox.NoMatches Then Exit Sub
         'open database, gather data and display report
         ReportSubType = lstReports.SelectedIndex
 
