@@ -530,6 +530,7 @@ Public Class frmMainMenu
         ' clear. DisplayReportError only controls the message.
         If ReportNoData Then
             ReportNoData = False
+            rptfrm.Dispose()
             If DisplayReportError Then
                 MessageBox.Show("Log File is Empty", "Empty Log File", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
             End If
