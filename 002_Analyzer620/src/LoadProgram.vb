@@ -46,6 +46,7 @@ Partial Module LoadProgram
 
         Dim SqlConn1 As New SqlConnection(DBConString)
         SqlConn1.Open()
+        Try
         Dim SqlCmd1 As SqlCommand
         Dim Result As Integer
         Dim RowsAffected As Integer
@@ -205,6 +206,9 @@ Partial Module LoadProgram
         End If
         SqlConn1.Close()
         SqlConn1 = Nothing
+        Finally
+            If SqlConn1 IsNot Nothing Then SqlConn1.Close()
+        End Try
     End Sub
 
     ''' <summary>
@@ -221,6 +225,7 @@ Partial Module LoadProgram
 
         SqlConn1 = New SqlConnection(DBConString)
         SqlConn1.Open()
+        Try
         If First_Stats = True Then
             First_Stats = False
             AddResult = CheckMasterForDup()
@@ -285,6 +290,9 @@ Partial Module LoadProgram
         End If
         SqlConn1.Close()
         SqlConn1 = Nothing
+        Finally
+            If SqlConn1 IsNot Nothing Then SqlConn1.Close()
+        End Try
 
     End Sub
 
@@ -340,6 +348,7 @@ Partial Module LoadProgram
 
         SqlConn1 = New SqlConnection(DBConString)
         SqlConn1.Open()
+        Try
 
         SqlCmd1 = New SqlCommand("UpdateMasterRecord2", SqlConn1)
 
@@ -374,7 +383,9 @@ Partial Module LoadProgram
             LoadError = True
         End If
 
-        SqlConn1.Close()
+        Finally
+            SqlConn1.Close()
+        End Try
         SqlConn1 = Nothing
 
     End Sub
@@ -390,6 +401,7 @@ Partial Module LoadProgram
 
         Dim SqlConn1 As New SqlConnection(DBConString)
         SqlConn1.Open()
+        Try
 
         Dim SqlCmd1 As SqlCommand
         Dim RowsAffected As Integer
@@ -438,7 +450,9 @@ Partial Module LoadProgram
             LoginDMS(RecordCount.ToString & " " & InputLine)
             LoadError = True
         End If
-        SqlConn1.Close()
+        Finally
+            SqlConn1.Close()
+        End Try
         SqlConn1 = Nothing
 
     End Sub
@@ -453,6 +467,7 @@ Partial Module LoadProgram
         If Ignore_Stats = True Then Exit Sub
         Dim SqlConn1 As New SqlConnection(DBConString)
         SqlConn1.Open()
+        Try
 
         Dim SqlCmd1 As New SqlCommand("AddAuditRecord", SqlConn1)
         Dim RowsAffected As Integer
@@ -494,7 +509,9 @@ Partial Module LoadProgram
             LoadError = True
         End If
 
-        SqlConn1.Close()
+        Finally
+            SqlConn1.Close()
+        End Try
         SqlConn1 = Nothing
     End Sub
 
@@ -507,6 +524,7 @@ Partial Module LoadProgram
         If Ignore_Stats = True Then Exit Sub
         Dim SqlConn1 As New SqlConnection(DBConString)
         SqlConn1.Open()
+        Try
 
         Dim SqlCmd1 As New SqlCommand("UpdateAuditRecord", SqlConn1)
         Dim RowsAffected As Integer
@@ -545,7 +563,9 @@ Partial Module LoadProgram
             LoadError = True
         End If
 
-        SqlConn1.Close()
+        Finally
+            SqlConn1.Close()
+        End Try
         SqlConn1 = Nothing
     End Sub
 
@@ -557,6 +577,7 @@ Partial Module LoadProgram
 
         Dim SqlConn1 As New SqlConnection(DBConString)
         SqlConn1.Open()
+        Try
 
         Dim SqlCmd1 As New SqlCommand("UpdateAuditRecord2", SqlConn1)
         Dim RowsAffected As Integer
@@ -588,7 +609,9 @@ Partial Module LoadProgram
             LoginDMS(RecordCount.ToString & " " & InputLine)
             LoadError = True
         End If
-        SqlConn1.Close()
+        Finally
+            SqlConn1.Close()
+        End Try
         SqlConn1 = Nothing
 
     End Sub
