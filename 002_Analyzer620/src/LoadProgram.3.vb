@@ -47,6 +47,7 @@ Partial Module LoadProgram
         AuditLockItems(35) = CLng(InputTokens(7))
         Dim cn As SqlConnection = New SqlConnection(DBConString)
         cn.Open()
+        Try
         Dim cm As SqlCommand = New SqlCommand("AddAuditLockRecord", cn)
         With cm
             .CommandType = CommandType.StoredProcedure
@@ -104,7 +105,9 @@ Partial Module LoadProgram
         ' This is cleared even when the store returned an error, so that audit-lock row is not
         ' retried.
         Create_AuditLockStats = False
-        cn.Close()
+        Finally
+            cn.Close()
+        End Try
         cn = Nothing
     End Sub
 
@@ -112,6 +115,7 @@ Partial Module LoadProgram
         If Ignore_Stats = True Then Exit Sub
         Dim cn As SqlConnection = New SqlConnection(DBConString)
         cn.Open()
+        Try
         Dim cm As SqlCommand = New SqlCommand("AddTaskRecord", cn)
         With cm
             .CommandType = CommandType.StoredProcedure
@@ -134,7 +138,9 @@ Partial Module LoadProgram
             LoginDMS(RecordCount.ToString & " " & InputLine)
             LoadError = True
         End If
-        cn.Close()
+        Finally
+            cn.Close()
+        End Try
         cn = Nothing
     End Sub
 
@@ -145,6 +151,7 @@ Partial Module LoadProgram
         If InStr(1, InputLine, "---") Then Exit Sub
         Dim cn As SqlConnection = New SqlConnection(DBConString)
         cn.Open()
+        Try
         ' TaskMixNbr is shared with Type_1_72, so message lines of both kinds count down together
         ' from 9999, then 9998 and so on. Each gets its own @Mixnbr, and @Type 1 or 2 tells the
         ' kinds apart. The counter moves before the store, so a failed store still uses up a
@@ -168,7 +175,9 @@ Partial Module LoadProgram
             LoginDMS(RecordCount.ToString & " " & InputLine)
             LoadError = True
         End If
-        cn.Close()
+        Finally
+            cn.Close()
+        End Try
         cn = Nothing
     End Sub
 
@@ -176,6 +185,7 @@ Partial Module LoadProgram
         If Ignore_Stats = True Then Exit Sub
         Dim cn As SqlConnection = New SqlConnection(DBConString)
         cn.Open()
+        Try
         TaskMixNbr += 1
         Dim mix As Long = 10000 - TaskMixNbr
         Dim cm As SqlCommand = New SqlCommand("AddTaskRecord1", cn)
@@ -194,7 +204,9 @@ Partial Module LoadProgram
             LoginDMS(RecordCount.ToString & " " & InputLine)
             LoadError = True
         End If
-        cn.Close()
+        Finally
+            cn.Close()
+        End Try
         cn = Nothing
     End Sub
 
@@ -258,7 +270,7 @@ Partial Module LoadProgram
         End If
         If ChkVal <> SnapStructSection Then
             LoginDMS("ERROR - Type_2_1 Structure Number out of sequence " & _
-                     ChkVal.ToString & " " & SnapStructNbr.ToString)
+                     ChkVal.ToString & " " & SnapStructSection.ToString)
             Exit Sub
         End If
         ' The structure record is created before UpdatePhysicalRecord runs, so the update has a
@@ -269,6 +281,7 @@ Partial Module LoadProgram
 
         Dim cn As SqlConnection = New SqlConnection(DBConString)
         cn.Open()
+        Try
         'If Partition = False It's not a partition list load & 
         ' It's a New partition load
         If Partition = False Or (Partition = True And NewPartition = True) Then
@@ -294,7 +307,9 @@ Partial Module LoadProgram
                 LoadError = True
             End If
         End If
-        cn.Close()
+        Finally
+            cn.Close()
+        End Try
         cn = Nothing
     End Sub
 
@@ -347,6 +362,7 @@ Partial Module LoadProgram
         End If
         Dim cn As SqlConnection = New SqlConnection(DBConString)
         cn.Open()
+        Try
         ChkVal = CInt(InputTokens(2))
         If ChkVal <> SnapStructNbr Then
             LoginDMS("ERROR - Type_2_10 Structure Number out of sequence " & _
@@ -361,7 +377,7 @@ Partial Module LoadProgram
         End If
         If ChkVal <> SnapStructSection Then
             LoginDMS("ERROR - Type_2_10 Structure Number out of sequence " & _
-                     ChkVal.ToString & " " & SnapStructNbr.ToString)
+                     ChkVal.ToString & " " & SnapStructSection.ToString)
             cn.Close()
             Exit Sub
         End If
@@ -430,18 +446,14 @@ Partial Module LoadProgram
             SnapStructPhySectioned = CBool(InputTokens(6))
             SnapPopWarnNoDisplay = (CInt(InputTokens(8)) = 1) : SnapPopWarnVal = CInt(InputTokens(9)) : SnapPopIncrNoDisplay = (CInt(InputTokens(10)) = 1)
         End If
-        cn.Close()
+        Finally
+            cn.Close()
+        End Try
         cn = Nothing
     End Sub
 
     Sub Type_2_2()
         If Ignore_Stats = True Then Exit Sub
-        ' Unlike Type_2_1, the structure record is created before the sequence check and before
-        ' the partition test. A mismatching line therefore still triggers creation from the last
-        ' header.
-        If Create_Physical = True Then
-            Create_Type_2_0()
-        End If
         'If Partition = False It's not a partition list load & 
         ' It's a New partition load
         If Partition = False Or (Partition = True And NewPartition = True) Then
@@ -461,12 +473,18 @@ Partial Module LoadProgram
             End If
             If ChkVal <> SnapStructSection Then
                 LoginDMS("ERROR - Type_2_2 Structure Number out of sequence " & _
-                         ChkVal.ToString & " " & SnapStructNbr.ToString)
+                         ChkVal.ToString & " " & SnapStructSection.ToString)
                 LoadError = True
                 Exit Sub
             End If
+            ' The structure record is created after the sequence checks, so a rejected line
+            ' creates none.
+            If Create_Physical = True Then
+                Create_Type_2_0()
+            End If
             Dim cn As SqlConnection = New SqlConnection(DBConString)
             cn.Open()
+            Try
             Dim cm As SqlCommand = New SqlCommand("AddDSLogicRecord", cn)
             With cm
                 .CommandType = CommandType.StoredProcedure
@@ -495,7 +513,9 @@ Partial Module LoadProgram
                 LoginDMS(RecordCount.ToString & " " & InputLine)
                 LoadError = True
             End If
-            cn.Close()
+            Finally
+                cn.Close()
+            End Try
             cn = Nothing
         End If
     End Sub
