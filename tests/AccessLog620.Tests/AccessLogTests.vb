@@ -225,4 +225,40 @@ Public Class AccessLogTests
         Assert.Equal(2, CInt(Db.Scalar("SELECT COUNT(*) FROM Entries WHERE EntLogNbr = 501")))
         Assert.Contains("log 501 is already loaded", Db.ProgramLog())
     End Sub
+
+    <Fact>
+    Public Sub BetweenRangeIsCheckedAsEnteredAndTakesAddressesBeyondInteger()
+        ' Record addresses are bigint; Record Address Between 3000000000 and 3000000001 finds rec 1 only.
+        Db.Load("1 1 HOSTD WIDEDB WIDEPROG 701 2024-03-04 08:00:00 2024-03-04 09:00:00 7 8 WIDE/LOG",
+                "2 1 1 2024-03-04 08:00:01 7 8 2 4 0 1 0 WIDEREC 3000000000 1 1 1 WIDEUSR WIDEACC",
+                "2 1 2 2024-03-04 08:00:02 7 8 2 4 0 1 0 WIDEREC 3000000002 1 1 1 WIDEUSR WIDEACC")
+        Dim step1 As New frmQryRpt1
+        step1.Show()
+        CallPrivate(step1, "ResetQryFields")
+        CallPrivate(step1, "btnRecAddr_Click", Nothing, EventArgs.Empty)
+        Dim addr = Application.OpenForms.OfType(Of frmQryRecAddr)().Single()
+        addr.rb6.Checked = True
+        addr.txtValue1.Text = "2.4" : addr.txtValue2.Text = "2.1"         ' reversed, both round to 2
+        CallPrivate(addr, "btDone_LinkClicked", Nothing, Nothing)
+        Assert.Contains("Second Value must be greater than or equal to First Value", addr.txtError.Text)
+        addr.txtValue1.Text = "3000000000" : addr.txtValue2.Text = "3000000001"
+        CallPrivate(addr, "btDone_LinkClicked", Nothing, Nothing)
+        Assert.Equal(1, QryField(14))
+        CallPrivate(step1, "ProcessQueries")
+        step1.Close()
+        MainMenuForm = New frmMainMenu
+        Dim step3 As New frmQryRpt3
+        step3.lstReport.SelectedIndex = 1     ' Detail Report
+        step3.lstSort.SelectedIndex = 1
+        CallPrivate(step3, "btnRun_LinkClicked", Nothing, Nothing)
+        QryField(14) = 0
+        Assert.False(RunReportsError)
+        Dim preview = Application.OpenForms.OfType(Of frmPrintPreview)().Single()
+        Dim txt = Path.Combine(Db.DataDir, "wide.txt")
+        Call New GrapeCity.ActiveReports.Export.Xml.Section.TextExport().Export(preview.rptViewer.Document, txt)
+        preview.Close()
+        Dim rows = File.ReadAllLines(txt).Where(Function(l) l.Contains("WIDEREC")).ToList()
+        Assert.Single(rows)
+        Assert.Contains("08:00:01", rows(0))               ' rec 1
+    End Sub
 End Class

@@ -258,6 +258,88 @@ Public Class SnapshotTests
             Assert.Equal(18, CInt(Db.Scalar("SELECT Sta_NbrDays FROM StatusTable WHERE Sta_Type = 10 AND Sta_Host = 'HOSTSTA' AND Sta_StrName = 'EMPLOYEE'")))
         End Using
     End Sub
+
+    ''' <summary>Each report gives its connection back, with rows or without, so a pool of one is enough.</summary>
+    <Fact>
+    Public Sub ReportsGiveBackTheirConnection()
+        UseSnapshot("HOSTRCN1")
+        Dim saved = DBConString
+        DBConString = Db.ConString & ";Max Pool Size=1;Connect Timeout=3"
+        Try
+            For i = 1 To 2
+                Assert.Contains("75,000", Text(New arPopDet))
+                ReportNoData = False
+                Call New arWasted().Run(False)          ' the sample wastes no block space
+                Assert.True(ReportNoData)
+            Next
+        Finally
+            DBConString = saved
+            ReportNoData = False
+        End Try
+    End Sub
+
+    ''' <summary>A report whose procedure fails is cancelled as one without rows, not printed empty.</summary>
+    <Fact>
+    Public Sub ReportWhoseProcedureFailsIsCancelledAsNoData()
+        Dim saved = DBConString
+        DBConString = Db.ConString.Replace("AnalyzerDB", "NoReportProcs")     ' a catalog without the procedures
+        Try
+            For Each rpt As GrapeCity.ActiveReports.SectionReport In {New arAudit, New arGeneral, New arPopDet, New arWasted}
+                ReportNoData = False
+                Assert.Single(AnsweringMessageBoxes(Sub() rpt.Run(False)))
+                Assert.True(ReportNoData, rpt.GetType().Name)
+                Assert.Equal(0, rpt.Document.Pages.Count)
+            Next
+        Finally
+            DBConString = saved
+            ReportNoData = False
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub AllowedcoreCountsCoreBeyondTheIntegerRange()
+        ' EMPLOYEE with 3,000,000 buffers of block size 900: 2,700,000,000 core.
+        Assert.Equal(0, Db.LoadSample("HOSTBIGB", Function(l) l.Select(Function(x) x.Replace("2,1,1,0,5,2,100,10,", "2,1,1,0,5,2,3000000,10,")).ToArray()))
+        StatsNbr = Db.Nbr("MASTER", "Mas", "HOSTBIGB")
+        Assert.Contains("2,700,000,000", Text(New arAllowedcore))
+    End Sub
+
+    <Fact>
+    Public Sub FailingRecordsGiveBackTheirConnections()
+        ' Two failing copies of one record of each loader piece, each failing after its handler has
+        ' opened a connection. With two pooled connections, one kept open by a failed record leaves
+        ' the records after it none: the record that follows each pair must still load.
+        Dim bad As New Dictionary(Of String, Integer) From {{"1,2,", 2}, {"2,1,2,", 4}, {"2,4,1,", 4}, {"2,70,1,", 6}, {"2,8,2,", 4}, {"2,9,2,", 4}}
+        Dim Spoil = Function(x As String, t As Integer) String.Join(",", x.Split(","c).Select(Function(v, i) If(i = t, "many", v)))
+        Dim saved = DBConString
+        DBConString = Db.ConString & ";Max Pool Size=2;Connect Timeout=2"
+        Try
+            Dim rc = Db.LoadSample("HOSTLEAK", Function(l) l.SelectMany(Function(x)
+                Dim k = bad.Keys.FirstOrDefault(Function(b) x.StartsWith(b))
+                If x.StartsWith("1,6,") Then Return {x, "1,61,0,many,1,2,3", "1,61,0,many,1,2,3"}
+                If k Is Nothing Then Return {x}
+                Return {x, Spoil(x, bad(k)), Spoil(x, bad(k))}
+            End Function).ToArray())
+            Assert.Equal(3, rc)
+        Finally
+            DBConString = saved
+        End Try
+        Dim nbr = Db.Nbr("MASTER", "Mas", "HOSTLEAK")
+        Assert.Equal(120, CInt(Db.Scalar($"SELECT Mas_NbrForcedOverlays FROM MASTER WHERE Mas_DBNbr = {nbr}")))
+        Assert.Equal(1, Db.Count("TASK", $"DBNbr = {nbr}"))
+        Assert.Equal(10, CInt(Db.Scalar($"SELECT Phy_BufSpecSys FROM PHYSICAL WHERE Phy_DBNbr = {nbr} AND Phy_StrNbr = 1")))
+        Assert.Equal(2, Db.Count("PHYSICAL", $"Phy_DBNbr = {nbr}"))
+        Assert.Equal(1, Db.Count("SETLOGIC", $"Sl_DBNbr = {nbr}"))
+        Assert.Equal(1, Db.Count("LOADS", "Load_DBNbr = (SELECT Ldm_DBNbr FROM LOADMAST WHERE Ldm_HostName = 'HOSTLEAK')"))
+        Assert.Equal(1, Db.Count("DISKUTILIZATION", "Du_DBHostName = 'HOSTLEAK'"))
+    End Sub
+
+    <Fact>
+    Public Sub RecordCountAboveTheIntegerRangeIsStored()
+        Dim rc = Db.LoadSample("HOSTBIG", Function(l) l.Select(Function(x) x.Replace("2,70,1,0,75000,", "2,70,1,0,3000000000,")).ToArray())
+        Assert.Equal(0, rc)
+        Assert.Equal(3000000000L, CLng(Db.Scalar("SELECT Pop_RecordCnt FROM POP WHERE Pop_StrNbr = 1 AND Pop_DBNbr = (SELECT Pm_DBNbr FROM POPMAST WHERE Pm_HostName = 'HOSTBIG')")))
+    End Sub
 End Class
 
 <Collection("db")>
@@ -439,5 +521,105 @@ Public Class ScreenTests
             Assert.DoesNotContain("before the log was emptied", log)
             Assert.Contains("Log was cleared", log)
         End Using
+    End Sub
+
+    <Fact>
+    Public Sub UpdateStopsWhenTheLevelCannotBeReadOrWritten()
+        ' The connection is not open when Update AnalyzerDB is clicked: the run ends on the error
+        ' with Exit shown, instead of asking for the base script.
+        DBConnection = New SqlClient.SqlConnection(Db.ConString)
+        Using f As New frmUpdateDB
+            f.Show()
+            Assert.Empty(AnsweringMessageBoxes(Sub() Click(f, "cmdUpdate_LinkClicked")))
+            Assert.Equal("AnalyzerDB Update Failed", f.ListBox1.Items(f.ListBox1.Items.Count - 1).ToString())
+            Assert.True(f.cmdExit.Visible)
+            ' Writing the level fails the same way: the error flag stops the later patches.
+            f.PatchUpdateError = False
+            AnsweringMessageBoxes(Sub() f.SetDBLevel("13.0.0.37"))
+            Assert.True(f.PatchUpdateError)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub StartPatchesCreateTheHealthScoreTables()
+        ' Patch OLGC runs on the base database, which has no OLGCMAST, and creates its tables.
+        Assert.Equal(0, Db.Count("OLGCMAST", "1 = 1"))
+        Assert.Equal(0, Db.Count("OLGCDETAIL", "1 = 1"))
+        Assert.Equal(0, Db.Count("OLGCTEMP1", "1 = 1"))
+    End Sub
+
+    <Fact>
+    Public Sub HostWithoutDatabasesLeavesNoOtherHostsDatabasesToPick()
+        Assert.Equal(0, Db.LoadSample("HOSTSEL1"))
+        Assert.Equal(0, Db.LoadSample("HOSTSEL2"))
+        Using mm As New frmMainMenu
+            mm.Show()
+            ' Database Reports: HOSTSEL1 lists its database; HOSTSEL2's snapshots are then deleted.
+            Click(mm, "btnDBReports_Clicked")
+            Dim sel = mm.SelectDatabase
+            sel.lstHosts.SelectedItem = "HOSTSEL1" : Click(sel, "lstHosts_Click")
+            Assert.Equal(1, sel.lstDatabases.Items.Count)
+            For Each t In {"MASTER Mas", "POPMAST Pm", "SEGMAST Sg", "LEVMAST Lm", "LOADMAST Ldm"}
+                Db.Scalar($"DELETE FROM {t.Split(" "c)(0)} WHERE {t.Split(" "c)(1)}_HostName = 'HOSTSEL2'")
+            Next
+            sel.lstHosts.SelectedItem = "HOSTSEL2"
+            Assert.Single(AnsweringMessageBoxes(Sub() Click(sel, "lstHosts_Click")))
+            Assert.Equal("HOSTSEL2", HostName)
+            Assert.Empty(sel.lstDatabases.Items)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub OptionsWithARejectedEntryKeepTheSettingsAsTheyWere()
+        Dim average = SiteInfo.AverageLimit
+        Using f As New frmOptions
+            f.Show()
+            ' A new averaging period beside a file size limit above the maximum.
+            f.txtAverageLimit.Text = (average + 5).ToString : f.txtFileLimit.Text = "300000000"
+            Assert.Single(AnsweringMessageBoxes(Sub() Click(f, "cmdUpdate_LinkClicked")))
+            Assert.Equal(average, SiteInfo.AverageLimit)
+            ' The same with the regeneration days left empty.
+            f.txtFileLimit.Text = "200000000" : f.txtRegendays.Text = ""
+            Assert.Single(AnsweringMessageBoxes(Sub() Click(f, "cmdUpdate_LinkClicked")))
+            Assert.Equal(average, SiteInfo.AverageLimit)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub DataSetBlockSizeKeepsTheWholeBlockWithinTheMaximum()
+        Using f As New frmBlocksizeDS
+            f.Show()
+            ' A 65,535-word record with a checksum word is one word over the maximum block.
+            f.rbWords.Checked = True : f.txtRecordsize.Text = "65535" : f.txtRecordsperblock.Text = "1"
+            f.ckChecksum.Checked = True
+            AnalyzerForm.StatusBarPanel1.Text = ""
+            Click(f, "txtRecordsize_LostFocus")
+            Assert.Contains("Exceeded", AnalyzerForm.StatusBarPanel1.Text)
+            ' 30,000-word records: only 1 or 2 of them fit in a block.
+            f.ckChecksum.Checked = False : f.txtRecordsize.Text = "30000"
+            Click(f, "txtRecordsize_LostFocus")
+            Click(f, "cmdCalc_LinkClicked")
+            Assert.Equal({" 1", " 2"}, f.lstBlocksizes.Items.Cast(Of String)().ToArray())
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub SnapshotFieldsAndGrowthChecksReleaseTheirConnections()
+        Assert.Equal(0, Db.LoadSample("HOSTPOOL"))
+        SegsNbr = Db.Nbr("SEGMAST", "Sg", "HOSTPOOL") : PopsNbr = Db.Nbr("POPMAST", "Pm", "HOSTPOOL")
+        LevelsNbr = Db.Nbr("LEVMAST", "Lm", "HOSTPOOL") : LoadsNbr = Db.Nbr("LOADMAST", "Ldm", "HOSTPOOL")
+        PopDisplayError = False : SegDisplayError = False
+        ' A pool of one connection: one left open makes the next open time out.
+        Dim conString = DBConString
+        DBConString = Db.ConString & ";Max Pool Size=1;Connect Timeout=3"
+        Try
+            GetSegFields() : GetLoadFields() : GetPopFields() : GetLevelFields()
+            ' One snapshot of each kind: no stored growth, and fewer than two snapshots to compute it.
+            GetPopGrow() : GetAreaGrow() : GetSegGrow()
+            Assert.False(Popgrowth)
+            GetPopFields()
+        Finally
+            DBConString = conString
+        End Try
     End Sub
 End Class

@@ -519,4 +519,125 @@ Public Class MonitorTests
         End Sub)
     End Sub
 
+    ' ---- Issue 28 (monitor): reviewed mends ----
+
+    <Fact>
+    Public Sub StructureDeltaAlertCountsALargeCounterExactly()
+        LoadShippedOptions()                                  ' pop-up and mail are off
+        AppPath = OutDir.TrimEnd("/"c, "\"c) & "/"
+        MonDB.Clear() : MonRDB.Clear() : MonStruct.Clear()
+        LoadElements()
+        Dim s As New DBStructure(5, "ORDERS-DS")
+        DBStrName.Clear() : DBStrNbr.Clear()
+        DBStrName.Add("ORDERS-DS", s) : DBStrNbr.Add(5, s)
+        SelectedHost = "MCPHOST" : SelectedUsercode = "PROD" : SelectedName = "ORDERS" : SelectedFamily = "DISK"
+        DB_ID = 1
+        Dim d = MyDataSet.Tables("Alerts").NewRow()                    ' Finds rise by over 80
+        d("Host") = "MCPHOST" : d("UserName") = "PROD" : d("Database") = "ORDERS" : d("Family") = "DISK"
+        d("Level") = "Structure" : d("Structure") = "ORDERS-DS" : d("Element") = "Finds"
+        d("Condition") = "GTR" : d("TestValue") = "80" : d("Rate") = "Delta" : d("Active") = True
+        MyDataSet.Tables("Alerts").Rows.Add(d)
+        Build_Alerts()
+        ProcessAlertStructMessage("3,9,frmRequest,1,5,0,1000000000,0,0,0,0")
+        ProcessAlertStructMessage("3,9,frmRequest,1,5,0,1000000090,0,0,0,0")
+        Assert.False(IsDBNull(d("LastAlert")))                        ' a rise of 90
+    End Sub
+
+    <Fact>
+    Public Sub PhysicalDeltaGraphChartsTheRiseOfItsElement()
+        LoadShippedOptions()
+        AppPath = OutDir.TrimEnd("/"c, "\"c) & "/"
+        MonDB.Clear() : MonRDB.Clear() : MonStruct.Clear()
+        LoadElements()
+        Dim s As New DBStructure(5, "ORDERS-DS")
+        DBStrName.Clear() : DBStrNbr.Clear()
+        DBStrName.Add("ORDERS-DS", s) : DBStrNbr.Add(5, s)
+        SelectedHost = "GRAPHHOST" : SelectedUsercode = "PROD" : SelectedName = "ORDERS" : SelectedFamily = "DISK"
+        DB_ID = 1
+        Dim r = MyDataSet.Tables("Graphs").NewRow()
+        r("Host") = "GRAPHHOST" : r("UserName") = "PROD" : r("Database") = "ORDERS" : r("Family") = "DISK" : r("Level") = "Structure"
+        r("Structure") = "ORDERS-DS" : r("Element") = "Physical Reads" : r("Rate") = "Delta" : r("Active") = True : r("Series") = "Primary"
+        MyDataSet.Tables("Graphs").Rows.Add(r)
+        Build_Graphs()
+        GraphCurrentTime = Now
+        ProcessGraphStructMessage("3,11,frmRequest,1,5,0,50,0,0,0,0")
+        ProcessGraphStructMessage("3,11,frmRequest,1,5,0,200,0,0,0,0")
+        Assert.Equal(150.0, GraphItemValues(0))
+    End Sub
+
+    <Fact>
+    Public Sub AlertPassThatFailsKeepsTheTimerRunning()
+        OpenOrders()
+        AppPath = OutDir.TrimEnd("/"c, "\"c) & "/"
+        MonDB.Clear() : MonRDB.Clear() : MonStruct.Clear()
+        LoadElements()
+        SelectedHost = "MCPHOST"
+        Dim r = MyDataSet.Tables("Alerts").NewRow()                    ' a test value typed as a word
+        r("Host") = "MCPHOST" : r("UserName") = "PROD" : r("Database") = "ORDERS" : r("Family") = "DISK" : r("Level") = "Database"
+        r("Structure") = "" : r("Element") = "Audit File Nbr" : r("Condition") = "GTR" : r("TestValue") = "ten" : r("Rate") = "Value" : r("Active") = True
+        MyDataSet.Tables("Alerts").Rows.Add(r)
+        Build_Alerts()
+        Dim m As New dbaMONITOR
+        alActive = True : grphActive = False : admActive = False : psActive = False
+        alLastTime = Date.MinValue
+        Try
+            CallPrivate(m, "Timer1_Tick", Nothing, EventArgs.Empty)
+            Assert.True(m.Timer1.Enabled)
+        Finally
+            m.Timer1.Stop()
+            alActive = False
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub DatabaseEditOntoAnotherEntryIsRefused()
+        LoadShippedOptions()
+        Dim dbs = MyDataSet.Tables("Databases")
+        DBAdd = 0
+        Dim add As New frmAddDB
+        add.txtHost.Text = "hostb" : add.txtUserCode.Text = "test" : add.txtName.Text = "sales" : add.txtFamily.Text = "pack"
+        CallPrivate(add, "btnAdd_LinkClicked", Nothing, Nothing)
+        DBAdd = 1
+        EditingRow = 1
+        Dim edit As New frmAddDB
+        CallPrivate(edit, "frmAddDB_Load", Nothing, EventArgs.Empty)
+        edit.txtHost.Text = dbs.Rows(0)("DBHost").ToString : edit.txtUserCode.Text = dbs.Rows(0)("DBUsercode").ToString
+        edit.txtName.Text = dbs.Rows(0)("DBName").ToString : edit.txtFamily.Text = dbs.Rows(0)("DBFamily").ToString
+        Dim shown = AnsweringMessageBoxes(Sub() CallPrivate(edit, "btnAdd_LinkClicked", Nothing, Nothing))
+        Assert.Equal({"Duplicate Entry"}, shown)
+        Assert.Equal({"HOSTB", "SALES"}, {dbs.Rows(1)("DBHost").ToString, dbs.Rows(1)("DBName").ToString})
+    End Sub
+
+    <Fact>
+    Public Sub RdbAlertAndGraphItemsOfferRatesAndAreAddedOnce()
+        LoadShippedOptions()
+        AppPath = OutDir.TrimEnd("/"c, "\"c) & "/"
+        MonDB.Clear() : MonRDB.Clear() : MonStruct.Clear()
+        LoadElements()
+        DBStrName.Clear() : DBStrNbr.Clear()
+        SelectedHost = "RDBHOST" : SelectedUsercode = "PROD" : SelectedName = "ORDERS" : SelectedFamily = "DISK" : SelectedRDBDatabase = True
+        Dim shown As New List(Of String)
+        For i = 1 To 2
+            AlertAdd = 0
+            Dim a As New frmAddAlert
+            CallPrivate(a, "frmAddAlert_Load", Nothing, EventArgs.Empty)
+            a.cboLevel.Text = "RDB" : a.cboElement.Text = "Primary ABSN"
+            CallPrivate(a, "SetCalc")
+            a.cboRate.Text = "Delta" : a.cboCondition.Text = "GTR" : a.txtTestValue.Text = "100" : a.ckActive.Checked = True
+            shown.AddRange(AnsweringMessageBoxes(Sub() CallPrivate(a, "btnAdd_LinkClicked", Nothing, Nothing)))
+            GraphAdd = 0
+            Dim g As New frmAddGraph
+            CallPrivate(g, "frmAddGraph_Load", Nothing, EventArgs.Empty)
+            g.cboLevel.Text = "RDB" : g.cboElement.Text = "Primary ABSN"
+            CallPrivate(g, "SetCalc")
+            g.cboRate.Text = "Delta" : g.ckActive.Checked = True
+            shown.AddRange(AnsweringMessageBoxes(Sub() CallPrivate(g, "btnAdd_LinkClicked", Nothing, Nothing)))
+        Next
+        Assert.Equal({"Duplicate Entry", "Duplicate Entry"}, shown)        ' the second of each is refused
+        For Each t In {"Alerts", "Graphs"}
+            Dim rows = MyDataSet.Tables(t).Select("Host = 'RDBHOST'")
+            Assert.Equal({"Delta"}, rows.Select(Function(x) x("Rate").ToString).ToArray())
+        Next
+    End Sub
+
 End Class
