@@ -648,15 +648,11 @@ Public Class dbaMONITOR
 
                 ' Set the last time alerts were processed to now
                 alLastTime = DateTime.Now
-
-                ' Re-enable admin processing if it was active
-                If admTemp Then
-                    admTemp = False
-                    admActive = True
-                End If
             End If
             Catch exp As Exception
                 Globals.ExceptionLogger(exp)
+            Finally
+                ' Re-enable admin processing if it was active
                 If admTemp Then
                     admTemp = False
                     admActive = True
@@ -911,15 +907,11 @@ Public Class dbaMONITOR
 
                 ' Set the last time graphs were processed to now
                 grphLastTime = DateTime.Now
-
-                ' Re-enable admin processing if it was active
-                If admTemp Then
-                    admTemp = False
-                    admActive = True
-                End If
             End If
             Catch exp As Exception
                 Globals.ExceptionLogger(exp)
+            Finally
+                ' Re-enable admin processing if it was active
                 If admTemp Then
                     admTemp = False
                     admActive = True
