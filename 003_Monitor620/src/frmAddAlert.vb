@@ -332,20 +332,13 @@ Public Class frmAddAlert
                 End If
             End If
         Else
-            If cboLevel.Text = "RDB" Then
-                I = MonRDB.IndexOfKey(cboElement.Text)
-            Else
-                I = MonStruct.IndexOfKey(cboElement.Text)
-            End If
+            Dim Elements As SortedList = If(cboLevel.Text = "RDB", MonRDB, MonStruct)
+            I = Elements.IndexOfKey(cboElement.Text)
             If I = -1 Then
                 cboRate.Items.Clear()
                 cboRate.Items.Add("Value")
             Else
-                If cboLevel.Text = "RDB" Then
-                    MyElem = MonRDB.GetByIndex(I)
-                Else
-                    MyElem = MonStruct.GetByIndex(I)
-                End If
+                MyElem = Elements.GetByIndex(I)
                 If MyElem.ValueOnly = 0 Then
                     cboRate.Items.Clear()
                     cboRate.Items.Add("Value")

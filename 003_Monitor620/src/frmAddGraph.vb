@@ -350,21 +350,14 @@ Public Class frmAddGraph
         Else
             Dim x As Integer
             Dim DB As MonElement
-            If Me.cboLevel.Text = "RDB" Then
-                x = MonRDB.IndexOfKey(Me.cboElement.Text)
-            Else
-                x = MonStruct.IndexOfKey(Me.cboElement.Text)
-            End If
+            Dim Elements As SortedList = If(Me.cboLevel.Text = "RDB", MonRDB, MonStruct)
+            x = Elements.IndexOfKey(Me.cboElement.Text)
             If x = -1 Then
                 Me.cboRate.Items.Clear()
                 Me.cboRate.Items.Add("Value")
                 Exit Sub
             Else
-                If Me.cboLevel.Text = "RDB" Then
-                    DB = MonRDB.GetByIndex(x)
-                Else
-                    DB = MonStruct.GetByIndex(x)
-                End If
+                DB = Elements.GetByIndex(x)
                 If DB.ValueOnly = False Then
                     Me.cboRate.Items.Clear()
                     Me.cboRate.Items.Add("Value")
