@@ -345,9 +345,6 @@ Public Class frmSelectSnaps
         If strSubProcess = "STATS" Or strSubProcess = "ANALYZE" Then
             conn = New SqlConnection(DBConString)
             conn.Open()
-            conn.Close()
-            conn = New SqlConnection(DBConString)
-            conn.Open()
             ' Each procedure receives only @ConDate, so it depends on the entries placed in the
             ' list before this call.
             comm = New SqlCommand("ConsolidateStats", conn)
@@ -366,15 +363,9 @@ Public Class frmSelectSnaps
             End Try
             conn.Close()
             conn = Nothing
-            conn = New SqlConnection(DBConString)
-            conn.Open()
-            conn.Close()
         End If
         'Consolidate the Segments
         If strSubProcess = "SEGS" Or strSubProcess = "ANALYZE" Then
-            conn = New SqlConnection(DBConString)
-            conn.Open()
-            conn.Close()
             conn = New SqlConnection(DBConString)
             conn.Open()
             comm = New SqlCommand("ConsolidateSegs", conn)
@@ -393,14 +384,8 @@ Public Class frmSelectSnaps
             End Try
             conn.Close()
             conn = Nothing
-            conn = New SqlConnection(DBConString)
-            conn.Open()
-            conn.Close()
         End If
         If strSubProcess = "LOADING" Or strSubProcess = "ANALYZE" Then
-            conn = New SqlConnection(DBConString)
-            conn.Open()
-            conn.Close()
             conn = New SqlConnection(DBConString)
             conn.Open()
             comm = New SqlCommand("ConsolidateLoads", conn)
@@ -419,14 +404,8 @@ Public Class frmSelectSnaps
             End Try
             conn.Close()
             conn = Nothing
-            conn = New SqlConnection(DBConString)
-            conn.Open()
-            conn.Close()
         End If
         If strSubProcess = "POP" Or strSubProcess = "ANALYZE" Then
-            conn = New SqlConnection(DBConString)
-            conn.Open()
-            conn.Close()
             conn = New SqlConnection(DBConString)
             conn.Open()
             comm = New SqlCommand("ConsolidatePops", conn)
@@ -445,9 +424,6 @@ Public Class frmSelectSnaps
             End Try
             conn.Close()
             conn = Nothing
-            conn = New SqlConnection(DBConString)
-            conn.Open()
-            conn.Close()
         End If
         Application.UseWaitCursor = False
 
