@@ -45,8 +45,6 @@ Partial Module LoadProgram
             Dim dup1 As Boolean = CheckPopmastForDup()
             If dup1 = True Then
                 Ignore_Pop = True
-                DBcon1.Close()
-                DBcon1 = Nothing
                 Exit Sub
             End If
 
@@ -228,8 +226,6 @@ Skip1:
             Pop_Deleted_Records = CLng(InputTokens(6))
             Pop_Unused_Records = CLng(InputTokens(7))
             Pop_Unallocated_Records = CLng(InputTokens(8))
-            DBcon1.Close()
-            DBcon1 = Nothing
 
         End If
         Finally
