@@ -300,7 +300,8 @@ Module ReportModule
   ''' Builds the audit report and previews it. The procedures below follow the same steps. The
   ''' report is run first and ReportNoData is read right after, so the flag has to be set during
   ''' Run. It is cleared before the blank report or message, so the next report starts with it
-  ''' False. The preview form is created and parented up front but shown only when data was found.
+  ''' False. The preview form is created and parented up front but shown only when data was found;
+  ''' otherwise it is disposed.
   ''' </summary>
   Sub AuditRpt()
 
