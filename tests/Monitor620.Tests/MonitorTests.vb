@@ -52,6 +52,25 @@ Public Class MonitorTests
         Assert.True(New frmMainMenu().OpenDatabase())
     End Sub
 
+    ' Builds one active Delta graph item of the given element on structure ORDERS-DS of GRAPHHOST's ORDERS.
+    Private Sub BuildOrdersDeltaGraph(element As String)
+        LoadShippedOptions()
+        AppPath = OutDir.TrimEnd("/"c, "\"c) & "/"
+        MonDB.Clear() : MonRDB.Clear() : MonStruct.Clear()
+        LoadElements()
+        Dim s As New DBStructure(5, "ORDERS-DS")
+        DBStrName.Clear() : DBStrNbr.Clear()
+        DBStrName.Add("ORDERS-DS", s) : DBStrNbr.Add(5, s)
+        SelectedHost = "GRAPHHOST" : SelectedUsercode = "PROD" : SelectedName = "ORDERS" : SelectedFamily = "DISK"
+        DB_ID = 1
+        Dim r = MyDataSet.Tables("Graphs").NewRow()
+        r("Host") = "GRAPHHOST" : r("UserName") = "PROD" : r("Database") = "ORDERS" : r("Family") = "DISK" : r("Level") = "Structure"
+        r("Structure") = "ORDERS-DS" : r("Element") = element : r("Rate") = "Delta" : r("Active") = True : r("Series") = "Primary"
+        MyDataSet.Tables("Graphs").Rows.Add(r)
+        Build_Graphs()
+        GraphCurrentTime = Now                                        ' as the graph request stamps it
+    End Sub
+
     ' A one-message SMTP listener on the port the test App.config gives SmtpClient; returns the message.
     Private Shared Function ReceiveMail() As Task(Of String)
         Dim l As New TcpListener(IPAddress.Loopback, 25725)
@@ -376,21 +395,7 @@ Public Class MonitorTests
 
     <Fact>
     Public Sub StructureDeltaGraphCountsTheFirstRiseFromZero()
-        LoadShippedOptions()
-        AppPath = OutDir.TrimEnd("/"c, "\"c) & "/"
-        MonDB.Clear() : MonRDB.Clear() : MonStruct.Clear()
-        LoadElements()
-        Dim s As New DBStructure(5, "ORDERS-DS")
-        DBStrName.Clear() : DBStrNbr.Clear()
-        DBStrName.Add("ORDERS-DS", s) : DBStrNbr.Add(5, s)
-        SelectedHost = "GRAPHHOST" : SelectedUsercode = "PROD" : SelectedName = "ORDERS" : SelectedFamily = "DISK"
-        DB_ID = 1
-        Dim r = MyDataSet.Tables("Graphs").NewRow()
-        r("Host") = "GRAPHHOST" : r("UserName") = "PROD" : r("Database") = "ORDERS" : r("Family") = "DISK" : r("Level") = "Structure"
-        r("Structure") = "ORDERS-DS" : r("Element") = "Creates" : r("Rate") = "Delta" : r("Active") = True : r("Series") = "Primary"
-        MyDataSet.Tables("Graphs").Rows.Add(r)
-        Build_Graphs()
-        GraphCurrentTime = Now                                        ' as the graph request stamps it
+        BuildOrdersDeltaGraph("Creates")
         ProcessGraphStructMessage("3,9,frmRequest,1,5,0,50,500,0,0,0")      ' Creates is 0 at the first poll
         ProcessGraphStructMessage("3,9,frmRequest,1,5,0,50,500,150,0,0")
         Assert.Equal(150.0, GraphItemValues(0))
@@ -545,21 +550,7 @@ Public Class MonitorTests
 
     <Fact>
     Public Sub PhysicalDeltaGraphChartsTheRiseOfItsElement()
-        LoadShippedOptions()
-        AppPath = OutDir.TrimEnd("/"c, "\"c) & "/"
-        MonDB.Clear() : MonRDB.Clear() : MonStruct.Clear()
-        LoadElements()
-        Dim s As New DBStructure(5, "ORDERS-DS")
-        DBStrName.Clear() : DBStrNbr.Clear()
-        DBStrName.Add("ORDERS-DS", s) : DBStrNbr.Add(5, s)
-        SelectedHost = "GRAPHHOST" : SelectedUsercode = "PROD" : SelectedName = "ORDERS" : SelectedFamily = "DISK"
-        DB_ID = 1
-        Dim r = MyDataSet.Tables("Graphs").NewRow()
-        r("Host") = "GRAPHHOST" : r("UserName") = "PROD" : r("Database") = "ORDERS" : r("Family") = "DISK" : r("Level") = "Structure"
-        r("Structure") = "ORDERS-DS" : r("Element") = "Physical Reads" : r("Rate") = "Delta" : r("Active") = True : r("Series") = "Primary"
-        MyDataSet.Tables("Graphs").Rows.Add(r)
-        Build_Graphs()
-        GraphCurrentTime = Now
+        BuildOrdersDeltaGraph("Physical Reads")
         ProcessGraphStructMessage("3,11,frmRequest,1,5,0,50,0,0,0,0")
         ProcessGraphStructMessage("3,11,frmRequest,1,5,0,200,0,0,0,0")
         Assert.Equal(150.0, GraphItemValues(0))
