@@ -516,6 +516,9 @@ Public Class frmMainMenu
         End If
         If LogonRequired Then
             RaiseEvent MyStatus("Establishing a Connection")
+            If MyConnection IsNot Nothing Then
+                MyConnection.MCPClose()
+            End If
             MyConnection = New MCPConnection
             ConnectionMade = MyConnection.EstablishConnection(SelectedHost, Options.RemotePort, SelectedIPAddr)
             If Not ConnectionMade Then
@@ -563,12 +566,14 @@ Public Class frmMainMenu
                 SubCategory = FieldArray(1)
             Catch Ex As Exception
                 MsgBox(Ex.StackTrace)
+                MyConnection.MCPClose()
+                Return False
             End Try
             Select Case SubCategory
                 Case 0
                     LogonRequired = False
                     LogonReturned = True
-                    If FieldArray.Length > 6 Then
+                    If FieldArray.Length > 7 Then
                         HostMajor = FieldArray(5)
                         HostMinor = FieldArray(6)
                         HostPatch = FieldArray(7)
@@ -598,6 +603,7 @@ Public Class frmMainMenu
                                     "Minimum Required Version is 13.1.11"
                     MessageBox.Show(Msg, "Log On Failed", MessageBoxButtons.OK, _
                                     MessageBoxIcon.Exclamation)
+                    MyConnection.MCPClose()
                 Else
                     MsgBox("Logon Failed - Invalid Usercode/Password")
                 End If
@@ -795,6 +801,8 @@ Public Class frmMainMenu
                             MessageBoxIcon.Error)
             ExceptionLogger(Ex)
             Application.Exit()
+            DBOpenFailed = True
+            Return True
         End Try
     End Function
 
