@@ -70,6 +70,9 @@ Public Class frmSelectStructs
                     ' With selected {3,7} and structures 1,3,5,7, items 3 and 7 are checked. With
                     ' selected {4} and structures 3,5, the index moves past 4 at 5, and nothing is
                     ' checked.
+                    Do While SelectIndex < NbrSelectedStructs AndAlso MyStruct.StructNbr > SelectedStructs(SelectIndex)
+                        SelectIndex += 1
+                    Loop
                     If SelectIndex >= NbrSelectedStructs Then
                     ElseIf MyStruct.StructNbr < SelectedStructs(SelectIndex) Then
                     ElseIf MyStruct.StructNbr = SelectedStructs(SelectIndex) Then
