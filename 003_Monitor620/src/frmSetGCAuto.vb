@@ -111,7 +111,7 @@ Public Class frmSetGCAuto
             If OLGCTempTime > Now Then
                 OLGCTimer.Start()
                 lblStatus.Visible = True
-                lblStatus.Text = "Processing Garbage Collections..."
+                lblStatus.Text = "Waiting for Start Time . . ."
                 Exit Sub
 
             Else
@@ -196,10 +196,14 @@ Public Class frmSetGCAuto
             If Not ConnecttoAnalyzerDB() Then
                 '   Go no further
                 Me.Close()
+                GCProcessingCompleted = True
+                Exit Sub
 
             End If
             If Not CreateListTable() Then
                 Me.Close()
+                GCProcessingCompleted = True
+                Exit Sub
 
             End If
         End If
@@ -259,19 +263,21 @@ Public Class frmSetGCAuto
         GCTable = New DataTable                   ' Create Structure Only
         Dim cmdCreate As String = "SELECT * from OLGCTEMP3 "
         Dim cmd As New SqlCommand(cmdCreate, cn)
-        Dim DR As SqlDataReader
+        Dim DR As SqlDataReader = Nothing
 
         Try
             DR = cmd.ExecuteReader()
 
             If Not DR.HasRows Then
                 CreateListTable = False
+                DR.Close()
                 Exit Function
 
             End If
             GCTable.Load(DR)
 
         Catch ex As Exception
+            If DR IsNot Nothing Then DR.Close()
             ErrorLogger("No GC Records to process")
             ErrorLogger(ex.ToString)
             Return False
