@@ -22,6 +22,7 @@ Public Class frmTuning
         Label2.Visible = True
         btnTuneDBs.Visible = True
         GetDatabases()
+        cn.Dispose()
         If NoAnalyzerDB = True Then
             btnTuneDBs.Visible = False
             Label1.Visible = False
@@ -252,6 +253,8 @@ Public Class frmTuning
             dr = Sqlcmd.ExecuteReader()
         Catch ex As Exception
             MessageBox.Show(ex.ToString)
+            DBItem.DBNbr = -1
+            Continue For
         End Try
         If dr.HasRows Then
             dr.Read()
@@ -280,6 +283,8 @@ Public Class frmTuning
                 dr = Sqlcmd.ExecuteReader()
             Catch ex As Exception
                 MessageBox.Show(ex.ToString)
+                DBItem.DBNbr = -1
+                Continue For
             End Try
             If dr.HasRows Then
                 dr.Read()
@@ -296,6 +301,7 @@ Public Class frmTuning
             Else
                 DBItem.DBNbr = -1
                 dr.Close()
+                Continue For
             End If
        
             Sqlcmd = Nothing
@@ -444,7 +450,7 @@ Public Class frmTuning
         TmpStr &= vbCr
         Dim tstring As String
 
-        If TmpStr.Length < 1 Then
+        If TmpStr.Length < 2 Then
 
         Else
 
