@@ -163,7 +163,7 @@ Public Class frmTuning01
 
         'allowedcore
         CmdLine = "ALLOWEDCORE = "
-        CmdLine = CmdLine & txtAllowedCore.Text
+        CmdLine = CmdLine & HostNumber(txtAllowedCore.Text)
         SaveArray(0) = CmdLine & vbCrLf
         ' The host copy is uppercased and prefixed, as in "7,0,frmTUNE," & DB_ID & ",OVERLAYGOAL =
         ' 0.001". SaveArray keeps the case as typed.
@@ -171,23 +171,23 @@ Public Class frmTuning01
 
         'overlaygoal
         CmdLine = "OVERLAYGOAL = "
-        CmdLine = CmdLine & txtOverlaygoal.Text
+        CmdLine = CmdLine & HostNumber(txtOverlaygoal.Text)
         SaveArray(1) = CmdLine & vbCrLf
         CmdArray(1) = "7,0,frmTUNE," & DB_ID & "," & UCase(CmdLine) & vbCrLf
 
         'structure buffers
-        CmdLine = "STRUCTURE * " & "(BUFFERS = " & txtSysBuffers.Text &
-                    " + " & txtRanBuffers.Text & " OR " & txtSerBuffers.Text & ")"
+        CmdLine = "STRUCTURE * " & "(BUFFERS = " & HostNumber(txtSysBuffers.Text) &
+                    " + " & HostNumber(txtRanBuffers.Text) & " OR " & HostNumber(txtSerBuffers.Text) & ")"
         SaveArray(2) = CmdLine & vbCrLf
         CmdArray(2) = "7,0,frmTUNE," & DB_ID & "," & UCase(CmdLine) & vbCrLf
 
         'controlpoint
-        CmdLine = "CONTROLPOINT = " & txtControlPoints.Text
+        CmdLine = "CONTROLPOINT = " & HostNumber(txtControlPoints.Text)
         SaveArray(3) = CmdLine & vbCrLf
         CmdArray(3) = "7,0,frmTUNE," & DB_ID & "," & UCase(CmdLine) & vbCrLf
 
         'syncpoint
-        CmdLine = "SYNCPOINT = " & txtSyncPoints.Text
+        CmdLine = "SYNCPOINT = " & HostNumber(txtSyncPoints.Text)
         SaveArray(4) = CmdLine & vbCrLf
         CmdArray(4) = "7,0,frmTUNE," & DB_ID & "," & UCase(CmdLine) & vbCrLf
 
@@ -198,7 +198,7 @@ Public Class frmTuning01
         CmdArray(5) = "7,0,frmTUNE," & DB_ID & "," & UCase(CmdLine) & vbCrLf
 
         'auditblocksize
-        CmdLine = "AUDIT BLOCKSIZE = " & txtAuditBlockSize.Text
+        CmdLine = "AUDIT BLOCKSIZE = " & HostNumber(txtAuditBlockSize.Text)
         SaveArray(6) = CmdLine & vbCrLf
         CmdArray(6) = "7,0,frmTUNE," & DB_ID & "," & UCase(CmdLine) & vbCrLf
 
@@ -206,12 +206,18 @@ Public Class frmTuning01
         ' of slots filled above.
         CmdArrayCnt = 7
     End Sub
+    ' A number as typed may hold a thousands separator, which would add a field to the comma-separated
+    ' message, so it is sent as plain invariant digits.
+    Private Function HostNumber(ByVal Text As String) As String
+        Return CDbl(Text).ToString(System.Globalization.CultureInfo.InvariantCulture)
+    End Function
     Private Sub Execute_Commands()
         Dim CmdLine As String
         Dim x As Integer
         ' For each command: the plain line goes to the commands file, the tagged line to the
         ' response file, then it is sent and the reply awaited. Each reply is therefore logged
         ' right after its command.
+        Try
         For x = 0 To CmdArrayCnt - 1
             CmdLine = SaveArray(x)
             CmdsWriter(CmdLine)
@@ -220,8 +226,10 @@ Public Class frmTuning01
             MyConnection.MsgWrite(CmdLine)
             Call GetMessages()
         Next
+        Finally
         If MyCmdsWriter IsNot Nothing Then
             MyCmdsWriter.Close()
+            MyCmdsWriter = Nothing
         End If
 
         If FsCmds IsNot Nothing Then
@@ -230,11 +238,13 @@ Public Class frmTuning01
 
         If MyResponseWriter IsNot Nothing Then
             MyResponseWriter.Close()
+            MyResponseWriter = Nothing
         End If
 
         If FsResponse IsNot Nothing Then
             FsResponse.Close()
         End If
+        End Try
         'Exit the form
         ContinueTuning = False
         ' The form closes before the message box appears, so the box shows on its own.
@@ -316,6 +326,7 @@ Public Class frmTuning01
             'remove the AA#
             Do
                 Dim y As Integer = MsgIn.IndexOf(",", EndLoc)
+                If y = -1 Then Exit Do
                 MsgIn = MsgIn.Remove(EndLoc, y - EndLoc + 1)
                 StartLoc += 1
             Loop While StartLoc <= 4
@@ -351,7 +362,7 @@ Public Class frmTuning01
         'check to be sure the values will not be out of range
         Dim errVal As Long
         Dim errSingle As Single
-        Dim errInt As Integer
+        Dim errInt As Double
         If IsNumeric(txtAllowedCore.Text) Then
             ErrorProvider1.SetError(txtAllowedCore, "")
             ' Long is used because this limit is above the Integer maximum of 2,147,483,647.
@@ -377,9 +388,8 @@ Public Class frmTuning01
         End If
         If IsNumeric(txtSysBuffers.Text) Then
             ErrorProvider1.SetError(txtSysBuffers, "")
-            ' Text that IsNumeric accepts but that lies outside Integer range throws here instead
-            ' of reaching the range check.
-            errInt = CType(txtSysBuffers.Text, Integer)
+            ' Double is used so that text outside Integer range still reaches the range check.
+            errInt = CType(txtSysBuffers.Text, Double)
             If errInt > 1048575 Or errInt < 0 Then
                 ErrorProvider1.SetError(txtSysBuffers, "System Buffers must be 0 to 1048575")
                 ErrorsDetected = True
@@ -390,7 +400,7 @@ Public Class frmTuning01
         End If
         If IsNumeric(txtRanBuffers.Text) Then
             ErrorProvider1.SetError(txtRanBuffers, "")
-            errInt = CType(txtRanBuffers.Text, Integer)
+            errInt = CType(txtRanBuffers.Text, Double)
             If errInt > 254 Or errInt < 0 Then
                 ErrorProvider1.SetError(txtRanBuffers, "Random Buffers must be 0 to 254")
                 ErrorsDetected = True
@@ -401,7 +411,7 @@ Public Class frmTuning01
         End If
         If IsNumeric(txtSerBuffers.Text) Then
             ErrorProvider1.SetError(txtSerBuffers, "")
-            errInt = CType(txtSerBuffers.Text, Integer)
+            errInt = CType(txtSerBuffers.Text, Double)
             If errInt > 254 Or errInt < 0 Then
                 ErrorProvider1.SetError(txtSerBuffers, "Serial Buffers must be 0 to 254")
                 ErrorsDetected = True
@@ -412,7 +422,7 @@ Public Class frmTuning01
         End If
         If IsNumeric(txtSyncPoints.Text) Then
             ErrorProvider1.SetError(txtSyncPoints, "")
-            errInt = CType(txtSyncPoints.Text, Integer)
+            errInt = CType(txtSyncPoints.Text, Double)
             If errInt > 16777215 Or errInt < 0 Then
                 ErrorProvider1.SetError(txtSyncPoints, "SyncPoint must be 0 to 16777215")
                 ErrorsDetected = True
@@ -423,7 +433,7 @@ Public Class frmTuning01
         End If
         If IsNumeric(txtControlPoints.Text) Then
             ErrorProvider1.SetError(txtControlPoints, "")
-            errInt = CType(txtControlPoints.Text, Integer)
+            errInt = CType(txtControlPoints.Text, Double)
             If errInt > 4095 Or errInt < 0 Then
                 ErrorProvider1.SetError(txtControlPoints, "ControlPoint must be 0 to 4095")
                 ErrorsDetected = True
@@ -434,7 +444,7 @@ Public Class frmTuning01
         End If
         If IsNumeric(txtAuditBlockSize.Text) Then
             ErrorProvider1.SetError(txtAuditBlockSize, "")
-            errInt = CType(txtAuditBlockSize.Text, Integer)
+            errInt = CType(txtAuditBlockSize.Text, Double)
             If errInt > 65460 Or errInt < 0 Then
                 ErrorProvider1.SetError(txtAuditBlockSize, "AuditBlockSize must be 0 to 65460")
                 ErrorsDetected = True
