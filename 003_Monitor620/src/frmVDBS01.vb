@@ -35,6 +35,7 @@ Public Class frmVDBS01
         If cbCommand.SelectedIndex = 4 Then
             cbCommand2.Visible = True
             txtMix.Visible = False
+            txtMix2.Visible = (cbCommand2.SelectedIndex = 2)
         Else
             cbCommand2.Visible = False
             txtMix2.Visible = False
@@ -81,7 +82,8 @@ Public Class frmVDBS01
                     ErrorProvider1.SetError(txtMix, "You Must Provide a numeric value")
                     Exit Sub
                 Else
-                    ' IsNumeric also passes text such as "-5" or "1.5", which is sent as typed.
+                    ' IsNumeric also passes text such as "-5", "1.5" or "1,000". The number is sent in
+                    ' invariant form, so a thousands separator cannot add a field to the message.
                     If IsNumeric(txtMix.Text) Then
                         ErrorProvider1.SetError(txtMix, "")
                     Else
@@ -89,7 +91,7 @@ Public Class frmVDBS01
                         Exit Sub
                     End If
                 End If
-                Cmd = "STATUS MIX " & txtMix.Text
+                Cmd = "STATUS MIX " & CDbl(txtMix.Text).ToString(System.Globalization.CultureInfo.InvariantCulture)
                 FullCmd = "7,0,frmVDBS," & DB_ID & "," & UCase(Cmd) & vbCrLf
                 MyConnection.MsgWrite(FullCmd)
 
@@ -118,7 +120,7 @@ Public Class frmVDBS01
                                 Exit Sub
                             End If
                         End If
-                        Cmd = "STATUS MIX WAITHISTORY " & txtMix2.Text
+                        Cmd = "STATUS MIX WAITHISTORY " & CDbl(txtMix2.Text).ToString(System.Globalization.CultureInfo.InvariantCulture)
                         FullCmd = "7,0,frmVDBS," & DB_ID & "," & UCase(Cmd) & vbCrLf
                         MyConnection.MsgWrite(FullCmd)
                     Case 3      'Status Mix WAITHISTORY INTRAN
