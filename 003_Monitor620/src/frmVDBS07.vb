@@ -42,6 +42,10 @@ Public Class frmVDBS07
                 EP.SetError(txtName, "You must provide a Name")
                 Exit Sub
             End If
+            If txtName.Text.Length > 17 Then
+                EP.SetError(txtName, "Name must be 17 characters or less")
+                Exit Sub
+            End If
             EP.SetError(txtName, "")
             data = data & " = " & txtName.Text.ToUpper
         End If
