@@ -12,6 +12,9 @@ Public Class frmVDBS08
     End Sub
 
     Private Sub btnSend_LinkClicked(ByVal sender As Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles btnSend.LinkClicked
+        Me.ValidateChildren()
+        If EP.GetError(txtNbr) <> "" Then Exit Sub
+
         Dim strCmd As String = "AUDIT QUICKCOPY MAXFILESPERTAPE "
 
         If rbPrimary.Checked Then
@@ -22,8 +25,8 @@ Public Class frmVDBS08
         End If
 
         ' Gives two spaces before the equals sign, e.g. "AUDIT QUICKCOPY MAXFILESPERTAPE PRIMARY
-        ' = 12"; the count goes in as typed.
-        strCmd = strCmd & " = " & txtNbr.Text
+        ' = 12"; the count goes in as the whole number it rounds to.
+        strCmd = strCmd & " = " & CInt(txtNbr.Text)
 
         Dim strMsg As String
 
@@ -45,8 +48,8 @@ Public Class frmVDBS08
         End If
 
         If IsNumeric(txtNbr.Text) Then
-            ' CInt rounds first, so "0.4" is rejected and "9999.4" passes as 9999.
-            If CInt(txtNbr.Text) < 1 Or CInt(txtNbr.Text) > 9999 Then
+            ' The value is rounded first, so "0.4" is rejected and "9999.4" passes as 9999.
+            If Math.Round(CDbl(txtNbr.Text)) < 1 Or Math.Round(CDbl(txtNbr.Text)) > 9999 Then
                 EP.SetError(txtNbr, "Number of tapes must be from 1 to 9999")
             Else
                 EP.SetError(txtNbr, "")
