@@ -121,7 +121,7 @@ Public Class frmVDBS10
 
             If ckPopIncr.Checked = True Then
                 If IsNumeric(txtPopIncr.Text) = True Then
-                    If CInt(txtPopIncr.Text) < 0 Or CInt(txtPopIncr.Text) > 100 Then
+                    If CDbl(txtPopIncr.Text) < 0 Or CDbl(txtPopIncr.Text) > 100 Then
                         EP.SetError(txtPopIncr, "Pop Increment must be either 0 or from 1 to 100")
                         Exit Sub
                     Else
@@ -134,14 +134,14 @@ Public Class frmVDBS10
                 ' From here on, each option is preceded by ", " once an earlier option has been
                 ' written.
                 If bCommaNeeded Then StructName &= ", "
-                ' The text is appended as typed, not the converted number.
-                StructName &= "POPULATIONINCR = " & txtPopIncr.Text & " "
+                ' The converted whole number is appended, not the text as typed.
+                StructName &= "POPULATIONINCR = " & CInt(txtPopIncr.Text) & " "
                 bCommaNeeded = True
             End If
 
             If ckPopWarn.Checked = True Then
                 If IsNumeric(txtPopWarn.Text) = True Then
-                    If CInt(txtPopWarn.Text) < 0 Or CInt(txtPopWarn.Text) > 100 Then
+                    If CDbl(txtPopWarn.Text) < 0 Or CDbl(txtPopWarn.Text) > 100 Then
                         EP.SetError(txtPopWarn, "Pop Warning must be either 0 or from 1 to 100")
                         Exit Sub
                     Else
@@ -158,7 +158,7 @@ Public Class frmVDBS10
                 If CInt(txtPopWarn.Text) = 0 Then
                     StructName &= "0 "
                 Else
-                    StructName &= txtPopWarn.Text & " "
+                    StructName &= CInt(txtPopWarn.Text) & " "
                     If cbPopWarn.SelectedIndex = 0 Then
                         StructName &= "( DISPLAY ) "
                     Else
@@ -170,7 +170,7 @@ Public Class frmVDBS10
 
             If ckReBlockFactor.Checked = True Then
                 If IsNumeric(txtReBlockFactor.Text) = True Then
-                    If CInt(txtReBlockFactor.Text) < 1 Or CInt(txtReBlockFactor.Text) > 60 Then
+                    If CDbl(txtReBlockFactor.Text) < 1 Or CDbl(txtReBlockFactor.Text) > 60 Then
                         EP.SetError(txtReBlockFactor, "Reblock Factor must be from 1 to 60")
                         Exit Sub
                     Else
@@ -181,13 +181,13 @@ Public Class frmVDBS10
                     Exit Sub
                 End If
                 If bCommaNeeded Then StructName &= ", "
-                StructName &= "REBLOCKFACTOR = " & txtReBlockFactor.Text & " "
+                StructName &= "REBLOCKFACTOR = " & CInt(txtReBlockFactor.Text) & " "
                 bCommaNeeded = True
             End If
 
             If ckBuffers.Checked = True Then
                 If IsNumeric(txtSystem.Text) = True Then
-                    If CInt(txtSystem.Text) < 0 Or CInt(txtSystem.Text) > 262142 Then
+                    If CDbl(txtSystem.Text) < 0 Or CDbl(txtSystem.Text) > 262142 Then
                         EP.SetError(txtSystem, "System buffers must be from 0 to 262142")
                         Exit Sub
                     Else
@@ -198,7 +198,7 @@ Public Class frmVDBS10
                     Exit Sub
                 End If
                 If IsNumeric(txtRandom.Text) = True Then
-                    If CInt(txtRandom.Text) < 0 Or CInt(txtRandom.Text) > 254 Then
+                    If CDbl(txtRandom.Text) < 0 Or CDbl(txtRandom.Text) > 254 Then
                         EP.SetError(txtRandom, "Random buffers must be from 0 to 254")
                         Exit Sub
                     Else
@@ -209,7 +209,7 @@ Public Class frmVDBS10
                     Exit Sub
                 End If
                 If IsNumeric(txtSerial.Text) = True Then
-                    If CInt(txtSerial.Text) < 0 Or CInt(txtSerial.Text) > 254 Then
+                    If CDbl(txtSerial.Text) < 0 Or CDbl(txtSerial.Text) > 254 Then
                         EP.SetError(txtSerial, "Serial buffers must be from 0 to 254")
                         Exit Sub
                     Else
@@ -222,7 +222,7 @@ Public Class frmVDBS10
                 If bCommaNeeded Then StructName &= ", "
                 ' Mirrors the "+" and "OR" labels between the three boxes, e.g. "BUFFERS = 10 + 2
                 ' OR 3 ".
-                StructName = StructName & "BUFFERS = " & txtSystem.Text & " + " & txtRandom.Text & " OR " & txtSerial.Text & " "
+                StructName = StructName & "BUFFERS = " & CInt(txtSystem.Text) & " + " & CInt(txtRandom.Text) & " OR " & CInt(txtSerial.Text) & " "
                 bCommaNeeded = True
             End If
 
@@ -268,7 +268,7 @@ Public Class frmVDBS10
             Exit Sub
         End If
         If IsNumeric(txtPopIncr.Text) = True Then
-            If CInt(txtPopIncr.Text) < 0 Or CInt(txtPopIncr.Text) > 100 Then
+            If CDbl(txtPopIncr.Text) < 0 Or CDbl(txtPopIncr.Text) > 100 Then
                 EP.SetError(txtPopIncr, "Pop Increment must be either 0 or from 1 to 100")
             Else
                 EP.SetError(txtPopIncr, "")
@@ -284,7 +284,7 @@ Public Class frmVDBS10
             Exit Sub
         End If
         If IsNumeric(txtPopWarn.Text) = True Then
-            If CInt(txtPopWarn.Text) < 0 Or CInt(txtPopWarn.Text) > 100 Then
+            If CDbl(txtPopWarn.Text) < 0 Or CDbl(txtPopWarn.Text) > 100 Then
                 EP.SetError(txtPopWarn, "Pop Warning must be either 0 or from 1 to 100")
             Else
                 EP.SetError(txtPopWarn, "")
@@ -304,7 +304,7 @@ Public Class frmVDBS10
             Exit Sub
         End If
         If IsNumeric(txtSystem.Text) = True Then
-            If CInt(txtSystem.Text) < 0 Or CInt(txtSystem.Text) > 262142 Then
+            If CDbl(txtSystem.Text) < 0 Or CDbl(txtSystem.Text) > 262142 Then
                 EP.SetError(txtSystem, "System buffers must be from 0 to 262142")
             Else
                 EP.SetError(txtSystem, "")
@@ -323,7 +323,7 @@ Public Class frmVDBS10
             Exit Sub
         End If
         If IsNumeric(txtRandom.Text) = True Then
-            If CInt(txtRandom.Text) < 0 Or CInt(txtRandom.Text) > 254 Then
+            If CDbl(txtRandom.Text) < 0 Or CDbl(txtRandom.Text) > 254 Then
                 EP.SetError(txtRandom, "Random buffers must be from 0 to 254")
             Else
                 EP.SetError(txtRandom, "")
@@ -342,7 +342,7 @@ Public Class frmVDBS10
             Exit Sub
         End If
         If IsNumeric(txtSerial.Text) = True Then
-            If CInt(txtSerial.Text) < 0 Or CInt(txtSerial.Text) > 254 Then
+            If CDbl(txtSerial.Text) < 0 Or CDbl(txtSerial.Text) > 254 Then
                 EP.SetError(txtSerial, "Serial buffers must be from 0 to 254")
             Else
                 EP.SetError(txtSerial, "")
@@ -359,7 +359,7 @@ Public Class frmVDBS10
         End If
         If IsNumeric(txtReBlockFactor.Text) = True Then
             ' Unlike the population fields, 0 is rejected here; the range is 1 to 60.
-            If CInt(txtReBlockFactor.Text) < 1 Or CInt(txtReBlockFactor.Text) > 60 Then
+            If CDbl(txtReBlockFactor.Text) < 1 Or CDbl(txtReBlockFactor.Text) > 60 Then
                 EP.SetError(txtReBlockFactor, "Reblock Factor must be from 1 to 60")
             Else
                 EP.SetError(txtReBlockFactor, "")
