@@ -18,8 +18,8 @@ Public Class frmVDBS15
         msgRet = "STATUS HISTORY "
 
         If rbMixNbr.Checked Then
-            ' Once the text passes IsNumeric, it is appended exactly as typed.
-            If IsNumeric(txtMixNbr.Text) Then
+            ' Only digits, with spaces before or after, are accepted, and appended exactly as typed.
+            If System.Text.RegularExpressions.Regex.IsMatch(txtMixNbr.Text, "\A *[0-9]+ *\z") Then
                 ep.SetError(Me.rbMixNbr, "")
                 msgRet = msgRet & txtMixNbr.Text
             Else
