@@ -49,7 +49,7 @@ Public Class frmVDBS06
         Next
         ' The load factor goes only with Start; Terminate and Status never send it.
         If rbStart.Checked And LoadFactorExists Then
-            MyMsg = MyMsg & " (LOADFACTOR = " & txtLoadFactor.Text & ")"
+            MyMsg = MyMsg & " (LOADFACTOR = " & CDbl(txtLoadFactor.Text).ToString(System.Globalization.CultureInfo.InvariantCulture) & ")"
         End If
         ' For example "7,0,frmVDBS,3, GARBAGE COLLECT A, B (LOADFACTOR = 75)" followed by a CRLF.
         MyOutputMsg = "7,0,frmVDBS," & DB_ID & ", " & MyMsg.ToUpper & ControlChars.CrLf
@@ -88,7 +88,7 @@ Public Class frmVDBS06
             Exit Sub
         End If
         ' Bounds are inclusive: 50 and 100 pass, 49 and 101 fail.
-        If CInt(txtLoadFactor.Text) < 50 Or CInt(txtLoadFactor.Text) > 100 Then
+        If CDbl(txtLoadFactor.Text) < 50 Or CDbl(txtLoadFactor.Text) > 100 Then
             LoadFactorExists = False
             EP.SetError(txtLoadFactor, "Loadfactor must be from 50 to 100")
             Exit Sub
