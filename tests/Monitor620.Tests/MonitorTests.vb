@@ -71,6 +71,20 @@ Public Class MonitorTests
         GraphCurrentTime = Now                                        ' as the graph request stamps it
     End Sub
 
+    ' Clicks Send on a structure command form; a timer ticks the first structure the picker offers and selects it.
+    Private Shared Sub SendPickingTheFirstStructure(form As Form)
+        Dim t As New Timer With {.Interval = 100}
+        AddHandler t.Tick, Sub()
+                               For Each s In Application.OpenForms.OfType(Of frmSelectStructs)().ToList()
+                                   s.ListView1.Items(0).Checked = True
+                                   CallPrivate(s, "btnSelect_LinkClicked", Nothing, Nothing)
+                               Next
+                           End Sub
+        t.Start()
+        CallPrivate(form, "btnSend_LinkClicked", Nothing, Nothing)
+        t.Stop()
+    End Sub
+
     ' A one-message SMTP listener on the port the test App.config gives SmtpClient; returns the message.
     Private Shared Function ReceiveMail() As Task(Of String)
         Dim l As New TcpListener(IPAddress.Loopback, 25725)
@@ -204,16 +218,7 @@ Public Class MonitorTests
         VDBSStatusShow = False
         Dim form As New frmVDBS10
         form.ckLogAccess.Checked = True
-        Dim t As New Timer With {.Interval = 100}                     ' ticks the first structure offered and selects it
-        AddHandler t.Tick, Sub()
-                               For Each s In Application.OpenForms.OfType(Of frmSelectStructs)().ToList()
-                                   s.ListView1.Items(0).Checked = True
-                                   CallPrivate(s, "btnSelect_LinkClicked", Nothing, Nothing)
-                               Next
-                           End Sub
-        t.Start()
-        CallPrivate(form, "btnSend_LinkClicked", Nothing, Nothing)
-        t.Stop()
+        SendPickingTheFirstStructure(form)
         Assert.True(VDBSStatusShow)
         Assert.Equal("2 CUST-NAME-SET: LOGACCESS = SET (WAS NONE)", frmVDBSStatus.ResponseLines(frmVDBSStatus.ReadResponse())(0))
     End Sub
@@ -242,6 +247,10 @@ Public Class MonitorTests
         CallPrivate(gc, "Start_GC", t.Rows.Add(1, 4))
         CallPrivate(gc, "Read_Status")
         Assert.Contains("(1) ORDERS/ORDER-DATE-SET/4", CStr(GetType(frmSetGCAuto).GetField("GCStatusMsg", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(gc)))
+        OLGCTempTime = Now.AddHours(1)                                ' a start time still to come
+        CallPrivate(gc, "OLGCTimer_Tick", Nothing, Nothing)
+        gc.OLGCTimer.Stop()
+        Assert.Equal("Waiting for Start Time . . .", gc.lblStatus.Text)
     End Sub
 
     <Fact>
@@ -521,6 +530,14 @@ Public Class MonitorTests
             CallPrivate(f, "frmTuning_Load", f, EventArgs.Empty)
             Dim fg As Object = f.Controls.Find("fg", True)(0)
             Assert.Equal({"(PROD)ORDERS", "72000", "100"}, {fg(1, 0), CStr(fg(1, 1)), CStr(fg(1, 2))})
+            Using cn As New SqlClient.SqlConnection(DBConString)      ' an AnalyzerDB not yet at 13.0 lacks DBTotalOperations
+                cn.Open()
+                Call New SqlClient.SqlCommand("DROP PROCEDURE DBTotalOperations", cn).ExecuteNonQuery()
+            End Using
+            f = New frmTuning
+            AnsweringMessageBoxes(Sub() CallPrivate(f, "frmTuning_Load", f, EventArgs.Empty))
+            fg = f.Controls.Find("fg", True)(0)
+            Assert.Equal("0", CStr(fg(1, 1)))
         End Sub)
     End Sub
 
@@ -629,6 +646,96 @@ Public Class MonitorTests
             Dim rows = MyDataSet.Tables(t).Select("Host = 'RDBHOST'")
             Assert.Equal({"Delta"}, rows.Select(Function(x) x("Rate").ToString).ToArray())
         Next
+    End Sub
+
+    <Fact>
+    Public Sub LogonFailsOnAReplyWithoutAPatchLevelOrWithNoReply()
+        LoadShippedOptions()
+        Dim replies = {"0,0,frmLogon,0,0,13,1" & vbCrLf, ""}                          ' major and minor only; then the host drops the line
+        Dim l As New TcpListener(IPAddress.Loopback, 0)
+        l.Start()
+        Dim agent = Task.Run(Sub()
+                                 For Each reply In replies
+                                     Using c = l.AcceptTcpClient(), s = c.GetStream(), r As New StreamReader(s), w As New StreamWriter(s) With {.AutoFlush = True}
+                                         r.ReadLine()
+                                         w.Write(reply)
+                                         If reply <> "" Then r.ReadLine()                ' until the program closes
+                                     End Using
+                                 Next
+                                 l.Stop()
+                             End Sub)
+        Options.RemotePort = CType(l.LocalEndpoint, IPEndPoint).Port.ToString
+        SelectedHost = "MCPHOST" : SelectedIPAddr = "127.0.0.1"
+        MyUsercode = "MONITOR" : MyPassword = "SECRET"
+        Dim t As New Timer With {.Interval = 100}
+        AddHandler t.Tick, Sub() Application.OpenForms.OfType(Of frmGetUsercode)().ToList().ForEach(Sub(f) f.DialogResult = DialogResult.OK)
+        t.Start()
+        Dim opened As New List(Of Object), shown As New List(Of String)
+        For Each reply In replies
+            NewHost = True
+            shown.AddRange(AnsweringMessageBoxes(Sub() opened.Add(GetType(frmMainMenu).GetMethod("ConnectandOpenDB", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(New frmMainMenu, Nothing))))
+        Next
+        t.Stop()
+        Assert.Equal({False, False}, opened.Select(Function(o) CBool(o)))
+        Assert.Equal("Log On Failed", shown(0))
+        Assert.True(agent.Wait(5000))                                                   ' the socket is closed
+    End Sub
+
+    <Fact>
+    Public Sub TuningCheckMarksABufferCountBeyondIntegerRange()
+        CurTuningItem = New DBItem("(PROD)ORDERS")
+        Dim f As New frmTuning01
+        CallPrivate(f, "frmTuning01_Load", f, EventArgs.Empty)
+        f.txtSysBuffers.Text = "3000000000"
+        CallPrivate(f, "CheckforErrors")
+        Assert.Equal("System Buffers must be 0 to 1048575", f.ErrorProvider1.GetError(f.txtSysBuffers))
+    End Sub
+
+    <Fact>
+    Public Sub VdbsNumbersTypedWithAThousandsSeparatorAreSentWhole()
+        OpenOrders()
+        Dim analyze As New frmVDBS03
+        analyze.txtAFN.Text = "1,000"
+        CallPrivate(analyze, "btnSend_LinkClicked", Nothing, Nothing)
+        Assert.StartsWith("AUDIT ANALYZE AFN = 1000 ACCEPTED", frmVDBSStatus.ResponseLines(frmVDBSStatus.ReadResponse())(0))
+        Dim change As New frmVDBS02
+        change.rbSyncPoint.Checked = True : change.txtValue.Text = "1,000"
+        CallPrivate(change, "btnSend_LinkClicked", Nothing, Nothing)
+        Assert.StartsWith("ORDERS: SYNCPOINT = 1000 ", frmVDBSStatus.ResponseLines(frmVDBSStatus.ReadResponse())(0))
+    End Sub
+
+    <Fact>
+    Public Sub StatusMixShowsTheWaitHistoryMixBoxAgainOnReturn()
+        Dim f As New frmVDBS01
+        f.Show()
+        f.cbCommand.SelectedIndex = 4 : f.cbCommand2.SelectedIndex = 2
+        f.cbCommand.SelectedIndex = 0 : f.cbCommand.SelectedIndex = 4
+        Assert.True(f.txtMix2.Visible)
+        f.Close()
+    End Sub
+
+    <Fact>
+    Public Sub TapeCountIsCheckedBeforeSend()
+        OpenOrders()
+        VDBSStatusShow = False
+        Dim form As New frmVDBS08
+        CallPrivate(form, "btnSend_LinkClicked", Nothing, Nothing)     ' count left empty: nothing is sent
+        Assert.False(VDBSStatusShow)
+        form.txtNbr.Text = "12"
+        CallPrivate(form, "btnSend_LinkClicked", Nothing, Nothing)
+        Assert.True(VDBSStatusShow)
+    End Sub
+
+    <Fact>
+    Public Sub StructureChangeSendsBuffersAsWholeNumbers()
+        OpenOrders()
+        Dim form As New frmVDBS10
+        form.ckBuffers.Checked = True
+        form.txtSystem.Text = "99999999999" : form.txtRandom.Text = "2" : form.txtSerial.Text = "3"
+        SendPickingTheFirstStructure(form)                             ' out of range: refused, not a crash
+        form.txtSystem.Text = "1,000"
+        SendPickingTheFirstStructure(form)
+        Assert.StartsWith("2 CUST-NAME-SET: BUFFERS = 1000 + 2 OR 3 (WAS", frmVDBSStatus.ResponseLines(frmVDBSStatus.ReadResponse())(0))
     End Sub
 
 End Class
