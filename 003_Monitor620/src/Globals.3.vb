@@ -4592,6 +4592,14 @@ EndProcess:
 
 #End Region
 
+    ''' <summary>
+    ''' A number as typed may hold a thousands separator, which would add a field to the
+    ''' comma-separated host message, so it is sent as plain invariant digits.
+    ''' </summary>
+    Public Function HostNumber(ByVal Text As String) As String
+        Return CDbl(Text).ToString(System.Globalization.CultureInfo.InvariantCulture)
+    End Function
+
 #Region "Logfile and Error Handlers"
 
     ''' <summary>

@@ -206,11 +206,6 @@ Public Class frmTuning01
         ' of slots filled above.
         CmdArrayCnt = 7
     End Sub
-    ' A number as typed may hold a thousands separator, which would add a field to the comma-separated
-    ' message, so it is sent as plain invariant digits.
-    Private Function HostNumber(ByVal Text As String) As String
-        Return CDbl(Text).ToString(System.Globalization.CultureInfo.InvariantCulture)
-    End Function
     Private Sub Execute_Commands()
         Dim CmdLine As String
         Dim x As Integer

@@ -91,7 +91,7 @@ Public Class frmVDBS01
                         Exit Sub
                     End If
                 End If
-                Cmd = "STATUS MIX " & CDbl(txtMix.Text).ToString(System.Globalization.CultureInfo.InvariantCulture)
+                Cmd = "STATUS MIX " & HostNumber(txtMix.Text)
                 FullCmd = "7,0,frmVDBS," & DB_ID & "," & UCase(Cmd) & vbCrLf
                 MyConnection.MsgWrite(FullCmd)
 
@@ -120,7 +120,7 @@ Public Class frmVDBS01
                                 Exit Sub
                             End If
                         End If
-                        Cmd = "STATUS MIX WAITHISTORY " & CDbl(txtMix2.Text).ToString(System.Globalization.CultureInfo.InvariantCulture)
+                        Cmd = "STATUS MIX WAITHISTORY " & HostNumber(txtMix2.Text)
                         FullCmd = "7,0,frmVDBS," & DB_ID & "," & UCase(Cmd) & vbCrLf
                         MyConnection.MsgWrite(FullCmd)
                     Case 3      'Status Mix WAITHISTORY INTRAN

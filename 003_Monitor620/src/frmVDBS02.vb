@@ -30,7 +30,7 @@ Public Class frmVDBS02
         Else
             MyMsg = "CONTROLPOINT"
         End If
-        MyMsg = MyMsg & " = " & CDbl(txtValue.Text).ToString(System.Globalization.CultureInfo.InvariantCulture)
+        MyMsg = MyMsg & " = " & HostNumber(txtValue.Text)
         MyConnection.MsgWrite("7,0,frmVDBS," & DB_ID & "," & MyMsg.ToUpper & vbCrLf)
         VDBSStatusShow = True
         Me.Close()

@@ -19,11 +19,11 @@ Public Class frmVDBS03
         End If
 
         Dim cmdstring As String
-        Dim Tempstring As String = "AUDIT ANALYZE AFN = " & CDbl(txtAFN.Text).ToString(System.Globalization.CultureInfo.InvariantCulture)
+        Dim Tempstring As String = "AUDIT ANALYZE AFN = " & HostNumber(txtAFN.Text)
         ' The interval is optional, so a blank or non-numeric value just leaves out the INTERVAL
         ' clause instead of blocking the send.
         If IsNumeric(txtSeconds.Text) Then
-            Tempstring += " INTERVAL = " & CDbl(txtSeconds.Text).ToString(System.Globalization.CultureInfo.InvariantCulture)
+            Tempstring += " INTERVAL = " & HostNumber(txtSeconds.Text)
         End If
         ' The whole command text is uppercased, and the message is comma-separated and ends with
         ' CRLF.

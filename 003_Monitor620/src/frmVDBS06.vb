@@ -49,7 +49,7 @@ Public Class frmVDBS06
         Next
         ' The load factor goes only with Start; Terminate and Status never send it.
         If rbStart.Checked And LoadFactorExists Then
-            MyMsg = MyMsg & " (LOADFACTOR = " & CDbl(txtLoadFactor.Text).ToString(System.Globalization.CultureInfo.InvariantCulture) & ")"
+            MyMsg = MyMsg & " (LOADFACTOR = " & HostNumber(txtLoadFactor.Text) & ")"
         End If
         ' For example "7,0,frmVDBS,3, GARBAGE COLLECT A, B (LOADFACTOR = 75)" followed by a CRLF.
         MyOutputMsg = "7,0,frmVDBS," & DB_ID & ", " & MyMsg.ToUpper & ControlChars.CrLf
