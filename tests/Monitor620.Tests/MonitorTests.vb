@@ -27,6 +27,13 @@ Public Class MonitorTests
         Return f
     End Function
 
+    ' The shipped element lists, loaded afresh from the output folder the way the program's start loads them.
+    Private Shared Sub LoadShippedElements()
+        AppPath = OutDir.TrimEnd("/"c, "\"c) & "/"
+        MonDB.Clear() : MonRDB.Clear() : MonStruct.Clear()
+        LoadElements()
+    End Sub
+
     ' An AnalyzerDB built from the shipped script on the SQL stand-in; DBConString points at it while body runs.
     Private Shared Sub WithAnalyzerDB(body As Action)
         Dim dir = Path.Combine(Path.GetTempPath(), "mon620_" & Guid.NewGuid.ToString("N")), port As Integer
@@ -55,9 +62,7 @@ Public Class MonitorTests
     ' Builds one active Delta graph item of the given element on structure ORDERS-DS of GRAPHHOST's ORDERS.
     Private Sub BuildOrdersDeltaGraph(element As String)
         LoadShippedOptions()
-        AppPath = OutDir.TrimEnd("/"c, "\"c) & "/"
-        MonDB.Clear() : MonRDB.Clear() : MonStruct.Clear()
-        LoadElements()
+        LoadShippedElements()
         Dim s As New DBStructure(5, "ORDERS-DS")
         DBStrName.Clear() : DBStrNbr.Clear()
         DBStrName.Add("ORDERS-DS", s) : DBStrNbr.Add(5, s)
@@ -143,9 +148,7 @@ Public Class MonitorTests
     <Fact>
     Public Sub GraphTakesAStructureValueFromTheHost()
         OpenOrders()
-        AppPath = OutDir.TrimEnd("/"c, "\"c) & "/"
-        MonDB.Clear() : MonRDB.Clear() : MonStruct.Clear()
-        LoadElements()
+        LoadShippedElements()
         SelectedHost = "MCPHOST"
         Dim r = MyDataSet.Tables("Graphs").NewRow()
         r("Host") = "MCPHOST" : r("UserName") = "PROD" : r("Database") = "ORDERS" : r("Family") = "DISK" : r("Level") = "Structure"
@@ -161,9 +164,7 @@ Public Class MonitorTests
     <Fact>
     Public Sub RdbStateGraphsChartTheHostsStates()
         OpenOrders()
-        AppPath = OutDir.TrimEnd("/"c, "\"c) & "/"
-        MonDB.Clear() : MonRDB.Clear() : MonStruct.Clear()
-        LoadElements()
+        LoadShippedElements()
         SelectedHost = "MCPHOST"
         For Each el In {"Catchup State", "Enable State"}                 ' the data file's CATCHUP=0, RDB_ENABLE=1
             Dim r = MyDataSet.Tables("Graphs").NewRow()
@@ -361,9 +362,7 @@ Public Class MonitorTests
     <Fact>
     Public Sub StructureAlertFiresOnlyWhenItsElementPassesTheTest()
         LoadShippedOptions()                                  ' pop-up and mail are off
-        AppPath = OutDir.TrimEnd("/"c, "\"c) & "/"
-        MonDB.Clear() : MonRDB.Clear() : MonStruct.Clear()
-        LoadElements()
+        LoadShippedElements()
         Assert.Equal(22, MonDB.Count)
         Dim s As New DBStructure(5, "ORDERS-DS")
         DBStrName.Clear() : DBStrNbr.Clear()
@@ -546,9 +545,7 @@ Public Class MonitorTests
     <Fact>
     Public Sub StructureDeltaAlertCountsALargeCounterExactly()
         LoadShippedOptions()                                  ' pop-up and mail are off
-        AppPath = OutDir.TrimEnd("/"c, "\"c) & "/"
-        MonDB.Clear() : MonRDB.Clear() : MonStruct.Clear()
-        LoadElements()
+        LoadShippedElements()
         Dim s As New DBStructure(5, "ORDERS-DS")
         DBStrName.Clear() : DBStrNbr.Clear()
         DBStrName.Add("ORDERS-DS", s) : DBStrNbr.Add(5, s)
@@ -576,9 +573,7 @@ Public Class MonitorTests
     <Fact>
     Public Sub AlertPassThatFailsKeepsTheTimerRunning()
         OpenOrders()
-        AppPath = OutDir.TrimEnd("/"c, "\"c) & "/"
-        MonDB.Clear() : MonRDB.Clear() : MonStruct.Clear()
-        LoadElements()
+        LoadShippedElements()
         SelectedHost = "MCPHOST"
         Dim r = MyDataSet.Tables("Alerts").NewRow()                    ' a test value typed as a word
         r("Host") = "MCPHOST" : r("UserName") = "PROD" : r("Database") = "ORDERS" : r("Family") = "DISK" : r("Level") = "Database"
@@ -619,9 +614,7 @@ Public Class MonitorTests
     <Fact>
     Public Sub RdbAlertAndGraphItemsOfferRatesAndAreAddedOnce()
         LoadShippedOptions()
-        AppPath = OutDir.TrimEnd("/"c, "\"c) & "/"
-        MonDB.Clear() : MonRDB.Clear() : MonStruct.Clear()
-        LoadElements()
+        LoadShippedElements()
         DBStrName.Clear() : DBStrNbr.Clear()
         SelectedHost = "RDBHOST" : SelectedUsercode = "PROD" : SelectedName = "ORDERS" : SelectedFamily = "DISK" : SelectedRDBDatabase = True
         Dim shown As New List(Of String)
