@@ -27,6 +27,20 @@ Public Class AccessLogTests
                 "2 1 2 2024-03-02 10:00:02 333 12 2 4 0 5 1 EMPLOYEE 78 2 1 2 SALESUSR ORDACC"}
     End Function
 
+    ' Reports › Query, step 3: runs the report and sort picked over the query set, and writes the preview as text; returns the file.
+    Private Function RunQueryReport(report As Integer, sort As Integer, name As String) As String
+        MainMenuForm = New frmMainMenu
+        Dim step3 As New frmQryRpt3
+        step3.lstReport.SelectedIndex = report
+        step3.lstSort.SelectedIndex = sort
+        CallPrivate(step3, "btnRun_LinkClicked", Nothing, Nothing)
+        Dim preview = Application.OpenForms.OfType(Of frmPrintPreview)().Single()
+        Dim txt = Path.Combine(Db.DataDir, name)
+        Call New GrapeCity.ActiveReports.Export.Xml.Section.TextExport().Export(preview.rptViewer.Document, txt)
+        preview.Close()
+        Return txt
+    End Function
+
     <Fact>
     Public Sub OptionsSavedAreReadAtStart()
         ' Options › Save, then the program's start reads the file back with its schema.
@@ -79,16 +93,8 @@ Public Class AccessLogTests
         QryField(9) = 1 : QryType(9) = 5 : QryValue1(9) = "4"
         QryField(13) = 1 : QryType(13) = 2 : QryValue1(13) = "EMPLOYEE"
         CallPrivate(step1, "ProcessQueries")
-        MainMenuForm = New frmMainMenu
-        Dim step3 As New frmQryRpt3
-        step3.lstReport.SelectedIndex = 1     ' Detail Report
-        step3.lstSort.SelectedIndex = 0
-        CallPrivate(step3, "btnRun_LinkClicked", Nothing, Nothing)
+        Dim txt = RunQueryReport(1, 0, "report.txt")     ' Detail Report
         Assert.False(RunReportsError)
-        Dim preview = Application.OpenForms.OfType(Of frmPrintPreview)().Single()
-        Dim txt = Path.Combine(Db.DataDir, "report.txt")
-        Call New GrapeCity.ActiveReports.Export.Xml.Section.TextExport().Export(preview.rptViewer.Document, txt)
-        preview.Close()
         Dim rows = File.ReadAllLines(txt).Where(Function(l) l.Contains("EMPLOYEE")).ToList()
         Assert.Equal(2, rows.Count)                      ' 201 rec 2 and 202 rec 2
         Assert.All(rows, Sub(l) Assert.Contains("Find", l))
@@ -103,16 +109,8 @@ Public Class AccessLogTests
         CallPrivate(step1, "ResetQryFields")
         QryField(0) = 1 : QryType(0) = 1 : QryCondition(0) = 1 : QryValue1(0) = "601"
         CallPrivate(step1, "ProcessQueries")
-        MainMenuForm = New frmMainMenu
-        Dim step3 As New frmQryRpt3
-        step3.lstReport.SelectedIndex = 0     ' Summary Report
-        step3.lstSort.SelectedIndex = 0
-        CallPrivate(step3, "btnRun_LinkClicked", Nothing, Nothing)
+        Dim txt = RunQueryReport(0, 0, "summary.txt")    ' Summary Report
         QryField(0) = 0
-        Dim preview = Application.OpenForms.OfType(Of frmPrintPreview)().Single()
-        Dim txt = Path.Combine(Db.DataDir, "summary.txt")
-        Call New GrapeCity.ActiveReports.Export.Xml.Section.TextExport().Export(preview.rptViewer.Document, txt)
-        preview.Close()
         Dim row = File.ReadAllLines(txt).Single(Function(l) l.Contains("Insert"))   ' rec 3, INSERT EMPLOYEE
         Assert.Contains("08:02:00", row)
     End Sub
@@ -246,17 +244,9 @@ Public Class AccessLogTests
         Assert.Equal(1, QryField(14))
         CallPrivate(step1, "ProcessQueries")
         step1.Close()
-        MainMenuForm = New frmMainMenu
-        Dim step3 As New frmQryRpt3
-        step3.lstReport.SelectedIndex = 1     ' Detail Report
-        step3.lstSort.SelectedIndex = 1
-        CallPrivate(step3, "btnRun_LinkClicked", Nothing, Nothing)
+        Dim txt = RunQueryReport(1, 1, "wide.txt")       ' Detail Report
         QryField(14) = 0
         Assert.False(RunReportsError)
-        Dim preview = Application.OpenForms.OfType(Of frmPrintPreview)().Single()
-        Dim txt = Path.Combine(Db.DataDir, "wide.txt")
-        Call New GrapeCity.ActiveReports.Export.Xml.Section.TextExport().Export(preview.rptViewer.Document, txt)
-        preview.Close()
         Dim rows = File.ReadAllLines(txt).Where(Function(l) l.Contains("WIDEREC")).ToList()
         Assert.Single(rows)
         Assert.Contains("08:00:01", rows(0))               ' rec 1
