@@ -263,15 +263,22 @@ Public Class SnapshotTests
     <Fact>
     Public Sub ReportsGiveBackTheirConnection()
         UseSnapshot("HOSTRCN1")
-        Dim saved = DBConString
-        DBConString = Db.ConString & ";Max Pool Size=1;Connect Timeout=3"
-        Try
+        WithReportConString(Db.ConString & ";Max Pool Size=1;Connect Timeout=3", Sub()
             For i = 1 To 2
                 Assert.Contains("75,000", Text(New arPopDet))
                 ReportNoData = False
                 Call New arWasted().Run(False)          ' the sample wastes no block space
                 Assert.True(ReportNoData)
             Next
+        End Sub)
+    End Sub
+
+    ''' <summary>Runs body with the reports connecting through conString, then restores it and clears ReportNoData.</summary>
+    Private Shared Sub WithReportConString(conString As String, body As Action)
+        Dim saved = DBConString
+        DBConString = conString
+        Try
+            body()
         Finally
             DBConString = saved
             ReportNoData = False
@@ -281,19 +288,14 @@ Public Class SnapshotTests
     ''' <summary>A report whose procedure fails is cancelled as one without rows, not printed empty.</summary>
     <Fact>
     Public Sub ReportWhoseProcedureFailsIsCancelledAsNoData()
-        Dim saved = DBConString
-        DBConString = Db.ConString.Replace("AnalyzerDB", "NoReportProcs")     ' a catalog without the procedures
-        Try
+        WithReportConString(Db.ConString.Replace("AnalyzerDB", "NoReportProcs"), Sub()     ' a catalog without the procedures
             For Each rpt As GrapeCity.ActiveReports.SectionReport In {New arAudit, New arGeneral, New arPopDet, New arWasted}
                 ReportNoData = False
                 Assert.Single(AnsweringMessageBoxes(Sub() rpt.Run(False)))
                 Assert.True(ReportNoData, rpt.GetType().Name)
                 Assert.Equal(0, rpt.Document.Pages.Count)
             Next
-        Finally
-            DBConString = saved
-            ReportNoData = False
-        End Try
+        End Sub)
     End Sub
 
     <Fact>
