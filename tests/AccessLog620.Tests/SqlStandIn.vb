@@ -13,11 +13,11 @@ Public Class SqlStandIn
     Private ReadOnly Server As Process
 
     Public Sub New()
-        Server = StartSql(DataDir, "AccessLogDB", "001_AccessLog620/AccessLogDB/AccessLogDB.sql", Port)
+        Server = StartSql(DataDir, "AccessLogDB", "AccessLog620/AccessLogDB/AccessLogDB.sql", Port)
         ' The program's own start state: its folder, the shipped options file, the connection.
         Globals.AppPath = DataDir & "/"
         Globals.AccessLogInfoTitle = Path.Combine(DataDir, "accessloginfo62.xml")
-        File.Copy(Path.Combine(Root, "001_AccessLog620/src/accessloginfo62.xml"), Globals.AccessLogInfoTitle)
+        File.Copy(Path.Combine(Root, "AccessLog620/src/accessloginfo62.xml"), Globals.AccessLogInfoTitle)
         Globals.MyDataSet = New DataSet
         Globals.MyDataSet.ReadXml(Globals.AccessLogInfoTitle, XmlReadMode.ReadSchema)
         Globals.DBConString = ConString

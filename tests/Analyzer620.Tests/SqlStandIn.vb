@@ -13,10 +13,10 @@ Public Class SqlStandIn
     Private ReadOnly Server As Process
 
     Public Sub New()
-        Server = StartSql(DataDir, "AnalyzerDB", "002_Analyzer620/AnalyzerDB/Upgrade to 13.0.sql", Port)
+        Server = StartSql(DataDir, "AnalyzerDB", "Analyzer620/AnalyzerDB/Upgrade to 13.0.sql", Port)
         ' The program's own start state: the shipped options file and the connection.
         SiteInfoTitle = Path.Combine(DataDir, "siteinfo62.xml")
-        File.Copy(Path.Combine(Root, "002_Analyzer620/src/siteinfo62.xml"), SiteInfoTitle)
+        File.Copy(Path.Combine(Root, "Analyzer620/src/siteinfo62.xml"), SiteInfoTitle)
         MyDataSet = New DataSet
         MyDataSet.ReadXml(SiteInfoTitle, XmlReadMode.ReadSchema)
         DBConString = ConString
@@ -45,7 +45,7 @@ Public Class SqlStandIn
     ''' Loads the shipped sample snapshot, as host Host, through the program's loader.
     ''' </summary>
     Public Function LoadSample(Host As String, Optional Edit As Func(Of String(), String()) = Nothing) As Integer
-        Dim lines = File.ReadAllLines(Path.Combine(Root, "002_Analyzer620/Samples/sample.dm2"))
+        Dim lines = File.ReadAllLines(Path.Combine(Root, "Analyzer620/Samples/sample.dm2"))
         lines(0) = lines(0).Replace(",HOSTA,", "," & Host & ",")
         If Edit IsNot Nothing Then lines = Edit(lines)
         InputFileName = Path.Combine(DataDir, Host & Guid.NewGuid().ToString("N") & ".dm2")

@@ -37,7 +37,7 @@ Public Class MonitorTests
     ' An AnalyzerDB built from the shipped script on the SQL stand-in; DBConString points at it while body runs.
     Private Shared Sub WithAnalyzerDB(body As Action)
         Dim dir = Path.Combine(Path.GetTempPath(), "mon620_" & Guid.NewGuid.ToString("N")), port As Integer
-        Dim sql = StartSql(dir, "AnalyzerDB", "002_Analyzer620/AnalyzerDB/Upgrade to 13.0.sql", port)
+        Dim sql = StartSql(dir, "AnalyzerDB", "Analyzer620/AnalyzerDB/Upgrade to 13.0.sql", port)
         Try
             DBConString = $"Data Source=127.0.0.1,{port};Initial Catalog=AnalyzerDB;User ID=sa;Password=test"
             body()
