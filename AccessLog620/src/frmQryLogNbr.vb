@@ -11,11 +11,11 @@ Public Class frmQryLogNbr
 
         rb1.Checked = True
         txtValue2.Visible = False
-        ' A saved filter exists only when Done set QryField(0) to 1. Codes 1 to 6 map to rb1 to
+        ' A saved filter exists only when Done set QryField(QryIndex) to 1. Codes 1 to 6 map to rb1 to
         ' rb6, and any other code leaves Equal checked.
-        If QryField(0) = 1 Then
-            txtValue1.Text = QryValue1(0)
-            Select Case QryCondition(0)
+        If QryField(QryIndex) = 1 Then
+            txtValue1.Text = QryValue1(QryIndex)
+            Select Case QryCondition(QryIndex)
                 Case 1 : rb1.Checked = True
                 Case 2 : rb2.Checked = True
                 Case 3 : rb3.Checked = True
@@ -25,7 +25,7 @@ Public Class frmQryLogNbr
                     ' Between is the only condition with a second value, so only it restores the
                     ' second box.
                     txtValue2.Visible = True
-                    txtValue2.Text = QryValue2(0)
+                    txtValue2.Text = QryValue2(QryIndex)
             End Select
         End If
 
@@ -47,13 +47,13 @@ Public Class frmQryLogNbr
         ' Cancel returns slot 0 to its empty state, so the next Load shows the defaults.
         QryCancelIdx = 1
         QryRpt1Form.QryRpt1Open = 0
-        QryField(0) = 0
-        QryCondition(0) = 0
-        QryType(0) = 0
-        QryValue1(0) = ""
-        QryValue2(0) = ""
-        QryDateTime1(0) = Date.Now
-        QryDateTime2(0) = Date.Now
+        QryField(QryIndex) = 0
+        QryCondition(QryIndex) = 0
+        QryType(QryIndex) = 0
+        QryValue1(QryIndex) = ""
+        QryValue2(QryIndex) = ""
+        QryDateTime1(QryIndex) = Date.Now
+        QryDateTime2(QryIndex) = Date.Now
         Me.Close()
 
     End Sub
@@ -93,30 +93,30 @@ Public Class frmQryLogNbr
             txtError.Text = strError
         Else
             QryRpt1Form.QryRpt1Open = 1
-            QryField(0) = 1
+            QryField(QryIndex) = 1
             ' These codes must match the ones Load reads back into the radio buttons.
             If rb1.Checked = True Then
-                QryCondition(0) = 1
+                QryCondition(QryIndex) = 1
             End If
             If rb2.Checked = True Then
-                QryCondition(0) = 2
+                QryCondition(QryIndex) = 2
             End If
             If rb3.Checked = True Then
-                QryCondition(0) = 3
+                QryCondition(QryIndex) = 3
             End If
             If rb4.Checked = True Then
-                QryCondition(0) = 4
+                QryCondition(QryIndex) = 4
             End If
             If rb5.Checked = True Then
-                QryCondition(0) = 5
+                QryCondition(QryIndex) = 5
             End If
             If rb6.Checked = True Then
-                QryCondition(0) = 6
+                QryCondition(QryIndex) = 6
             End If
-            QryType(0) = 1
-            QryValue1(0) = txtValue1.Text
+            QryType(QryIndex) = 1
+            QryValue1(QryIndex) = txtValue1.Text
             If rb6.Checked Then
-                QryValue2(0) = txtValue2.Text
+                QryValue2(QryIndex) = txtValue2.Text
             End If
 
             Me.Close()
