@@ -294,9 +294,9 @@ Public Class frmMainMenu
         Me.Show()
         ' MyState 0 is Normal, so the saved location applies. 1 is Minimized. Any other value is
         ' treated as Maximized.
-        If MyState = 0 Then
+        If MyState = FormWindowState.Normal Then
             Me.Location = MyLoc
-        ElseIf MyState = 1 Then
+        ElseIf MyState = FormWindowState.Minimized Then
             Me.WindowState = FormWindowState.Minimized
         Else
             Me.WindowState = FormWindowState.Maximized
@@ -305,9 +305,9 @@ Public Class frmMainMenu
     End Sub
     Private Sub LogFiles_FormClosed(sender As Object, e As FormClosedEventArgs) Handles LogFilesForm.FormClosed
         Me.Show()
-        If MyState = 0 Then
+        If MyState = FormWindowState.Normal Then
             Me.Location = MyLoc
-        ElseIf MyState = 1 Then
+        ElseIf MyState = FormWindowState.Minimized Then
             Me.WindowState = FormWindowState.Minimized
         Else
             Me.WindowState = FormWindowState.Maximized
@@ -319,9 +319,9 @@ Public Class frmMainMenu
     ''' </summary>
     Private Sub DatabaseForm_FormClosed(sender As Object, e As FormClosedEventArgs) Handles DatabaseForm.FormClosed, ProgramForm.FormClosed
         Me.Show()
-        If MyState = 0 Then
+        If MyState = FormWindowState.Normal Then
             Me.Location = MyLoc
-        ElseIf MyState = 1 Then
+        ElseIf MyState = FormWindowState.Minimized Then
             Me.WindowState = FormWindowState.Minimized
         Else
             Me.WindowState = FormWindowState.Maximized
@@ -331,9 +331,9 @@ Public Class frmMainMenu
     Private Sub SQLCon_FormClosed(sender As Object, e As FormClosedEventArgs) Handles SQLCon.FormClosed
         Globals.SQLConForm = Nothing
         Me.Show()
-        If MyState = 0 Then
+        If MyState = FormWindowState.Normal Then
             Me.Location = MyLoc
-        ElseIf MyState = 1 Then
+        ElseIf MyState = FormWindowState.Minimized Then
             Me.WindowState = FormWindowState.Minimized
         Else
             Me.WindowState = FormWindowState.Maximized
@@ -343,9 +343,9 @@ Public Class frmMainMenu
     Private Sub SetOptions_FormClosed(sender As Object, e As FormClosedEventArgs) Handles SetOptions.FormClosed
         Globals.SetOptionsForm = Nothing
         Me.Show()
-        If MyState = 0 Then
+        If MyState = FormWindowState.Normal Then
             Me.Location = MyLoc
-        ElseIf MyState = 1 Then
+        ElseIf MyState = FormWindowState.Minimized Then
             Me.WindowState = FormWindowState.Minimized
         Else
             Me.WindowState = FormWindowState.Maximized
@@ -355,9 +355,9 @@ Public Class frmMainMenu
     Private Sub Reports_FormClosed(sender As Object, e As FormClosedEventArgs) Handles Reports.FormClosed
         Globals.ReportsForm = Nothing
         Me.Show()
-        If MyState = 0 Then
+        If MyState = FormWindowState.Normal Then
             Me.Location = MyLoc
-        ElseIf MyState = 1 Then
+        ElseIf MyState = FormWindowState.Minimized Then
             Me.WindowState = FormWindowState.Minimized
         Else
             Me.WindowState = FormWindowState.Maximized
@@ -366,9 +366,9 @@ Public Class frmMainMenu
     End Sub
     Private Sub DeleteLogs_FormClosed(sender As Object, e As FormClosedEventArgs) Handles DeleteLogs.FormClosed
         Me.Show()
-        If MyState = 0 Then
+        If MyState = FormWindowState.Normal Then
             Me.Location = MyLoc
-        ElseIf MyState = 1 Then
+        ElseIf MyState = FormWindowState.Minimized Then
             Me.WindowState = FormWindowState.Minimized
         Else
             Me.WindowState = FormWindowState.Maximized

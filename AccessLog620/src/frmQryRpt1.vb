@@ -418,9 +418,9 @@ Public Class frmQryRpt1
         ' RptState holds the saved WindowState as an Integer, and FormWindowState has Normal = 0,
         ' Minimized = 1 and Maximized = 2. The form is shown first so the saved location or state
         ' applies to the visible window; only a normal window gets its old location back.
-        If RptState = 0 Then ' 0 = normal (value of me.WindowState) 
+        If RptState = FormWindowState.Normal Then ' 0 = normal (value of me.WindowState) 
             Me.Location = RptLoc
-        ElseIf RptState = 1 Then ' 1 = Minimized (value of me.windowState)
+        ElseIf RptState = FormWindowState.Minimized Then ' 1 = Minimized (value of me.windowState)
             Me.WindowState = FormWindowState.Minimized
         Else
             Me.WindowState = FormWindowState.Maximized ' 2 = Maximized (value of me.WindowState)
@@ -609,9 +609,9 @@ Public Class frmQryRpt1
             Me.Show()
             ' Restores the window the same way as after a field dialog, using the state saved by
             ' Continue.
-            If RptState = 0 Then ' 0 = normal 
+            If RptState = FormWindowState.Normal Then ' 0 = normal 
                 Me.Location = RptLoc
-            ElseIf RptState = 1 Then ' 1 = Minimized
+            ElseIf RptState = FormWindowState.Minimized Then ' 1 = Minimized
                 Me.WindowState = FormWindowState.Minimized
             Else
                 Me.WindowState = FormWindowState.Maximized ' 2 = Maximized
