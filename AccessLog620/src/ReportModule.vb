@@ -20,7 +20,7 @@ Module ReportModule
 
             Select Case Globals.ReportType 'First determine what ReportType to Run
 
-                Case 0 'QUERY REPORTS
+                Case ReportTypes.QueryReports 'QUERY REPORTS
 
                     ' Check if already running
 
@@ -28,7 +28,7 @@ Module ReportModule
 
                         ' ReportInUse is indexed by type then subtype; an open report only shows a
                         ' message and no second copy is opened.
-                        Case 0 'QUERY1
+                        Case ReportDelimiters.Summary 'QUERY1
                             'use printer or maybe a screen image.
                             If Globals.ReportInUse(Globals.ReportType, Globals.ReportSubType) = True Then
                                 MsgBox("Report is already Open" & vbCrLf & "Please Close", , "Report Already Open")
@@ -36,19 +36,19 @@ Module ReportModule
                                 QueryReport1()
                             End If
 
-                        Case 1 'QUERY2
+                        Case ReportDelimiters.Detail 'QUERY2
                             If Globals.ReportInUse(Globals.ReportType, Globals.ReportSubType) = True Then
                                 MsgBox("Report is already Open" & vbCrLf & "Please Close", , "Report Already Open")
                             Else
                                 QueryReport2()
                             End If
 
-                        Case 2
+                        Case ReportDelimiters.NotUsed
                             ' Report 3 not in use
 
                     End Select ' this is the END of ReportSubTYpe
 
-                Case 1
+                Case ReportTypes.ProgramLog
 
                     Select Case Globals.ReportSubType 'Then determine which Report above Category
 
