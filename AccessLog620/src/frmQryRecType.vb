@@ -16,7 +16,7 @@ Public Class frmQryRecType
         txtError.Visible = False
 
         If QryField(QryIndex) = 1 Then
-            Tokens = QryValue1(QryIndex).Split(CType(",", Char))
+            Tokens = QryValue1(QryIndex).Split(","c)
             LoadProgram.NbrofTokens = Tokens.GetUpperBound(0) + 1
 
             For i = 0 To LoadProgram.NbrofTokens - 1

@@ -228,7 +228,7 @@ Public Class frmQryRpt1
         ' the keys are alphabetically sorted but contain single
         ' spaces between strings.  Therefore, retrieval are based upon the full string
         ' but quoted with single ticks which need to be escaped with a ' (two single ticks)
-        QryStr &= " = '" & QryValue1(i).ToString.Replace("'", "''") & "' "
+        QryStr &= " = '" & QryValue1(i).Replace("'", "''") & "' "
     End Sub
 
     Private Sub ProcessDateTime(ByVal i As Integer)
@@ -267,7 +267,7 @@ Public Class frmQryRpt1
         ' accepted. An empty value still splits into one empty element, so the dialog must store
         ' at least one type. For "1,3" this writes " EntSubType =  1 or  EntSubType =  3 ". Values
         ' are inserted as they are, without quotes.
-        RecTypes = QryValue1(i).Split(CChar(","))
+        RecTypes = QryValue1(i).Split(","c)
         Dim UpperBND As Integer = RecTypes.GetUpperBound(0) + 1
         For j As Integer = 0 To UpperBND - 1
             ' Only the last alternative is left without a trailing "or".
@@ -284,7 +284,7 @@ Public Class frmQryRpt1
 
         ' Split the same way as record types: the declared size sets no limit, and "2,5" becomes "
         ' EntDMSIIVerb =  2 or  EntDMSIIVerb =  5 ".
-        DMSIIVerb = QryValue1(i).Split(CChar(","))
+        DMSIIVerb = QryValue1(i).Split(","c)
         Dim UpperBND As Integer = DMSIIVerb.GetUpperBound(0) + 1
         For j As Integer = 0 To UpperBND - 1
             If j = UpperBND - 1 Then
