@@ -8,7 +8,7 @@ Public Class frmQryStrSection
     Private Sub frmQryStrSection_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         Me.Location = InitPoint
 
-        QryRpt1Form.QryRpt1Open = False
+        QryRpt1Form.QryRpt1Open = 0
 
         ' Defaults to Equal with one value box, so a slot that was never set opens clean.
         rb1.Checked = True
@@ -55,7 +55,7 @@ Public Class frmQryStrSection
     Private Sub btCancel_LinkClicked(sender As Object, e As LinkLabelLinkClickedEventArgs) Handles btCancel.LinkClicked
         QryCancelIdx = 13
 
-        QryRpt1Form.QryRpt1Open = False
+        QryRpt1Form.QryRpt1Open = 0
 
         ' Cancel clears the slot so the report no longer filters on this section.
         QryField(QryIndex) = 0

@@ -8,7 +8,7 @@ Public Class frmQryUsr
     Private Sub frmQryUsr_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         Me.Location = InitPoint
 
-        QryRpt1Form.QryRpt1Open = False
+        QryRpt1Form.QryRpt1Open = 0
 
         ' Puts the saved user code back in the box when a filter is set (field 1).
         If QryField(QryIndex) = 1 Then
@@ -25,7 +25,7 @@ Public Class frmQryUsr
     Private Sub btCancel_LinkClicked(sender As Object, e As LinkLabelLinkClickedEventArgs) Handles btCancel.LinkClicked
         QryCancelIdx = 19
 
-        QryRpt1Form.QryRpt1Open = False
+        QryRpt1Form.QryRpt1Open = 0
 
         QryField(QryIndex) = 0
         QryCondition(QryIndex) = 0
