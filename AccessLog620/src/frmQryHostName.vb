@@ -4,7 +4,7 @@ Public Class frmQryHostName
     ''' </summary>
     Const QryIndex As Integer = 7
 
-    Private Sub frmQryDBName_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub frmQryHostName_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         Me.Location = InitPoint
         QryRpt1Form.QryRpt1Open = 0
         ' Prefill only when the slot is already active.

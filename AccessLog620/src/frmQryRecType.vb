@@ -6,7 +6,7 @@ Public Class frmQryRecType
     Private Const QryIndex As Integer = 8
     Private Tokens(5) As String
 
-    Private Sub frmQryRecNbr_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmQryRecType_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         Dim i As Integer
         Dim idx As Integer

@@ -51,7 +51,7 @@ Public Class frmSelectProg
 
     End Class
 
-    Private Sub frmSelectDatabase_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmSelectProg_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Dim ProgString As New StringBuilder
         Location = InitPoint
         WindowState = FormWindowState.Maximized
@@ -154,7 +154,7 @@ Public Class frmSelectProg
         MessageBox.Show(ProgNbr & " " & ProgramHost & " " & ProgramName)
     End Sub
 
-    Private Sub frmSelectDatabase_VisibleChanged(sender As Object, e As EventArgs) Handles MyBase.VisibleChanged
+    Private Sub frmSelectProg_VisibleChanged(sender As Object, e As EventArgs) Handles MyBase.VisibleChanged
         ' Restores the starting position each time the form is shown again.
         If Visible = True Then
             Location = InitPoint
