@@ -52,9 +52,9 @@ Public Class arQueryReport1
     End Sub
 
     Private Sub Detail1_Format(ByVal sender As Object, ByVal e As System.EventArgs) Handles Detail1.Format
-        Dim Exit_code As Integer = Fields.Item("EntSubType").Value
-        Dim Exit_code2 As Integer = Fields.Item("EntDMSIIVerb").Value
-        Select Case Exit_code
+        Dim SubType As Integer = Fields.Item("EntSubType").Value
+        Dim DMSIIVerb As Integer = Fields.Item("EntDMSIIVerb").Value
+        Select Case SubType
             Case 1
                 txtSubType.Value = "Str Open"
             Case 2
@@ -66,7 +66,7 @@ Public Class arQueryReport1
         End Select
         ' Enable and disable log entries name no structure, so their verb, structure, section and
         ' usercode columns are blanked over the bound values.
-        If Exit_code = 3 Or Exit_code = 4 Then
+        If SubType = 3 Or SubType = 4 Then
             txtDMSII.Value = " "
             txtStrName.Value = " "
             txtUsercode.Value = " "
@@ -74,7 +74,7 @@ Public Class arQueryReport1
             txtStrNbr.Value = " "
         Else
             ' Verb codes not listed show as a blank.
-            Select Case Exit_code2
+            Select Case DMSIIVerb
                 Case 4
                     txtDMSII.Value = "Find"
                 Case 5
