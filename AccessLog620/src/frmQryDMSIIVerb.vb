@@ -128,7 +128,7 @@ Public Class frmQryDMSIIVerb
         '
         ' Validate All Fields
         '
-        Dim ErrStr As String
+        Dim VerbList As String
         Dim First As Boolean = True
         Dim Idx, Nbr As Integer
 
@@ -136,22 +136,22 @@ Public Class frmQryDMSIIVerb
             txtError.Visible = True
             txtError.Text = "You must select at least one item"
         Else
-            ErrStr = String.Empty
+            VerbList = String.Empty
             QryRpt1Form.QryRpt1Open = QryIndex + 1
             QryField(QryIndex) = 1
             QryType(QryIndex) = 5
             ' Selecting LOCK and ASSIGN stores "5, 16".
-            For Each VerbNbr As Object In ListBox1.SelectedIndices
-                Idx = CInt(VerbNbr)
+            For Each ListIndex As Object In ListBox1.SelectedIndices
+                Idx = CInt(ListIndex)
                 Nbr = IndextoVerbNbr(Idx)
                 If First Then
                     First = False
-                    ErrStr += Nbr.ToString
+                    VerbList += Nbr.ToString
                 Else
-                    ErrStr = ErrStr + ", " + Nbr.ToString
+                    VerbList = VerbList + ", " + Nbr.ToString
                 End If
             Next
-            QryValue1(QryIndex) = ErrStr
+            QryValue1(QryIndex) = VerbList
             Me.Close()
         End If
     End Sub
