@@ -540,8 +540,6 @@ Public Class MonitorTests
         End Sub)
     End Sub
 
-    ' ---- Issue 28 (monitor): reviewed mends ----
-
     <Fact>
     Public Sub StructureDeltaAlertCountsALargeCounterExactly()
         LoadShippedOptions()                                  ' pop-up and mail are off
