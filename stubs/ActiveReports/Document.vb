@@ -113,7 +113,7 @@ Namespace GrapeCity.ActiveReports
 
     Public Module PrintExtension
         ''' <summary>Prints the document on the print device (no dialogs exist on it).</summary>
-        Public Function Print(document As Global.GrapeCity.ActiveReports.Document.SectionDocument, showPrintDialog As Boolean, usePrintingThread As Boolean) As Boolean
+        Public Function Print(document As Global.GrapeCity.ActiveReports.Document.SectionDocument, showPrintDialog As Boolean, showPrintProgressDialog As Boolean) As Boolean
             Return document.Printer.Print()
         End Function
     End Module
