@@ -259,7 +259,7 @@ Namespace GrapeCity.ActiveReports
                 If HeaderPending Then PlaceHeader()
                 Dim prev As String() = Nothing
                 While Not R.Cancelled AndAlso NextRecord()
-                    Dim keys = Groups.Select(Function(g) CStr(If(Evaluate(g.DataField, AddressOf RowValue), "").ToString())).ToArray()
+                    Dim keys = Groups.Select(Function(g) If(Evaluate(g.DataField, AddressOf RowValue), "").ToString()).ToArray()
                     Dim level = 0
                     If prev IsNot Nothing Then
                         level = Groups.Count
@@ -355,7 +355,7 @@ Namespace GrapeCity.ActiveReports
                 End If
                 For Each g In Groups.Where(Function(x) Active.Contains(x) AndAlso x.RepeatStyle = RepeatStyle.OnPage AndAlso Repeats.ContainsKey(x))
                     For Each it In Repeats(g)
-                        Dim c = DirectCast(Copy(it), PageItem)
+                        Dim c = Copy(it)
                         c.Y += Y : c.Y2 += Y
                         Page.Items.Add(c)
                     Next
