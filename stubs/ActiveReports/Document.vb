@@ -36,7 +36,7 @@ Namespace GrapeCity.ActiveReports.Document.Section
         Public Text As String
         Public FontSize As Single = 10
         Public Bold As Boolean
-        Public Align As Integer ' 0 left, 1 center, 2 right
+        Public Align As StringAlignment
         Public Color As Color = Color.Black
         Public X2, Y2, Weight As Single
     End Class
@@ -81,8 +81,8 @@ Namespace GrapeCity.ActiveReports.Document.Section
                         Continue For
                     End If
                     Dim col = CInt(it.X * Cpi)
-                    If it.Align = 2 Then col = CInt((it.X + it.W) * Cpi) - t.Length
-                    If it.Align = 1 Then col = CInt((it.X + it.W / 2) * Cpi - t.Length / 2)
+                    If it.Align = StringAlignment.Far Then col = CInt((it.X + it.W) * Cpi) - t.Length
+                    If it.Align = StringAlignment.Center Then col = CInt((it.X + it.W / 2) * Cpi - t.Length / 2)
                     col = Math.Max(col, If(sb.Length > 0, sb.Length + 1, 0))
                     sb.Append(" "c, col - sb.Length).Append(t)
                 Next
@@ -141,7 +141,7 @@ Namespace GrapeCity.ActiveReports.Extensibility.Rendering
                 Using f As New Font("Arial", it.FontSize * dpi / 72.0F, If(it.Bold, FontStyle.Bold, FontStyle.Regular), GraphicsUnit.Pixel),
                       b As New SolidBrush(it.Color),
                       sf As New StringFormat(StringFormatFlags.NoWrap Or StringFormatFlags.NoClip)
-                    sf.Alignment = CType(it.Align, StringAlignment)
+                    sf.Alignment = it.Align
                     sf.Trimming = StringTrimming.Character
                     g.DrawString(it.Text, f, b, r, sf)
                 End Using

@@ -59,8 +59,8 @@ Namespace GrapeCity.ActiveReports.Export.Pdf.Section
                 ' Width estimated at half the font size a character, for centred and right-aligned text.
                 Dim tw = it.Text.Length * it.FontSize * 0.5
                 Dim x = it.X * 72
-                If it.Align = 1 Then x += (it.W * 72 - tw) / 2
-                If it.Align = 2 Then x += it.W * 72 - tw
+                If it.Align = StringAlignment.Center Then x += (it.W * 72 - tw) / 2
+                If it.Align = StringAlignment.Far Then x += it.W * 72 - tw
                 Dim t = it.Text.Replace("\", "\\").Replace("(", "\(").Replace(")", "\)").Replace(vbCr, " ").Replace(vbLf, " ")
                 sb.AppendFormat(inv, "BT {0} rg /{1} {2:0.##} Tf {3:0.##} {4:0.##} Td ({5}) Tj ET" & vbLf, rgb, If(it.Bold, "F2", "F1"), it.FontSize,
                                 Math.Max(0, x), h - it.Y * 72 - it.FontSize, t)

@@ -457,7 +457,7 @@ Namespace GrapeCity.ActiveReports
                             Dim n As Single
                             If Single.TryParse(v.Replace("pt", ""), Globalization.NumberStyles.Float, Globalization.CultureInfo.InvariantCulture, n) Then it.FontSize = n
                         Case "font-weight" : it.Bold = (v = "bold")
-                        Case "text-align" : it.Align = If(v = "center", 1, If(v = "right", 2, 0))
+                        Case "text-align" : it.Align = If(v = "center", StringAlignment.Center, If(v = "right", StringAlignment.Far, StringAlignment.Near))
                     End Select
                 Next
             End Sub
