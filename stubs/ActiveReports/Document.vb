@@ -12,7 +12,7 @@ Namespace GrapeCity.ActiveReports.Document
         Friend Function ToText() As String
             Dim sb As New StringBuilder
             For i = 0 To Pages.Count - 1
-                If i > 0 Then sb.AppendLine(ChrW(12))
+                If i > 0 Then sb.AppendLine(ControlChars.FormFeed)
                 For Each l In Pages(i).TextLines(False)
                     sb.AppendLine(l)
                 Next

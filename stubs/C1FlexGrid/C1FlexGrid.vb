@@ -171,7 +171,7 @@ Namespace C1.Win.C1FlexGrid
                 ' after "Columns:" tab-separated entries n{Width:w;Caption:"text";}; other keys are not read
                 Dim k As Integer = mColumnInfo.IndexOf("Columns:")
                 If k >= 0 Then
-                    For Each entry As String In mColumnInfo.Substring(k + 8).Split(ChrW(9))
+                    For Each entry As String In mColumnInfo.Substring(k + 8).Split(ControlChars.Tab)
                         Dim b As Integer = entry.IndexOf("{"c)
                         If b < 1 OrElse Not Integer.TryParse(entry.Substring(0, b), n) OrElse n >= g.Columns.Count Then Continue For
                         For Each kv As String In entry.Substring(b + 1).TrimEnd("}"c).Split(";"c)
