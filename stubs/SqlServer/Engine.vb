@@ -608,9 +608,9 @@ CREATE TEMP VIEW information_schema_routines AS SELECT name AS ROUTINE_NAME, nam
 
     '------------------------------------------------------------------ SQLite
 
-    ''' <summary>Runs SQL that returns no rows; the number of rows changed.</summary>
     Private Shared ReadOnly Trace As Boolean = Environment.GetEnvironmentVariable("SQLSTANDIN_TRACE") = "1"
 
+    ''' <summary>Runs SQL that returns no rows; the number of rows changed.</summary>
     Public Function Raw(sql As String) As Integer
         If Trace Then Console.Error.WriteLine("SQL> " & sql)
         Using c As New SqliteCommand(sql, Db)
