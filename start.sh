@@ -22,11 +22,11 @@ if command -v cupsd >/dev/null && ! lpstat -d 2>/dev/null | grep -q :; then
   { pgrep -x cupsd || cupsd; sleep 1; lpadmin -p CUPS-PDF -v cups-pdf:/ -E -m lsb/usr/cups-pdf/CUPS-PDF_opt.ppd && lpoptions -d CUPS-PDF; } >/dev/null 2>&1 || true
 fi
 case $part in
-  AccessLog620) dir=AccessLog620; db AccessLogDB AccessLog620/AccessLogDB/AccessLogDB.sql ;;
-  Analyzer620) dir=Analyzer620; db AnalyzerDB "Analyzer620/AnalyzerDB/Upgrade to 13.0.sql" ;;
-  Monitor620) dir=Monitor620; db AnalyzerDB "Analyzer620/AnalyzerDB/Upgrade to 13.0.sql"
+  AccessLog620) db AccessLogDB AccessLog620/AccessLogDB/AccessLogDB.sql ;;
+  Analyzer620) db AnalyzerDB "Analyzer620/AnalyzerDB/Upgrade to 13.0.sql" ;;
+  Monitor620) db AnalyzerDB "Analyzer620/AnalyzerDB/Upgrade to 13.0.sql"
     up 3301 || { mono "$(bin stubs/McpHost)/McpHost.exe" 3301 >data/mcphost.log 2>&1 & }
     up 2525 || { /usr/bin/python3 -m aiosmtpd -n -l 127.0.0.1:2525 >data/smtp.log 2>&1 & } ;;
   *) echo "unknown program $part"; exit 2 ;;
 esac
-cd "$(bin $dir/src)" && exec mono "$part.exe" "$@"
+cd "$(bin $part/src)" && exec mono "$part.exe" "$@"
