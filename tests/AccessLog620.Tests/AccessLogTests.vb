@@ -93,7 +93,7 @@ Public Class AccessLogTests
         QryField(9) = 1 : QryType(9) = 5 : QryValue1(9) = "4"
         QryField(13) = 1 : QryType(13) = 2 : QryValue1(13) = "EMPLOYEE"
         CallPrivate(step1, "ProcessQueries")
-        Dim txt = RunQueryReport(1, 0, "report.txt")     ' Detail Report
+        Dim txt = RunQueryReport(ReportDelimiters.Detail, 0, "report.txt")
         Assert.False(RunReportsError)
         Dim rows = File.ReadAllLines(txt).Where(Function(l) l.Contains("EMPLOYEE")).ToList()
         Assert.Equal(2, rows.Count)                      ' 201 rec 2 and 202 rec 2
@@ -109,7 +109,7 @@ Public Class AccessLogTests
         CallPrivate(step1, "ResetQryFields")
         QryField(0) = 1 : QryType(0) = 1 : QryCondition(0) = 1 : QryValue1(0) = "601"
         CallPrivate(step1, "ProcessQueries")
-        Dim txt = RunQueryReport(0, 0, "summary.txt")    ' Summary Report
+        Dim txt = RunQueryReport(ReportDelimiters.Summary, 0, "summary.txt")
         QryField(0) = 0
         Dim row = File.ReadAllLines(txt).Single(Function(l) l.Contains("Insert"))   ' rec 3, INSERT EMPLOYEE
         Assert.Contains("08:02:00", row)
@@ -187,7 +187,7 @@ Public Class AccessLogTests
         CallPrivate(step1, "ProcessQueries")
         MainMenuForm = New frmMainMenu
         Dim step3 As New frmQryRpt3
-        step3.lstReport.SelectedIndex = 0
+        step3.lstReport.SelectedIndex = ReportDelimiters.Summary
         step3.lstSort.SelectedIndex = 0
         Assert.Single(AnsweringMessageBoxes(Sub() CallPrivate(step3, "btnRun_LinkClicked", Nothing, Nothing)))
         For Each f In Application.OpenForms.OfType(Of frmPrintPreview)().ToList() : f.Close() : Next
@@ -244,7 +244,7 @@ Public Class AccessLogTests
         Assert.Equal(1, QryField(14))
         CallPrivate(step1, "ProcessQueries")
         step1.Close()
-        Dim txt = RunQueryReport(1, 1, "wide.txt")       ' Detail Report
+        Dim txt = RunQueryReport(ReportDelimiters.Detail, 1, "wide.txt")
         QryField(14) = 0
         Assert.False(RunReportsError)
         Dim rows = File.ReadAllLines(txt).Where(Function(l) l.Contains("WIDEREC")).ToList()
