@@ -318,13 +318,13 @@ Partial Module LoadProgram
         Over_Rate = InputTokens(9)
 
 
-        ' CSng reads with the current culture. Under number type 2 the dot becomes a comma, so
+        ' CSng reads with the current culture. Under PCTisEUR the dot becomes a comma, so
         ' "0.75" is passed as "0,75". A value whose first character is "." is left unchanged.
         Select Case NumberType
 
-            Case 1
+            Case NumberTypes.PCTisUS
 
-            Case 2
+            Case NumberTypes.PCTisEUR
 
                 Dim strTemp As String
                 Dim i As Integer

@@ -174,8 +174,8 @@ Module MainModule
         ' one in the in-memory options.
         Dim b As New SqlConnectionStringBuilder(DBConString)
         'b is used to change a copy of the actual connectionstring to increase the minimum connection limit if necessary
-        If b.MaxPoolSize < 500 Then
-            b.MaxPoolSize = 500
+        If b.MaxPoolSize < SQLMaxConnections Then
+            b.MaxPoolSize = SQLMaxConnections
             DBConString = b.ConnectionString
             SiteInfo.DBConnectionString = DBConString
         End If
@@ -193,8 +193,8 @@ Module MainModule
         ConnectToDB = True
 
         Dim UpdtFlag = False
-        ReqLevel = ConvertDBLevel("12.1.0.9")
-        UpdtLevel = ConvertDBLevel("13.0.0.37")
+        ReqLevel = ConvertDBLevel(DBBaseLevel)
+        UpdtLevel = ConvertDBLevel(DBCurrentLevel)
         SQLComm = New SqlCommand("GetSiteInfo", DBConnection)
         With SQLComm
             .CommandType = CommandType.StoredProcedure

@@ -159,8 +159,8 @@ Partial Public Class frmUpdateDB
         Dim dt As New DataTable
         Dim DBReader As SqlDataReader
         Dim BaseDBLevel As Boolean = False
-        Dim MINDBLevelNbr As Integer = MainModule.ConvertDBLevel("12.1.0.9")
-        Dim BaseDBLevelnbr As Integer = MainModule.ConvertDBLevel("13.0.0.37")
+        Dim MINDBLevelNbr As Integer = MainModule.ConvertDBLevel(DBBaseLevel)
+        Dim BaseDBLevelnbr As Integer = MainModule.ConvertDBLevel(DBCurrentLevel)
         Dim DBLevelnbr As Integer
         Dim UpdateDBLevelnbr As Integer
         Dim UpdateDBLevel As String
