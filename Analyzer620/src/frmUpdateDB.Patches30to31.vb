@@ -20,15 +20,15 @@ Partial Public Class frmUpdateDB
         Dim SqlCmd As SqlClient.SqlCommand
         Dim SQLQuery As String
         Dim NoOfRows As Integer
-        Dim CurrMethod As String = ""
+        Dim UpdateStep As String = ""
 
-        ' Any exception lands in the Catch and is reported against the step named in CurrMethod.
+        ' Any exception lands in the Catch and is reported against the step named in UpdateStep.
         ' This includes the InvalidOperationException ExecuteNonQuery raises when DBConnection is
         ' not open.
         Try
-            ' CurrMethod must be set before each step's command runs, because the Catch uses it to
+            ' UpdateStep must be set before each step's command runs, because the Catch uses it to
             ' name the failed step.
-            CurrMethod = "Patch 30 Update 1"
+            UpdateStep = "Patch 30 Update 1"
             ' The columns are widened before the procedure is altered. Otherwise a BIGINT value
             ' passed through AddAuditLockRecord could exceed an Int column and fail the insert.
             SQLQuery = "ALTER TABLE AuditLock ALTER COLUMN TotAuditLockHld BIGINT"
@@ -40,7 +40,7 @@ Partial Public Class frmUpdateDB
             NoOfRows = SqlCmd.ExecuteNonQuery()
             SqlCmd = Nothing
 
-            CurrMethod = "Patch 30 Update 2"
+            UpdateStep = "Patch 30 Update 2"
             SQLQuery = "ALTER TABLE AuditLock ALTER COLUMN TotAuditIOCHld BIGINT"
             SqlCmd = New SqlClient.SqlCommand(SQLQuery, DBConnection)
             With SqlCmd
@@ -52,7 +52,7 @@ Partial Public Class frmUpdateDB
             ' A CREATE or ALTER PROCEDURE has to be the first statement of its batch. That is why
             ' each definition is sent as its own command rather than joined to the ALTER TABLE
             ' steps.
-            CurrMethod = "Patch 30 Update 3"
+            UpdateStep = "Patch 30 Update 3"
             ' Only @TotAuditLockHld and @TotAuditIOCHld become BigInt, matching the two columns
             ' widened above. The other Tot parameters stay Int, so values beyond the Int range are
             ' rejected when the procedure is called. Every counter defaults to 0 and can be
@@ -143,7 +143,7 @@ Partial Public Class frmUpdateDB
             SqlCmd = Nothing
 
             ' Ranks the data sets of one database by how full they are.
-            CurrMethod = "Patch 30 Update 4"
+            UpdateStep = "Patch 30 Update 4"
             ' Pop_Current_Population is cast to bigint before SUM, so a total over many rows can
             ' pass the Int range without overflow. Allowed is DASDL population minus current minus
             ' deleted: for 1000, 700 and 50 it is 250. HAVING keeps only database @PopNbr,
@@ -176,8 +176,8 @@ Partial Public Class frmUpdateDB
         Catch ex As Exception
             ' Reached from any step. The steps after the failing one never run.
             PatchUpdateError = True
-            UpdateErrorMsg = CurrMethod & vbCrLf & ex.ToString
-            UpdateErrorMsg2 = CurrMethod
+            UpdateErrorMsg = UpdateStep & vbCrLf & ex.ToString
+            UpdateErrorMsg2 = UpdateStep
         End Try
 
     End Sub
@@ -195,11 +195,11 @@ Partial Public Class frmUpdateDB
         Dim SqlCmd As SqlClient.SqlCommand
         Dim SQLQuery As String
         Dim NoOfRows As Integer
-        Dim CurrMethod As String = ""
+        Dim UpdateStep As String = ""
 
         Try
 
-            CurrMethod = "Patch OLGC Update 1"
+            UpdateStep = "Patch OLGC Update 1"
             ' OlgcM_DBNbr is an IDENTITY that starts at 1 and steps by 1, so the server assigns
             ' it. Inserts must leave it out unless IDENTITY_INSERT is switched on. The same column
             ' carries the clustered primary key.
@@ -211,7 +211,7 @@ Partial Public Class frmUpdateDB
             NoOfRows = SqlCmd.ExecuteNonQuery()
             SqlCmd = Nothing
 
-            CurrMethod = "Patch OLGC Update 2"
+            UpdateStep = "Patch OLGC Update 2"
             ' No key or index is declared, so several rows may share the same database and
             ' structure number. OlgcD_DBNbr is bigint, the same type as OlgcM_DBNbr.
             SQLQuery = "CREATE TABLE [dbo].[OLGCDETAIL]( " &
@@ -228,7 +228,7 @@ Partial Public Class frmUpdateDB
             NoOfRows = SqlCmd.ExecuteNonQuery()
             SqlCmd = Nothing
 
-            CurrMethod = "Patch OLGC Update 3"
+            UpdateStep = "Patch OLGC Update 3"
             ' OLGCT1_Str_Nbr is the clustered primary key with IGNORE_DUP_KEY OFF. Inserting a
             ' structure number that is already present raises an error instead of being skipped.
             SQLQuery = "CREATE TABLE [dbo].[OLGCTEMP1]( " &
@@ -246,8 +246,8 @@ Partial Public Class frmUpdateDB
 
         Catch ex As Exception
             PatchUpdateError = True
-            UpdateErrorMsg = CurrMethod & vbCrLf & ex.ToString
-            UpdateErrorMsg2 = CurrMethod
+            UpdateErrorMsg = UpdateStep & vbCrLf & ex.ToString
+            UpdateErrorMsg2 = UpdateStep
         End Try
 
     End Sub
@@ -268,10 +268,10 @@ Partial Public Class frmUpdateDB
         Dim SqlCmd As SqlClient.SqlCommand
         Dim SQLQuery As String
         Dim NoOfRows As Integer
-        Dim CurrMethod As String = ""
+        Dim UpdateStep As String = ""
 
         Try
-            CurrMethod = "Patch 31 Update 1"
+            UpdateStep = "Patch 31 Update 1"
             ' Ps_MaxPop is widened here because AddPopstrRecord in Update 12 takes it as bigint.
             SQLQuery = "ALTER TABLE POPSTR ALTER COLUMN Ps_MaxPop BIGINT"
             SqlCmd = New SqlClient.SqlCommand(SQLQuery, DBConnection)
@@ -281,7 +281,7 @@ Partial Public Class frmUpdateDB
             NoOfRows = SqlCmd.ExecuteNonQuery()
             SqlCmd = Nothing
 
-            CurrMethod = "Patch 31 Update 2"
+            UpdateStep = "Patch 31 Update 2"
             SQLQuery = "ALTER TABLE POP ALTER COLUMN Pop_DASDL_Population BIGINT"
             SqlCmd = New SqlClient.SqlCommand(SQLQuery, DBConnection)
             With SqlCmd
@@ -290,7 +290,7 @@ Partial Public Class frmUpdateDB
             NoOfRows = SqlCmd.ExecuteNonQuery()
             SqlCmd = Nothing
 
-            CurrMethod = "Patch 31 Update 3"
+            UpdateStep = "Patch 31 Update 3"
             SQLQuery = "ALTER TABLE POP ALTER COLUMN Pop_Unused_Records BIGINT"
             SqlCmd = New SqlClient.SqlCommand(SQLQuery, DBConnection)
             With SqlCmd
@@ -299,7 +299,7 @@ Partial Public Class frmUpdateDB
             NoOfRows = SqlCmd.ExecuteNonQuery()
             SqlCmd = Nothing
 
-            CurrMethod = "Patch 31 Update 4"
+            UpdateStep = "Patch 31 Update 4"
             ' Each I/O counter column is widened in its own step, so a failure names the exact
             ' column.
             SQLQuery = "ALTER TABLE PHYSICAL ALTER COLUMN Phy_NbrReads BIGINT"
@@ -310,7 +310,7 @@ Partial Public Class frmUpdateDB
             NoOfRows = SqlCmd.ExecuteNonQuery()
             SqlCmd = Nothing
 
-            CurrMethod = "Patch 31 Update 5"
+            UpdateStep = "Patch 31 Update 5"
             SQLQuery = "ALTER TABLE PHYSICAL ALTER COLUMN Phy_NbrWrites BIGINT"
             SqlCmd = New SqlClient.SqlCommand(SQLQuery, DBConnection)
             With SqlCmd
@@ -319,7 +319,7 @@ Partial Public Class frmUpdateDB
             NoOfRows = SqlCmd.ExecuteNonQuery()
             SqlCmd = Nothing
 
-            CurrMethod = "Patch 31 Update 6"
+            UpdateStep = "Patch 31 Update 6"
             SQLQuery = "ALTER TABLE PHYSICAL ALTER COLUMN Phy_NbrReadAheads BIGINT"
             SqlCmd = New SqlClient.SqlCommand(SQLQuery, DBConnection)
             With SqlCmd
@@ -328,7 +328,7 @@ Partial Public Class frmUpdateDB
             NoOfRows = SqlCmd.ExecuteNonQuery()
             SqlCmd = Nothing
 
-            CurrMethod = "Patch 31 Update 7"
+            UpdateStep = "Patch 31 Update 7"
             SQLQuery = "ALTER TABLE PHYSICAL ALTER COLUMN Phy_NbrWriteAheads BIGINT"
             SqlCmd = New SqlClient.SqlCommand(SQLQuery, DBConnection)
             With SqlCmd
@@ -337,7 +337,7 @@ Partial Public Class frmUpdateDB
             NoOfRows = SqlCmd.ExecuteNonQuery()
             SqlCmd = Nothing
 
-            CurrMethod = "Patch 31 Update 8"
+            UpdateStep = "Patch 31 Update 8"
             ' Only Pop_DASDL_Population, Pop_Unused_Records and Pop_Unallocated_Records take
             ' bigInt. Pop_Current_Population, Pop_Deleted_Records and the block counts stay Int.
             ' RETURN @Error passes back @@ERROR of the INSERT, which is 0 when it succeeded.
@@ -395,7 +395,7 @@ Partial Public Class frmUpdateDB
             NoOfRows = SqlCmd.ExecuteNonQuery()
             SqlCmd = Nothing
 
-            CurrMethod = "Patch 31 Update 9"
+            UpdateStep = "Patch 31 Update 9"
             ' This has the same parameter list and body as AddPopRecord1. Both must be changed
             ' together so that either procedure stores the same columns with the same types.
             SQLQuery =
@@ -452,7 +452,7 @@ Partial Public Class frmUpdateDB
             NoOfRows = SqlCmd.ExecuteNonQuery()
             SqlCmd = Nothing
 
-            CurrMethod = "Patch 31 Update 10"
+            UpdateStep = "Patch 31 Update 10"
             ' Rows are matched on database, structure and section together. When no row matches,
             ' nothing is written and @Error is still 0, because an UPDATE that touches no rows is
             ' not an error.
@@ -496,7 +496,7 @@ Partial Public Class frmUpdateDB
             NoOfRows = SqlCmd.ExecuteNonQuery()
             SqlCmd = Nothing
 
-            CurrMethod = "Patch 31 Update 11"
+            UpdateStep = "Patch 31 Update 11"
             ' Returns the percent used as a float. When @PopIncrVal and @MaxPop are positive and
             ' @UsePopIncr is 1, the divisor is @MaxPop: 500 of 2000 gives 25.0. Otherwise the divisor is
             ' @DASDL_Pop when it is positive: 300 of 1200 gives 25.0. When @DASDL_Pop is 0 or
@@ -539,7 +539,7 @@ Partial Public Class frmUpdateDB
             NoOfRows = SqlCmd.ExecuteNonQuery()
             SqlCmd = Nothing
 
-            CurrMethod = "Patch 31 Update 12"
+            UpdateStep = "Patch 31 Update 12"
             ' @Ps_MaxPop is bigint to match the column widened in Update 1. The name and type
             ' parameters default to null and the rest to 0, so callers can omit them.
             SQLQuery =
@@ -605,8 +605,8 @@ Partial Public Class frmUpdateDB
 
         Catch ex As Exception
             PatchUpdateError = True
-            UpdateErrorMsg = CurrMethod & vbCrLf & ex.ToString
-            UpdateErrorMsg2 = CurrMethod
+            UpdateErrorMsg = UpdateStep & vbCrLf & ex.ToString
+            UpdateErrorMsg2 = UpdateStep
         End Try
 
     End Sub

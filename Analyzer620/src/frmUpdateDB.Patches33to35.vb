@@ -9,56 +9,56 @@ Partial Public Class frmUpdateDB
         PatchUpdateError = False
 
         Dim PatchCmd As SqlCommand
-        Dim SQLCmd As String
+        Dim SQLStmt As String
         Dim RecordsAffect As Integer
-        Dim CmdMsg As String = ""
+        Dim UpdtMsg As String = ""
 
         Try
 
-            CmdMsg = "Patch 32 Update 1"
+            UpdtMsg = "Patch 32 Update 1"
             ' ALTER PROCEDURE must be the only statement in its batch, so each procedure goes to
             ' the server as its own command. ALTER also needs the procedure to exist already, or
             ' this step fails.
-            SQLCmd = "ALTER PROCEDURE [dbo].[RptVFDet] " & vbLf
-            SQLCmd = SQLCmd & "	@DBNbr		bigint " & vbLf
-            SQLCmd = SQLCmd & "AS " & vbLf
-            SQLCmd = SQLCmd & "Begin " & vbLf
-            SQLCmd = SQLCmd & "	SET NOCOUNT ON; " & vbLf
-            SQLCmd = SQLCmd & "Select DISTINCT Pvf_DBNbr, Pop_DASDL_Population, Pop_Current_Population, Pop_Deleted_Records, Pop_Unused_Records, " & vbLf
-            SQLCmd = SQLCmd & "	Pop_Unallocated_Records, Pop_Inuse_Blocks, Pop_Available_Blocks, Pop_Unused_Blocks, Pm_HostName, " & vbLf
-            SQLCmd = SQLCmd & "	Pm_DBName, Pvf_StrNbr, Pvf_Section, Pvf_ActAvgRecsize, Pvf_ActMinRecsize, Pvf_ActMaxRecsize, " & vbLf
-            SQLCmd = SQLCmd & "	Pvf_MinAvailWords, Pvf_MaxAvailWords, Pvf_CurAvailWords, Pvf_TableBlocks, Ps_Structure_Type, Ps_StrName, " & vbLf
-            SQLCmd = SQLCmd & "	(Ps_User_Areas + Ps_System_Areas) As Areas, Ps_MaxPop, Ps_PopIncrVal, Ps_Structure_Subtype " & vbLf
+            SQLStmt = "ALTER PROCEDURE [dbo].[RptVFDet] " & vbLf
+            SQLStmt = SQLStmt & "	@DBNbr		bigint " & vbLf
+            SQLStmt = SQLStmt & "AS " & vbLf
+            SQLStmt = SQLStmt & "Begin " & vbLf
+            SQLStmt = SQLStmt & "	SET NOCOUNT ON; " & vbLf
+            SQLStmt = SQLStmt & "Select DISTINCT Pvf_DBNbr, Pop_DASDL_Population, Pop_Current_Population, Pop_Deleted_Records, Pop_Unused_Records, " & vbLf
+            SQLStmt = SQLStmt & "	Pop_Unallocated_Records, Pop_Inuse_Blocks, Pop_Available_Blocks, Pop_Unused_Blocks, Pm_HostName, " & vbLf
+            SQLStmt = SQLStmt & "	Pm_DBName, Pvf_StrNbr, Pvf_Section, Pvf_ActAvgRecsize, Pvf_ActMinRecsize, Pvf_ActMaxRecsize, " & vbLf
+            SQLStmt = SQLStmt & "	Pvf_MinAvailWords, Pvf_MaxAvailWords, Pvf_CurAvailWords, Pvf_TableBlocks, Ps_Structure_Type, Ps_StrName, " & vbLf
+            SQLStmt = SQLStmt & "	(Ps_User_Areas + Ps_System_Areas) As Areas, Ps_MaxPop, Ps_PopIncrVal, Ps_Structure_Subtype " & vbLf
             ' The temp table belongs to this procedure's execution and is dropped when it returns.
             ' With RIGHT OUTER JOIN, every POPVFMAST row is kept, and the POP columns come back
             ' NULL where no population row matches.
-            SQLCmd = SQLCmd & "INTO        [#POPVFTEMP1] " & vbLf
-            SQLCmd = SQLCmd & "From POP RIGHT OUTER Join " & vbLf
-            SQLCmd = SQLCmd & "	POPVFMAST On POP.Pop_DBNbr = POPVFMAST.Pvf_DBNbr And POP.Pop_StrNbr = POPVFMAST.Pvf_StrNbr And " & vbLf
-            SQLCmd = SQLCmd & "	POP.Pop_Section = POPVFMAST.Pvf_Section LEFT OUTER Join " & vbLf
-            SQLCmd = SQLCmd & "	POPSTR On POPVFMAST.Pvf_DBNbr = POPSTR.Ps_DBNbr And POPVFMAST.Pvf_StrNbr = POPSTR.Ps_StrNbr And " & vbLf
-            SQLCmd = SQLCmd & "	POPVFMAST.Pvf_Section = POPSTR.Ps_Section LEFT OUTER Join " & vbLf
-            SQLCmd = SQLCmd & "	POPMAST On POPVFMAST.Pvf_DBNbr = POPMAST.Pm_DBNbr " & vbLf
+            SQLStmt = SQLStmt & "INTO        [#POPVFTEMP1] " & vbLf
+            SQLStmt = SQLStmt & "From POP RIGHT OUTER Join " & vbLf
+            SQLStmt = SQLStmt & "	POPVFMAST On POP.Pop_DBNbr = POPVFMAST.Pvf_DBNbr And POP.Pop_StrNbr = POPVFMAST.Pvf_StrNbr And " & vbLf
+            SQLStmt = SQLStmt & "	POP.Pop_Section = POPVFMAST.Pvf_Section LEFT OUTER Join " & vbLf
+            SQLStmt = SQLStmt & "	POPSTR On POPVFMAST.Pvf_DBNbr = POPSTR.Ps_DBNbr And POPVFMAST.Pvf_StrNbr = POPSTR.Ps_StrNbr And " & vbLf
+            SQLStmt = SQLStmt & "	POPVFMAST.Pvf_Section = POPSTR.Ps_Section LEFT OUTER Join " & vbLf
+            SQLStmt = SQLStmt & "	POPMAST On POPVFMAST.Pvf_DBNbr = POPMAST.Pm_DBNbr " & vbLf
             ' This filter is on the preserved POPVFMAST side, so it does not turn the outer join
             ' into an inner one.
-            SQLCmd = SQLCmd & "WHERE       Pvf_DBNbr = @DBNbr " & vbLf
-            SQLCmd = SQLCmd & vbLf
-            SQLCmd = SQLCmd & "Select DISTINCT Pvf_DBNbr, Pop_DASDL_Population, Pop_DASDL_Population, Pop_Current_Population, Pop_Deleted_Records, Pop_Unused_Records, " & vbLf
-            SQLCmd = SQLCmd & "	Pop_Unallocated_Records, Pop_Inuse_Blocks, Pop_Available_Blocks, Pop_Unused_Blocks, Pm_HostName, Pm_DBName, " & vbLf
-            SQLCmd = SQLCmd & "	Pvf_StrNbr, Pvf_Section, Pvf_ActAvgRecsize, Pvf_ActMinRecsize, Pvf_ActMaxRecsize, " & vbLf
-            SQLCmd = SQLCmd & "	Pvf_MinAvailWords, Pvf_MaxAvailWords, Pvf_CurAvailWords, Pvf_TableBlocks, Ps_Structure_Type, Ps_StrName, Areas, " & vbLf
-            SQLCmd = SQLCmd & "	Pg_Growth, Pvft_RecType, Pvft_Recordsize, Pvft_CurrentPop, Pvft_AvailableSlots, Pvft_TableBlocks, Ps_MaxPop, Ps_PopIncrVal, Ps_Structure_Subtype " & vbLf
+            SQLStmt = SQLStmt & "WHERE       Pvf_DBNbr = @DBNbr " & vbLf
+            SQLStmt = SQLStmt & vbLf
+            SQLStmt = SQLStmt & "Select DISTINCT Pvf_DBNbr, Pop_DASDL_Population, Pop_DASDL_Population, Pop_Current_Population, Pop_Deleted_Records, Pop_Unused_Records, " & vbLf
+            SQLStmt = SQLStmt & "	Pop_Unallocated_Records, Pop_Inuse_Blocks, Pop_Available_Blocks, Pop_Unused_Blocks, Pm_HostName, Pm_DBName, " & vbLf
+            SQLStmt = SQLStmt & "	Pvf_StrNbr, Pvf_Section, Pvf_ActAvgRecsize, Pvf_ActMinRecsize, Pvf_ActMaxRecsize, " & vbLf
+            SQLStmt = SQLStmt & "	Pvf_MinAvailWords, Pvf_MaxAvailWords, Pvf_CurAvailWords, Pvf_TableBlocks, Ps_Structure_Type, Ps_StrName, Areas, " & vbLf
+            SQLStmt = SQLStmt & "	Pg_Growth, Pvft_RecType, Pvft_Recordsize, Pvft_CurrentPop, Pvft_AvailableSlots, Pvft_TableBlocks, Ps_MaxPop, Ps_PopIncrVal, Ps_Structure_Subtype " & vbLf
             ' POPGROW is matched by host and database name taken from POPMAST, not by database
             ' number. If a row had no POPMAST match, those names are NULL and it gets no growth
             ' value.
-            SQLCmd = SQLCmd & "FROM([#POPVFTEMP1] LEFT JOIN POPVFTYPE ON Pvf_Section = Pvft_Section And Pvf_StrNbr = Pvft_StrNbr And Pvf_DBNbr = Pvft_DBNbr) " & vbLf
-            SQLCmd = SQLCmd & "	Left Join POPGROW ON Pvf_Section = Pg_Section And Pvf_StrNbr = Pg_StrNbr And Pm_DBName = Pg_DBName And Pm_HostName = Pg_Hostname " & vbLf
-            SQLCmd = SQLCmd & "ORDER BY	Pvf_DBNbr, Ps_StrName, Pvf_Section, Pvft_RecType " & vbLf
-            SQLCmd = SQLCmd & "End"
+            SQLStmt = SQLStmt & "FROM([#POPVFTEMP1] LEFT JOIN POPVFTYPE ON Pvf_Section = Pvft_Section And Pvf_StrNbr = Pvft_StrNbr And Pvf_DBNbr = Pvft_DBNbr) " & vbLf
+            SQLStmt = SQLStmt & "	Left Join POPGROW ON Pvf_Section = Pg_Section And Pvf_StrNbr = Pg_StrNbr And Pm_DBName = Pg_DBName And Pm_HostName = Pg_Hostname " & vbLf
+            SQLStmt = SQLStmt & "ORDER BY	Pvf_DBNbr, Ps_StrName, Pvf_Section, Pvft_RecType " & vbLf
+            SQLStmt = SQLStmt & "End"
 
             ' DBConnection must already be open, or ExecuteNonQuery throws. That exception is
             ' recorded below as a failure of this step.
-            PatchCmd = New System.Data.SqlClient.SqlCommand(SQLCmd, DBConnection)
+            PatchCmd = New System.Data.SqlClient.SqlCommand(SQLStmt, DBConnection)
             With PatchCmd
                 .CommandType = CommandType.Text
             End With
@@ -66,64 +66,64 @@ Partial Public Class frmUpdateDB
             RecordsAffect = PatchCmd.ExecuteNonQuery()
             PatchCmd = Nothing
 
-            CmdMsg = "Patch 32 Update 2"
+            UpdtMsg = "Patch 32 Update 2"
             ' This takes no database number and covers every host and database. The first step
             ' below keeps only the latest Pm_DateTime for each host and database pair.
-            SQLCmd = "ALTER PROCEDURE [dbo].[RptVFDetM] " & vbLf
-            SQLCmd = SQLCmd & "AS " & vbLf
-            SQLCmd = SQLCmd & "BEGIN " & vbLf
-            SQLCmd = SQLCmd & "SET NOCOUNT ON; " & vbLf
-            SQLCmd = SQLCmd & "Select DISTINCT POPMAST.Pm_HostName As Le_HostName, POPMAST.Pm_DBName As Le_DBName, " & vbLf
-            SQLCmd = SQLCmd & "	Max(POPMAST.Pm_DateTime) As Le_DateTime " & vbLf
-            SQLCmd = SQLCmd & "INTO		[#LEMST] " & vbLf
-            SQLCmd = SQLCmd & "From POPMAST " & vbLf
-            SQLCmd = SQLCmd & "GROUP BY POPMAST.Pm_HostName, POPMAST.Pm_DBName " & vbLf
-            SQLCmd = SQLCmd & "Select Pvf_DBNbr, Pvf_StrNbr, Pvf_Section, Pvf_ActAvgRecsize, Pvf_ActMinRecsize, " & vbLf
-            SQLCmd = SQLCmd & "	Pvf_ActMaxRecsize, Pvf_TotAvailWords, Pvf_MinAvailWords, Pvf_MaxAvailWords, " & vbLf
-            SQLCmd = SQLCmd & "	Pvf_CurAvailWords, Pvf_TableBlocks " & vbLf
-            SQLCmd = SQLCmd & "INTO        [#VFTMP1] " & vbLf
-            SQLCmd = SQLCmd & "FROM(#LEMST INNER JOIN POPMAST " & vbLf
+            SQLStmt = "ALTER PROCEDURE [dbo].[RptVFDetM] " & vbLf
+            SQLStmt = SQLStmt & "AS " & vbLf
+            SQLStmt = SQLStmt & "BEGIN " & vbLf
+            SQLStmt = SQLStmt & "SET NOCOUNT ON; " & vbLf
+            SQLStmt = SQLStmt & "Select DISTINCT POPMAST.Pm_HostName As Le_HostName, POPMAST.Pm_DBName As Le_DBName, " & vbLf
+            SQLStmt = SQLStmt & "	Max(POPMAST.Pm_DateTime) As Le_DateTime " & vbLf
+            SQLStmt = SQLStmt & "INTO		[#LEMST] " & vbLf
+            SQLStmt = SQLStmt & "From POPMAST " & vbLf
+            SQLStmt = SQLStmt & "GROUP BY POPMAST.Pm_HostName, POPMAST.Pm_DBName " & vbLf
+            SQLStmt = SQLStmt & "Select Pvf_DBNbr, Pvf_StrNbr, Pvf_Section, Pvf_ActAvgRecsize, Pvf_ActMinRecsize, " & vbLf
+            SQLStmt = SQLStmt & "	Pvf_ActMaxRecsize, Pvf_TotAvailWords, Pvf_MinAvailWords, Pvf_MaxAvailWords, " & vbLf
+            SQLStmt = SQLStmt & "	Pvf_CurAvailWords, Pvf_TableBlocks " & vbLf
+            SQLStmt = SQLStmt & "INTO        [#VFTMP1] " & vbLf
+            SQLStmt = SQLStmt & "FROM(#LEMST INNER JOIN POPMAST " & vbLf
             ' Style 101 is mm/dd/yyyy, so this matches on the calendar day, not the exact time.
             ' Any POPMAST run on the same day as the latest one joins in, so one host and database
             ' can bring in several database numbers.
-            SQLCmd = SQLCmd & "On CONVERT(VarChar(12), Le_DateTime, 101) = CONVERT(VarChar(12), Pm_DateTime, 101) " & vbLf
-            SQLCmd = SQLCmd & "	And Le_DBName = Pm_DBName " & vbLf
-            SQLCmd = SQLCmd & "	And Le_HostName = Pm_HostName) " & vbLf
-            SQLCmd = SQLCmd & "INNER Join POPVFMAST " & vbLf
-            SQLCmd = SQLCmd & "	On Pm_DBNbr = Pvf_DBNbr " & vbLf
-            SQLCmd = SQLCmd & "ORDER BY	Pvf_DBNbr, Pvf_StrNbr, Pvf_Section " & vbLf
+            SQLStmt = SQLStmt & "On CONVERT(VarChar(12), Le_DateTime, 101) = CONVERT(VarChar(12), Pm_DateTime, 101) " & vbLf
+            SQLStmt = SQLStmt & "	And Le_DBName = Pm_DBName " & vbLf
+            SQLStmt = SQLStmt & "	And Le_HostName = Pm_HostName) " & vbLf
+            SQLStmt = SQLStmt & "INNER Join POPVFMAST " & vbLf
+            SQLStmt = SQLStmt & "	On Pm_DBNbr = Pvf_DBNbr " & vbLf
+            SQLStmt = SQLStmt & "ORDER BY	Pvf_DBNbr, Pvf_StrNbr, Pvf_Section " & vbLf
             ' Converting to text and back drops the time of day. For example, a run at 14:30 gets
             ' a Date at midnight of that day.
-            SQLCmd = SQLCmd & "Select DISTINCT CONVERT( DateTime, CONVERT(VarChar(12), Pm_DateTime, 101), 101) As Date, " & vbLf
-            SQLCmd = SQLCmd & "	Pm_DateTime, Pvf_DBNbr, Pop_DASDL_Population, Pop_Current_Population, " & vbLf
-            SQLCmd = SQLCmd & "	Pop_Deleted_Records, Pop_Unused_Records, Pop_Unallocated_Records, Pop_Inuse_Blocks, " & vbLf
-            SQLCmd = SQLCmd & "	Pop_Available_Blocks, Pop_Unused_Blocks, Pm_HostName, Pm_DBName, Pvf_StrNbr, " & vbLf
-            SQLCmd = SQLCmd & "	Pvf_Section, Pvf_ActAvgRecsize, Pvf_ActMinRecsize, Pvf_ActMaxRecsize, " & vbLf
-            SQLCmd = SQLCmd & "	Pvf_MinAvailWords, Pvf_MaxAvailWords, Pvf_CurAvailWords, Pvf_TableBlocks, " & vbLf
-            SQLCmd = SQLCmd & "	Ps_Structure_Type, Ps_StrName, Ps_User_Areas + Ps_System_Areas As Areas, Ps_MaxPop, Ps_PopIncrVal, Ps_Structure_Subtype " & vbLf
-            SQLCmd = SQLCmd & "INTO		[#VFTMP2] " & vbLf
-            SQLCmd = SQLCmd & "FROM         [#VFTMP1] LEFT OUTER JOIN " & vbLf
-            SQLCmd = SQLCmd & "	POP ON [#VFTMP1].Pvf_DBNbr = POP.Pop_DBNbr And [#VFTMP1].Pvf_StrNbr = POP.Pop_StrNbr And " & vbLf
-            SQLCmd = SQLCmd & "	[#VFTMP1].Pvf_Section = POP.Pop_Section LEFT OUTER JOIN " & vbLf
-            SQLCmd = SQLCmd & "	POPSTR ON [#VFTMP1].Pvf_DBNbr = POPSTR.Ps_DBNbr And [#VFTMP1].Pvf_StrNbr = POPSTR.Ps_StrNbr And " & vbLf
-            SQLCmd = SQLCmd & "	[#VFTMP1].Pvf_Section = POPSTR.Ps_Section LEFT OUTER JOIN " & vbLf
-            SQLCmd = SQLCmd & "	POPMAST ON [#VFTMP1].Pvf_DBNbr = POPMAST.Pm_DBNbr " & vbLf
-            SQLCmd = SQLCmd & "Select DISTINCT Pm_DBName, Pm_HostName, Ps_StrName, Pvf_Section, Pvft_RecType, " & vbLf
-            SQLCmd = SQLCmd & "	Pm_DateTime, Pvf_DBNbr, Pop_DASDL_Population, Pop_Current_Population, " & vbLf
-            SQLCmd = SQLCmd & "	Pop_Deleted_Records, Pop_Unused_Records, Pop_Unallocated_Records, Pop_InUse_Blocks, " & vbLf
-            SQLCmd = SQLCmd & "	Pop_Available_Blocks, Pop_Unused_Blocks, Pvf_StrNbr, Pvf_ActAvgRecsize, " & vbLf
-            SQLCmd = SQLCmd & "	Pvf_ActMinRecsize, Pvf_ActMaxRecsize, Pvf_MinAvailWords, Pvf_MaxAvailWords, Pvf_CurAvailWords, " & vbLf
-            SQLCmd = SQLCmd & "	Pvf_TableBlocks, Ps_Structure_Type, Areas, Pg_Growth, Pvft_Recordsize, Pvft_CurrentPop, " & vbLf
-            SQLCmd = SQLCmd & "	Pvft_AvailableSlots, Pvft_TableBlocks, Ps_MaxPop, Ps_PopIncrVal, Ps_Structure_Subtype " & vbLf
-            SQLCmd = SQLCmd & "FROM         [#VFTMP2] LEFT OUTER JOIN " & vbLf
-            SQLCmd = SQLCmd & "	POPGROW ON [#VFTMP2].Pm_HostName = POPGROW.Pg_Hostname And [#VFTMP2].Pm_DBName = POPGROW.Pg_DBName And  " & vbLf
-            SQLCmd = SQLCmd & "	[#VFTMP2].Pvf_StrNbr = POPGROW.Pg_StrNbr And [#VFTMP2].Pvf_Section = POPGROW.Pg_Section LEFT OUTER JOIN " & vbLf
-            SQLCmd = SQLCmd & "	POPVFTYPE ON [#VFTMP2].Pvf_DBNbr = POPVFTYPE.Pvft_DBNbr And [#VFTMP2].Pvf_StrNbr = POPVFTYPE.Pvft_StrNbr And " & vbLf
-            SQLCmd = SQLCmd & "	[#VFTMP2].Pvf_Section = POPVFTYPE.Pvft_Section " & vbLf
-            SQLCmd = SQLCmd & "ORDER BY	Pm_DBName, Pm_HostName, Ps_StrName, Pvf_Section, Pvft_RecType " & vbLf
-            SQLCmd = SQLCmd & "End"
+            SQLStmt = SQLStmt & "Select DISTINCT CONVERT( DateTime, CONVERT(VarChar(12), Pm_DateTime, 101), 101) As Date, " & vbLf
+            SQLStmt = SQLStmt & "	Pm_DateTime, Pvf_DBNbr, Pop_DASDL_Population, Pop_Current_Population, " & vbLf
+            SQLStmt = SQLStmt & "	Pop_Deleted_Records, Pop_Unused_Records, Pop_Unallocated_Records, Pop_Inuse_Blocks, " & vbLf
+            SQLStmt = SQLStmt & "	Pop_Available_Blocks, Pop_Unused_Blocks, Pm_HostName, Pm_DBName, Pvf_StrNbr, " & vbLf
+            SQLStmt = SQLStmt & "	Pvf_Section, Pvf_ActAvgRecsize, Pvf_ActMinRecsize, Pvf_ActMaxRecsize, " & vbLf
+            SQLStmt = SQLStmt & "	Pvf_MinAvailWords, Pvf_MaxAvailWords, Pvf_CurAvailWords, Pvf_TableBlocks, " & vbLf
+            SQLStmt = SQLStmt & "	Ps_Structure_Type, Ps_StrName, Ps_User_Areas + Ps_System_Areas As Areas, Ps_MaxPop, Ps_PopIncrVal, Ps_Structure_Subtype " & vbLf
+            SQLStmt = SQLStmt & "INTO		[#VFTMP2] " & vbLf
+            SQLStmt = SQLStmt & "FROM         [#VFTMP1] LEFT OUTER JOIN " & vbLf
+            SQLStmt = SQLStmt & "	POP ON [#VFTMP1].Pvf_DBNbr = POP.Pop_DBNbr And [#VFTMP1].Pvf_StrNbr = POP.Pop_StrNbr And " & vbLf
+            SQLStmt = SQLStmt & "	[#VFTMP1].Pvf_Section = POP.Pop_Section LEFT OUTER JOIN " & vbLf
+            SQLStmt = SQLStmt & "	POPSTR ON [#VFTMP1].Pvf_DBNbr = POPSTR.Ps_DBNbr And [#VFTMP1].Pvf_StrNbr = POPSTR.Ps_StrNbr And " & vbLf
+            SQLStmt = SQLStmt & "	[#VFTMP1].Pvf_Section = POPSTR.Ps_Section LEFT OUTER JOIN " & vbLf
+            SQLStmt = SQLStmt & "	POPMAST ON [#VFTMP1].Pvf_DBNbr = POPMAST.Pm_DBNbr " & vbLf
+            SQLStmt = SQLStmt & "Select DISTINCT Pm_DBName, Pm_HostName, Ps_StrName, Pvf_Section, Pvft_RecType, " & vbLf
+            SQLStmt = SQLStmt & "	Pm_DateTime, Pvf_DBNbr, Pop_DASDL_Population, Pop_Current_Population, " & vbLf
+            SQLStmt = SQLStmt & "	Pop_Deleted_Records, Pop_Unused_Records, Pop_Unallocated_Records, Pop_InUse_Blocks, " & vbLf
+            SQLStmt = SQLStmt & "	Pop_Available_Blocks, Pop_Unused_Blocks, Pvf_StrNbr, Pvf_ActAvgRecsize, " & vbLf
+            SQLStmt = SQLStmt & "	Pvf_ActMinRecsize, Pvf_ActMaxRecsize, Pvf_MinAvailWords, Pvf_MaxAvailWords, Pvf_CurAvailWords, " & vbLf
+            SQLStmt = SQLStmt & "	Pvf_TableBlocks, Ps_Structure_Type, Areas, Pg_Growth, Pvft_Recordsize, Pvft_CurrentPop, " & vbLf
+            SQLStmt = SQLStmt & "	Pvft_AvailableSlots, Pvft_TableBlocks, Ps_MaxPop, Ps_PopIncrVal, Ps_Structure_Subtype " & vbLf
+            SQLStmt = SQLStmt & "FROM         [#VFTMP2] LEFT OUTER JOIN " & vbLf
+            SQLStmt = SQLStmt & "	POPGROW ON [#VFTMP2].Pm_HostName = POPGROW.Pg_Hostname And [#VFTMP2].Pm_DBName = POPGROW.Pg_DBName And  " & vbLf
+            SQLStmt = SQLStmt & "	[#VFTMP2].Pvf_StrNbr = POPGROW.Pg_StrNbr And [#VFTMP2].Pvf_Section = POPGROW.Pg_Section LEFT OUTER JOIN " & vbLf
+            SQLStmt = SQLStmt & "	POPVFTYPE ON [#VFTMP2].Pvf_DBNbr = POPVFTYPE.Pvft_DBNbr And [#VFTMP2].Pvf_StrNbr = POPVFTYPE.Pvft_StrNbr And " & vbLf
+            SQLStmt = SQLStmt & "	[#VFTMP2].Pvf_Section = POPVFTYPE.Pvft_Section " & vbLf
+            SQLStmt = SQLStmt & "ORDER BY	Pm_DBName, Pm_HostName, Ps_StrName, Pvf_Section, Pvft_RecType " & vbLf
+            SQLStmt = SQLStmt & "End"
 
-            PatchCmd = New System.Data.SqlClient.SqlCommand(SQLCmd, DBConnection)
+            PatchCmd = New System.Data.SqlClient.SqlCommand(SQLStmt, DBConnection)
             With PatchCmd
                 .CommandType = CommandType.Text
             End With
@@ -134,8 +134,8 @@ Partial Public Class frmUpdateDB
             PatchUpdateError = True
             ' This keeps the step label plus the full exception text. UpdateErrorMsg2 keeps only
             ' the label. A failure skips every later step in the Try block.
-            UpdateErrorMsg = CmdMsg & vbCrLf & ex.ToString()
-            UpdateErrorMsg2 = CmdMsg
+            UpdateErrorMsg = UpdtMsg & vbCrLf & ex.ToString()
+            UpdateErrorMsg2 = UpdtMsg
         End Try
 
     End Sub

@@ -15,9 +15,9 @@ Partial Public Class frmUpdateDB
         Dim sSql As String
         Dim oCmd As SqlCommand
 
-        Dim sPatchLevel As String = ""
+        Dim UpdateStep As String = ""
         Try
-            sPatchLevel = "Patch 36 Update 1"
+            UpdateStep = "Patch 36 Update 1"
             sSql = "ALTER TABLE POP ALTER COLUMN Pop_Current_Population BIGINT"
             oCmd = New SqlCommand(sSql, DBConnection)
             With oCmd
@@ -26,7 +26,7 @@ Partial Public Class frmUpdateDB
             iRetVal = oCmd.ExecuteNonQuery
             oCmd = Nothing
 
-            sPatchLevel = "Patch 36 Update 2"
+            UpdateStep = "Patch 36 Update 2"
             sSql = "ALTER TABLE POP ALTER COLUMN Pop_Deleted_Records BIGINT"
             oCmd = New SqlCommand(sSql, DBConnection)
             With oCmd
@@ -35,7 +35,7 @@ Partial Public Class frmUpdateDB
             iRetVal = oCmd.ExecuteNonQuery
             oCmd = Nothing
 
-            sPatchLevel = "Patch 36 Update 3"
+            UpdateStep = "Patch 36 Update 3"
             sSql = "ALTER TABLE LOADS ALTER COLUMN Load_Fine_Tbl_Entries BIGINT"
             oCmd = New SqlCommand(sSql, DBConnection)
             With oCmd
@@ -44,7 +44,7 @@ Partial Public Class frmUpdateDB
             iRetVal = oCmd.ExecuteNonQuery
             oCmd = Nothing
 
-            sPatchLevel = "Patch 36 Update 4"
+            UpdateStep = "Patch 36 Update 4"
             sSql = "ALTER PROCEDURE [dbo].[AddPopRecord1] " & vbLf &
                     "	@Pop_DBNbr			BigInt," & vbLf &
                     "	@Pop_StrNbr			SmallInt," & vbLf &
@@ -92,7 +92,7 @@ Partial Public Class frmUpdateDB
             iRetVal = oCmd.ExecuteNonQuery
             oCmd = Nothing
 
-            sPatchLevel = "Patch 36 Update 5"
+            UpdateStep = "Patch 36 Update 5"
             sSql = "ALTER PROCEDURE [dbo].[AddPopRecord] " & vbLf &
                     "	@Pop_DBNbr			BigInt," & vbLf &
                     "	@Pop_StrNbr			SmallInt," & vbLf &
@@ -140,7 +140,7 @@ Partial Public Class frmUpdateDB
             iRetVal = oCmd.ExecuteNonQuery
             oCmd = Nothing
 
-            sPatchLevel = "Patch 36 Update 6"
+            UpdateStep = "Patch 36 Update 6"
             sSql = "ALTER PROCEDURE [dbo].[AddLoadsRecord] " & vbLf &
                     "	@Load_DBNbr			            BigInt," & vbLf &
                     "	@Load_StrNbr			        SmallInt," & vbLf &
@@ -202,8 +202,8 @@ Partial Public Class frmUpdateDB
 
         Catch ex As Exception
             PatchUpdateError = True
-            UpdateErrorMsg = sPatchLevel & vbCrLf & ex.ToString
-            UpdateErrorMsg2 = sPatchLevel
+            UpdateErrorMsg = UpdateStep & vbCrLf & ex.ToString
+            UpdateErrorMsg2 = UpdateStep
         End Try
     End Sub
 #End Region
@@ -218,9 +218,9 @@ Partial Public Class frmUpdateDB
         Dim sSql As String
         Dim oCmd As SqlCommand
 
-        Dim sPatchLevel As String = ""
+        Dim UpdateStep As String = ""
         Try
-            sPatchLevel = "Patch 37 Update 1"
+            UpdateStep = "Patch 37 Update 1"
             sSql = "ALTER TABLE dbo.PHYSICAL ADD" & vbLf &
             vbTab & "Phy_StrEncrypt bit NULL"
             oCmd = New SqlCommand(sSql, DBConnection)
@@ -230,7 +230,7 @@ Partial Public Class frmUpdateDB
             iRetVal = oCmd.ExecuteNonQuery
             oCmd = Nothing
 
-            sPatchLevel = "Patch 37 Update 2"
+            UpdateStep = "Patch 37 Update 2"
             sSql = "ALTER PROCEDURE [dbo].[UpdatePhysicalRecord2] " & vbLf &
                    vbTab & "@Phy_DBNbr			            BigInt," & vbLf &
                    vbTab & "@Phy_StrNbr	    		        SmallInt," & vbLf &
@@ -284,8 +284,8 @@ Partial Public Class frmUpdateDB
 
         Catch ex As Exception
             PatchUpdateError = True
-            UpdateErrorMsg = sPatchLevel & vbCrLf & ex.ToString
-            UpdateErrorMsg2 = sPatchLevel
+            UpdateErrorMsg = UpdateStep & vbCrLf & ex.ToString
+            UpdateErrorMsg2 = UpdateStep
         End Try
     End Sub
 #End Region
@@ -300,9 +300,9 @@ Partial Public Class frmUpdateDB
         Dim sSql As String
         Dim oCmd As SqlCommand
 
-        Dim sPatchLevel As String = ""
+        Dim UpdateStep As String = ""
         Try
-            sPatchLevel = "Patch 16 Update 1"
+            UpdateStep = "Patch 16 Update 1"
             sSql = "Put Command Here"
             oCmd = New SqlCommand(sSql, DBConnection)
             With oCmd
@@ -313,8 +313,8 @@ Partial Public Class frmUpdateDB
 
         Catch ex As Exception
             PatchUpdateError = True
-            UpdateErrorMsg = sPatchLevel & vbCrLf & ex.ToString
-            UpdateErrorMsg2 = sPatchLevel
+            UpdateErrorMsg = UpdateStep & vbCrLf & ex.ToString
+            UpdateErrorMsg2 = UpdateStep
         End Try
     End Sub
 #End Region

@@ -962,10 +962,10 @@ Partial Public Class frmUpdateDB
         Dim rows As Integer
         ' Holds the label of the statement in progress, so the catch block can report which
         ' statement failed.
-        Dim XUpdateStep As String = ""
+        Dim UpdateStep As String = ""
 
         Try
-            XUpdateStep = "Patch 10 Update 1"
+            UpdateStep = "Patch 10 Update 1"
             SQL = "CREATE TABLE dbo.Tmp_POPDIRECT ( Pd_DBNbr bigint NOT NULL, Pd_StrNbr smallint NOT NULL, Pd_Section smallint NOT NULL, " & vbLf &
                 "Pd_LastInuseSlot int NULL, Pd_RecordGaps int NULL, Pd_MinRecordGapSize int NULL, Pd_MaxRecordGapSize int NULL )  ON [PRIMARY]"
             DBCmd = New SqlCommand(SQL, DBConnection)
@@ -975,7 +975,7 @@ Partial Public Class frmUpdateDB
             rows = DBCmd.ExecuteNonQuery()
             DBCmd = Nothing
 
-            XUpdateStep = "Patch 10 Update 2"
+            UpdateStep = "Patch 10 Update 2"
             ' The copy is skipped when POPDIRECT is empty. Wrapping the INSERT in EXEC means it is
             ' compiled only when it actually runs. TABLOCKX with HOLDLOCK keeps an exclusive lock
             ' on the source while it is read.
@@ -987,7 +987,7 @@ Partial Public Class frmUpdateDB
             rows = DBCmd.ExecuteNonQuery()
             DBCmd = Nothing
 
-            XUpdateStep = "Patch 10 Update 3"
+            UpdateStep = "Patch 10 Update 3"
             ' The old table must be dropped before the rename, because the copy takes over its
             ' name.
             SQL = "DROP TABLE dbo.POPDIRECT"
@@ -998,7 +998,7 @@ Partial Public Class frmUpdateDB
             rows = DBCmd.ExecuteNonQuery()
             DBCmd = Nothing
 
-            XUpdateStep = "Patch 10 Update 4"
+            UpdateStep = "Patch 10 Update 4"
             ' The new name is given without a schema. sp_rename takes only the object name there,
             ' and the table stays in dbo.
             SQL = "EXECUTE sp_rename N'dbo.Tmp_POPDIRECT', N'POPDIRECT', 'OBJECT'"
@@ -1009,7 +1009,7 @@ Partial Public Class frmUpdateDB
             rows = DBCmd.ExecuteNonQuery()
             DBCmd = Nothing
 
-            XUpdateStep = "Patch 10 Update 5"
+            UpdateStep = "Patch 10 Update 5"
             ' The key is added last, after the rename, so it is created on the table under its
             ' final name. Because IGNORE_DUP_KEY is OFF, rows copied with duplicate (Pd_DBNbr,
             ' Pd_StrNbr, Pd_Section) values make this statement fail.
@@ -1025,8 +1025,8 @@ Partial Public Class frmUpdateDB
             PatchUpdateError = True
             ' UpdateErrorMsg carries the label and full exception text for the log.
             ' UpdateErrorMsg2 carries only the label for the list.
-            UpdateErrorMsg = XUpdateStep & vbCrLf & ex.ToString()
-            UpdateErrorMsg2 = XUpdateStep
+            UpdateErrorMsg = UpdateStep & vbCrLf & ex.ToString()
+            UpdateErrorMsg2 = UpdateStep
             Exit Sub
         End Try
 
