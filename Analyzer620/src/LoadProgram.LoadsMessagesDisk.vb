@@ -21,8 +21,8 @@ Partial Module LoadProgram
             Exit Sub
         End If
 
-        Dim DBConnection As New SqlConnection(DBConString)
-        DBConnection.Open()
+        Dim cn As New SqlConnection(DBConString)
+        cn.Open()
         Try
 
         Dim rc As Integer
@@ -34,12 +34,12 @@ Partial Module LoadProgram
             dup = CheckLoadmastForDup()
             If dup = True Then
                 Ignore_Load = True
-                DBConnection.Close()
-                DBConnection = Nothing
+                cn.Close()
+                cn = Nothing
                 Exit Sub
             End If
 
-            Dim DailyCommand As New SqlCommand("AddLoadmastRecord", DBConnection)
+            Dim DailyCommand As New SqlCommand("AddLoadmastRecord", cn)
             With DailyCommand
                 .CommandType = CommandType.StoredProcedure
                 .Parameters.Add("@Ldm_Date", SqlDbType.DateTime).Value = SnapDate
@@ -75,8 +75,8 @@ Partial Module LoadProgram
         If sNbr <> SnapStructNbr Then
             LoginDMS("ERROR - Type_2_9 Structure Number out of sequence " & sNbr.ToString & " " & SnapStructNbr.ToString)
             LoadError = True
-            DBConnection.Close()
-            DBConnection = Nothing
+            cn.Close()
+            cn = Nothing
             Exit Sub
         End If
 
@@ -91,8 +91,8 @@ Partial Module LoadProgram
         If sNbr <> SnapStructSection Then
             LoginDMS("ERROR - Type_2_9 Structure Number out of sequence " & sNbr.ToString & " " & SnapStructSection.ToString)
             LoadError = True
-            DBConnection.Close()
-            DBConnection = Nothing
+            cn.Close()
+            cn = Nothing
             Exit Sub
         End If
 
@@ -100,7 +100,7 @@ Partial Module LoadProgram
         ' it only when Type_4_0 has flagged a new structure number, so each partitioned structure
         ' gets one Loadstr row, not one per partition.
         If Partition = False Or (Partition = True And NewPartition = True) Then
-            Dim DailyCommand As New SqlCommand("AddLoadstrRecord", DBConnection)
+            Dim DailyCommand As New SqlCommand("AddLoadstrRecord", cn)
             With DailyCommand
                 .CommandType = CommandType.StoredProcedure
                 .Parameters.Add("@Los_DBNbr", SqlDbType.BigInt).Value = Load_DBNumber
@@ -132,7 +132,7 @@ Partial Module LoadProgram
             End If
         End If
 
-        Dim command As New SqlCommand("AddLoadsRecord", DBConnection)
+        Dim command As New SqlCommand("AddLoadsRecord", cn)
         With command
             .CommandType = CommandType.StoredProcedure
             .Parameters.Add("@Load_DBNbr", SqlDbType.BigInt).Value = Load_DBNumber
@@ -179,10 +179,10 @@ Partial Module LoadProgram
             LoginDMS(RecordCount.ToString & " " & InputLine)
             LoadError = True
         End If
-        DBConnection.Close()
-        DBConnection = Nothing
+        cn.Close()
+        cn = Nothing
         Finally
-            If DBConnection IsNot Nothing Then DBConnection.Close()
+            If cn IsNot Nothing Then cn.Close()
         End Try
     End Sub
 
@@ -266,11 +266,11 @@ Partial Module LoadProgram
 
         Dim Fam As String = InputTokens(2)
 
-        Dim DBConnection As New SqlConnection(DBConString)
-        DBConnection.Open()
+        Dim cn As New SqlConnection(DBConString)
+        cn.Open()
         Try
 
-        Dim command As New SqlCommand("CheckDiskutilizationforDups", DBConnection)
+        Dim command As New SqlCommand("CheckDiskutilizationforDups", cn)
         With command
             .CommandType = CommandType.StoredProcedure
             .Parameters.Add("@Du_Date", SqlDbType.DateTime).Value = SnapDate
@@ -297,8 +297,8 @@ Partial Module LoadProgram
         If ctr = 0 Then
         Else
             LoginDMS("DISKUTILIZATION Snapshot for " & SnapDate.ToString & " " & SnapHostName & " " & SnapDBName & " " & Fam & " ignored, duplicate Snapshot already exists")
-            DBConnection.Close()
-            DBConnection = Nothing
+            cn.Close()
+            cn = Nothing
             Exit Sub
         End If
 
@@ -306,7 +306,7 @@ Partial Module LoadProgram
         ' The duplicate check and the insert share one open connection, so the insert runs only
         ' after the check has come back clear.
         command = Nothing
-        command = New SqlCommand("AddDiskUtilizationRecord", DBConnection)
+        command = New SqlCommand("AddDiskUtilizationRecord", cn)
         With command
             .CommandType = CommandType.StoredProcedure
             .Parameters.Add("@Du_Date", SqlDbType.DateTime).Value = SnapDate
@@ -337,10 +337,10 @@ Partial Module LoadProgram
         ' Load_DBNumber, it is not kept for later records.
         Dim DBNbr As Long = CLng(command.Parameters("@DBNbr").Value)
         LoginDMS("DiskUtilization Snapshot # " & DBNbr.ToString & " created for " & SnapDate.ToString & " " & SnapHostName & " " & SnapDBName)
-        DBConnection.Close()
-        DBConnection = Nothing
+        cn.Close()
+        cn = Nothing
         Finally
-            If DBConnection IsNot Nothing Then DBConnection.Close()
+            If cn IsNot Nothing Then cn.Close()
         End Try
     End Sub
 End Module
