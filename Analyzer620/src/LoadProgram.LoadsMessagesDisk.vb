@@ -196,8 +196,6 @@ Partial Module LoadProgram
 
         Dim DateString As String = InputTokens(2)
         Dim TimeString As String = InputTokens(3)
-        DateString = InputTokens(2)
-        TimeString = InputTokens(3)
         Dim MsgDate As DateTime = FormatDate(DateString, TimeString)
         Dim Msg As String = InputTokens(4)
 

@@ -542,7 +542,7 @@ Partial Module LoadProgram
             .Parameters.Add("@TotNbrCP", SqlDbType.BigInt).Value = CLng(InputTokens(6))
             .Parameters.Add("@TotCntrlTime", SqlDbType.BigInt).Value = CLng(InputTokens(7))
             .Parameters.Add("@SumBufPresCP", SqlDbType.BigInt).Value = CLng(InputTokens(8))
-            .Parameters.Add("@SumBufFlushCP", SqlDbType.BigInt).Value = CLng((InputTokens(9)))
+            .Parameters.Add("@SumBufFlushCP", SqlDbType.BigInt).Value = CLng(InputTokens(9))
 
             ' The wait counts for audit sync points are sent only on lines with more than 10
             ' tokens.
