@@ -192,7 +192,6 @@ Module Utilities
         End If
 
         pPath = SiteInfo.InputFileDir
-        pPath = SiteInfo.InputFileDir
         ' UNC paths and paths with a drive letter are kept. Otherwise the path is rooted on the
         ' current drive: with CurDir D:\Work, both "Data\In" and "\Data\In" become "D:\Data\In".
         If Left(pPath, 2) = "\\" Then
