@@ -231,7 +231,7 @@ Module Utilities
             End If
         End If
 
-        Dim i, i3 As Integer
+        Dim i, rc As Integer
         Dim selFile As String
         Dim intTotalNbr As Integer = 0
 
@@ -263,10 +263,10 @@ Module Utilities
             ' These globals are set fresh for each file before ProcessInput runs.
             InputFileName = selFile
             RemoveFiles = SiteInfo.RemoveFiles
-            i3 = ProcessInput()
+            rc = ProcessInput()
             LoginDMS("Loaded " & selFile)
             ' A file is deleted only when ProcessInput returns 0 and RemoveFiles is set.
-            If i3 = 0 And SiteInfo.RemoveFiles Then  ' REMOVE the File
+            If rc = 0 And SiteInfo.RemoveFiles Then  ' REMOVE the File
                 Try
                     Kill(selFile)
                     LoginDMS("Deleted " & selFile)
