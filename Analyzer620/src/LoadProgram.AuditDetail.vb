@@ -20,8 +20,8 @@ Partial Module LoadProgram
         cnsql.Open()
 
         Dim command As SqlClient.SqlCommand
-        Dim result As Integer
-        Dim DescDataSize As Integer
+        Dim rc As Integer
+        Dim ReturnValue As Integer
         Dim ChkDataAction As Integer
 
         ' Token 2 picks the procedure: codes 0 to 12 map in order to UpdateAuditRecord3a through
@@ -47,13 +47,13 @@ Partial Module LoadProgram
                     ' ExecuteNonQuery plays no part in that check.
                     .Parameters.Add("@Result", SqlDbType.Int).Direction = ParameterDirection.ReturnValue
                 End With
-                result = command.ExecuteNonQuery() 'NOTE: No SQL Select
-                DescDataSize = CInt(command.Parameters("@Result").Value)
+                rc = command.ExecuteNonQuery() 'NOTE: No SQL Select
+                ReturnValue = CInt(command.Parameters("@Result").Value)
                 ' A non-zero result does not stop processing. Two lines go to the log, first the
                 ' code and then the record number with the raw input line, and LoadError is set
                 ' and left set.
-                If DescDataSize <> 0 Then
-                    LoginDMS("ERROR - Type_1_61 Update Audit Result = " & DescDataSize.ToString)
+                If ReturnValue <> 0 Then
+                    LoginDMS("ERROR - Type_1_61 Update Audit Result = " & ReturnValue.ToString)
                     LoginDMS(RecordCount.ToString & " " & InputLine)
                     LoadError = True
                 End If
@@ -69,10 +69,10 @@ Partial Module LoadProgram
                     .Parameters.Add("@SizeForAudUncon", SqlDbType.BigInt).Value = CLng(InputTokens(6))
                     .Parameters.Add("@Result", SqlDbType.Int).Direction = ParameterDirection.ReturnValue
                 End With
-                result = command.ExecuteNonQuery() 'NOTE: No SQL Select
-                DescDataSize = CInt(command.Parameters("@Result").Value)
-                If DescDataSize <> 0 Then
-                    LoginDMS("ERROR - Type_1_61 Update Audit Result = " & DescDataSize.ToString)
+                rc = command.ExecuteNonQuery() 'NOTE: No SQL Select
+                ReturnValue = CInt(command.Parameters("@Result").Value)
+                If ReturnValue <> 0 Then
+                    LoginDMS("ERROR - Type_1_61 Update Audit Result = " & ReturnValue.ToString)
                     LoginDMS(RecordCount.ToString & " " & InputLine)
                     LoadError = True
                 End If
@@ -88,10 +88,10 @@ Partial Module LoadProgram
                     .Parameters.Add("@SizeFAEtrRac", SqlDbType.BigInt).Value = CLng(InputTokens(6))
                     .Parameters.Add("@Result", SqlDbType.Int).Direction = ParameterDirection.ReturnValue
                 End With
-                result = command.ExecuteNonQuery() 'NOTE: No SQL Select
-                DescDataSize = CInt(command.Parameters("@Result").Value)
-                If DescDataSize <> 0 Then
-                    LoginDMS("ERROR - Type_1_61 Update Audit Result = " & DescDataSize.ToString)
+                rc = command.ExecuteNonQuery() 'NOTE: No SQL Select
+                ReturnValue = CInt(command.Parameters("@Result").Value)
+                If ReturnValue <> 0 Then
+                    LoginDMS("ERROR - Type_1_61 Update Audit Result = " & ReturnValue.ToString)
                     LoginDMS(RecordCount.ToString & " " & InputLine)
                     LoadError = True
                 End If
@@ -107,10 +107,10 @@ Partial Module LoadProgram
                     .Parameters.Add("@SizeFABuffOver", SqlDbType.BigInt).Value = CLng(InputTokens(6))
                     .Parameters.Add("@Result", SqlDbType.Int).Direction = ParameterDirection.ReturnValue
                 End With
-                result = command.ExecuteNonQuery() 'NOTE: No SQL Select
-                DescDataSize = CInt(command.Parameters("@Result").Value)
-                If DescDataSize <> 0 Then
-                    LoginDMS("ERROR - Type_1_61 Update Audit Result = " & DescDataSize.ToString)
+                rc = command.ExecuteNonQuery() 'NOTE: No SQL Select
+                ReturnValue = CInt(command.Parameters("@Result").Value)
+                If ReturnValue <> 0 Then
+                    LoginDMS("ERROR - Type_1_61 Update Audit Result = " & ReturnValue.ToString)
                     LoginDMS(RecordCount.ToString & " " & InputLine)
                     LoadError = True
                 End If
@@ -126,10 +126,10 @@ Partial Module LoadProgram
                     .Parameters.Add("@SizeFACatchUp", SqlDbType.BigInt).Value = CLng(InputTokens(6))
                     .Parameters.Add("@Result", SqlDbType.Int).Direction = ParameterDirection.ReturnValue
                 End With
-                result = command.ExecuteNonQuery() 'NOTE: No SQL Select
-                DescDataSize = CInt(command.Parameters("@Result").Value)
-                If DescDataSize <> 0 Then
-                    LoginDMS("ERROR - Type_1_61 Update Audit Result = " & DescDataSize.ToString)
+                rc = command.ExecuteNonQuery() 'NOTE: No SQL Select
+                ReturnValue = CInt(command.Parameters("@Result").Value)
+                If ReturnValue <> 0 Then
+                    LoginDMS("ERROR - Type_1_61 Update Audit Result = " & ReturnValue.ToString)
                     LoginDMS(RecordCount.ToString & " " & InputLine)
                     LoadError = True
                 End If
@@ -145,10 +145,10 @@ Partial Module LoadProgram
                     .Parameters.Add("@SizeFASwAud", SqlDbType.BigInt).Value = CLng(InputTokens(6))
                     .Parameters.Add("@Result", SqlDbType.Int).Direction = ParameterDirection.ReturnValue
                 End With
-                result = command.ExecuteNonQuery() 'NOTE: No SQL Select
-                DescDataSize = CInt(command.Parameters("@Result").Value)
-                If DescDataSize <> 0 Then
-                    LoginDMS("ERROR - Type_1_61 Update Audit Result = " & DescDataSize.ToString)
+                rc = command.ExecuteNonQuery() 'NOTE: No SQL Select
+                ReturnValue = CInt(command.Parameters("@Result").Value)
+                If ReturnValue <> 0 Then
+                    LoginDMS("ERROR - Type_1_61 Update Audit Result = " & ReturnValue.ToString)
                     LoginDMS(RecordCount.ToString & " " & InputLine)
                     LoadError = True
                 End If
@@ -164,10 +164,10 @@ Partial Module LoadProgram
                     .Parameters.Add("@SizeFAReorgEtr", SqlDbType.BigInt).Value = CLng(InputTokens(6))
                     .Parameters.Add("@Result", SqlDbType.Int).Direction = ParameterDirection.ReturnValue
                 End With
-                result = command.ExecuteNonQuery() 'NOTE: No SQL Select
-                DescDataSize = CInt(command.Parameters("@Result").Value)
-                If DescDataSize <> 0 Then
-                    LoginDMS("ERROR - Type_1_61 Update Audit Result = " & DescDataSize.ToString)
+                rc = command.ExecuteNonQuery() 'NOTE: No SQL Select
+                ReturnValue = CInt(command.Parameters("@Result").Value)
+                If ReturnValue <> 0 Then
+                    LoginDMS("ERROR - Type_1_61 Update Audit Result = " & ReturnValue.ToString)
                     LoginDMS(RecordCount.ToString & " " & InputLine)
                     LoadError = True
                 End If
@@ -183,10 +183,10 @@ Partial Module LoadProgram
                     .Parameters.Add("@SizeFAByWrite", SqlDbType.BigInt).Value = CLng(InputTokens(6))
                     .Parameters.Add("@Result", SqlDbType.Int).Direction = ParameterDirection.ReturnValue
                 End With
-                result = command.ExecuteNonQuery() 'NOTE: No SQL Select
-                DescDataSize = CInt(command.Parameters("@Result").Value)
-                If DescDataSize <> 0 Then
-                    LoginDMS("ERROR - Type_1_61 Update Audit Result = " & DescDataSize.ToString)
+                rc = command.ExecuteNonQuery() 'NOTE: No SQL Select
+                ReturnValue = CInt(command.Parameters("@Result").Value)
+                If ReturnValue <> 0 Then
+                    LoginDMS("ERROR - Type_1_61 Update Audit Result = " & ReturnValue.ToString)
                     LoginDMS(RecordCount.ToString & " " & InputLine)
                     LoadError = True
                 End If
@@ -202,10 +202,10 @@ Partial Module LoadProgram
                     .Parameters.Add("@SizeOtherForAud", SqlDbType.BigInt).Value = CLng(InputTokens(6))
                     .Parameters.Add("@Result", SqlDbType.Int).Direction = ParameterDirection.ReturnValue
                 End With
-                result = command.ExecuteNonQuery() 'NOTE: No SQL Select
-                DescDataSize = CInt(command.Parameters("@Result").Value)
-                If DescDataSize <> 0 Then
-                    LoginDMS("ERROR - Type_1_61 Update Audit Result = " & DescDataSize.ToString)
+                rc = command.ExecuteNonQuery() 'NOTE: No SQL Select
+                ReturnValue = CInt(command.Parameters("@Result").Value)
+                If ReturnValue <> 0 Then
+                    LoginDMS("ERROR - Type_1_61 Update Audit Result = " & ReturnValue.ToString)
                     LoginDMS(RecordCount.ToString & " " & InputLine)
                     LoadError = True
                 End If
@@ -221,10 +221,10 @@ Partial Module LoadProgram
                     .Parameters.Add("@SizeNorAud", SqlDbType.BigInt).Value = CLng(InputTokens(6))
                     .Parameters.Add("@Result", SqlDbType.Int).Direction = ParameterDirection.ReturnValue
                 End With
-                result = command.ExecuteNonQuery() 'NOTE: No SQL Select
-                DescDataSize = CInt(command.Parameters("@Result").Value)
-                If DescDataSize <> 0 Then
-                    LoginDMS("ERROR - Type_1_61 Update Audit Result = " & DescDataSize.ToString)
+                rc = command.ExecuteNonQuery() 'NOTE: No SQL Select
+                ReturnValue = CInt(command.Parameters("@Result").Value)
+                If ReturnValue <> 0 Then
+                    LoginDMS("ERROR - Type_1_61 Update Audit Result = " & ReturnValue.ToString)
                     LoginDMS(RecordCount.ToString & " " & InputLine)
                     LoadError = True
                 End If
@@ -240,10 +240,10 @@ Partial Module LoadProgram
                     .Parameters.Add("@SizeBlock0IO", SqlDbType.BigInt).Value = CLng(InputTokens(6))
                     .Parameters.Add("@Result", SqlDbType.Int).Direction = ParameterDirection.ReturnValue
                 End With
-                result = command.ExecuteNonQuery() 'NOTE: No SQL Select
-                DescDataSize = CInt(command.Parameters("@Result").Value)
-                If DescDataSize <> 0 Then
-                    LoginDMS("ERROR - Type_1_61 Update Audit Result = " & DescDataSize.ToString)
+                rc = command.ExecuteNonQuery() 'NOTE: No SQL Select
+                ReturnValue = CInt(command.Parameters("@Result").Value)
+                If ReturnValue <> 0 Then
+                    LoginDMS("ERROR - Type_1_61 Update Audit Result = " & ReturnValue.ToString)
                     LoginDMS(RecordCount.ToString & " " & InputLine)
                     LoadError = True
                 End If
@@ -259,10 +259,10 @@ Partial Module LoadProgram
                     .Parameters.Add("@SizeNewRow", SqlDbType.BigInt).Value = CLng(InputTokens(6))
                     .Parameters.Add("@Result", SqlDbType.Int).Direction = ParameterDirection.ReturnValue
                 End With
-                result = command.ExecuteNonQuery() 'NOTE: No SQL Select
-                DescDataSize = CInt(command.Parameters("@Result").Value)
-                If DescDataSize <> 0 Then
-                    LoginDMS("ERROR - Type_1_61 Update Audit Result = " & DescDataSize.ToString)
+                rc = command.ExecuteNonQuery() 'NOTE: No SQL Select
+                ReturnValue = CInt(command.Parameters("@Result").Value)
+                If ReturnValue <> 0 Then
+                    LoginDMS("ERROR - Type_1_61 Update Audit Result = " & ReturnValue.ToString)
                     LoginDMS(RecordCount.ToString & " " & InputLine)
                     LoadError = True
                 End If
@@ -278,10 +278,10 @@ Partial Module LoadProgram
                     .Parameters.Add("@SizePrevAud", SqlDbType.BigInt).Value = CLng(InputTokens(6))
                     .Parameters.Add("@Result", SqlDbType.Int).Direction = ParameterDirection.ReturnValue
                 End With
-                result = command.ExecuteNonQuery() 'NOTE: No SQL Select
-                DescDataSize = CInt(command.Parameters("@Result").Value)
-                If DescDataSize <> 0 Then
-                    LoginDMS("ERROR - Type_1_61 Update Audit Result = " & DescDataSize.ToString)
+                rc = command.ExecuteNonQuery() 'NOTE: No SQL Select
+                ReturnValue = CInt(command.Parameters("@Result").Value)
+                If ReturnValue <> 0 Then
+                    LoginDMS("ERROR - Type_1_61 Update Audit Result = " & ReturnValue.ToString)
                     LoginDMS(RecordCount.ToString & " " & InputLine)
                     LoadError = True
                 End If
