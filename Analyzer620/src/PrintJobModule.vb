@@ -455,12 +455,12 @@ Module PrintJobModule
         ' Produce_Reports still counts it as done.
         Select Case ReportType
 
-            Case 0  ' Stats Reports
+            Case ReportTypes.StatReports  ' Stats Reports
                 ' Each family sets RptLine before its report runs. pjProduceEmptyReport hands
                 ' RptLine to any blank report produced for that family.
                 RptLine = StatDbsline
                 Select Case ReportSubType
-                    Case 0  ' Audit Report
+                    Case StatReportTypes.AuditReport  ' Audit Report
                         ' Every report below follows one pattern. The report is run, and only if
                         ' it has at least one page is it exported or printed. Under PJtoPDF the
                         ' final Else is TIFF, which only "TIFF" reaches, because PJtoPDF is set
@@ -500,7 +500,7 @@ Module PrintJobModule
                                 LoginDMS("Audit Report - No Data")
                             End If
                         End If
-                    Case 1 ' General
+                    Case StatReportTypes.GeneralReport ' General
                         Dim GenRep As New arGeneral
                         PJReport = "GeneralReport"
                         GenRep.Run(False)
@@ -533,7 +533,7 @@ Module PrintJobModule
 
                     ' From this report on, Run is called with no argument, while the two reports
                     ' above call Run(False).
-                    Case 2 ' Allowed Core
+                    Case StatReportTypes.AllowedcoreReport ' Allowed Core
                         Dim allowed As New arAllowedcore
                         PJReport = "AllowedcoreReport"
                         allowed.Run()
@@ -563,7 +563,7 @@ Module PrintJobModule
                                 LoginDMS("Allowedcore Report - No Data")
                             End If
                         End If
-                    Case 3 ' Attributes Report
+                    Case StatReportTypes.AttributeReport ' Attributes Report
                         Dim attributes As New arAttributes
                         PJReport = "AttributesReport"
                         attributes.Run()
@@ -593,7 +593,7 @@ Module PrintJobModule
                                 LoginDMS("Attributes Report - No Data")
                             End If
                         End If
-                    Case 4 ' Data Avg Wait
+                    Case StatReportTypes.DSAvgWaitReport ' Data Avg Wait
                         Dim dsavgwait As New arDSAvgWait
                         PJReport = "DSAvgWaitReport"
                         dsavgwait.Run()
@@ -623,7 +623,7 @@ Module PrintJobModule
                                 LoginDMS("Dataset Average Wait Report - No Data")
                             End If
                         End If
-                    Case 5 ' DataLogicIerr
+                    Case StatReportTypes.DSLogIOReport ' DataLogicIerr
                         Dim dslogicio As New arDSLogIO
                         PJReport = "DSLogicIOReport"
                         dslogicio.Run()
@@ -653,7 +653,7 @@ Module PrintJobModule
                                 LoginDMS("Dataset Logical I/O Report - No Data")
                             End If
                         End If
-                    Case 6 ' Data vs Set Finds
+                    Case StatReportTypes.DSvsSetFindsReport ' Data vs Set Finds
                         Dim dsvssetfinds As New arDSvsSetFinds
                         PJReport = "DSvsSetFindsReport"
                         dsvssetfinds.Run()
@@ -683,7 +683,7 @@ Module PrintJobModule
                                 LoginDMS("Dataset vs Set Finds Report - No Data")
                             End If
                         End If
-                    Case 7 ' Physical vs Logical I/O
+                    Case StatReportTypes.PhyvsLogIOReport ' Physical vs Logical I/O
                         Dim PhyvsLogIO As New arPhyvsLogIO
                         PJReport = "PhyvsLogIOReport"
                         PhyvsLogIO.Run()
@@ -713,7 +713,7 @@ Module PrintJobModule
                                 LoginDMS("Physical vs Logical I/O Report - No Data")
                             End If
                         End If
-                    Case 8 ' Reblock
+                    Case StatReportTypes.ReblockReport ' Reblock
                         Dim reblock As New arReblock
                         PJReport = "ReblockReport"
                         ' Sets a 30-day window ending at the moment of the call, before Run.
@@ -751,7 +751,7 @@ Module PrintJobModule
                                 LoginDMS("Reblock Report - No Data")
                             End If
                         End If
-                    Case 9 ' Set Avg Wait
+                    Case StatReportTypes.SetAvgWaitReport ' Set Avg Wait
                         Dim setavgwait As New arSetAvgWait
                         PJReport = "SetAvgWaitReport"
                         setavgwait.Run()
@@ -781,7 +781,7 @@ Module PrintJobModule
                                 LoginDMS("Set Average Wait Report - No Data")
                             End If
                         End If
-                    Case 10 ' Set Log IO
+                    Case StatReportTypes.SetLogIOReport ' Set Log IO
                         Dim setlogio As New arSetLogIO
                         PJReport = "SetLogicalIOReport"
                         setlogio.Run()
@@ -812,7 +812,7 @@ Module PrintJobModule
                             End If
                         End If
 
-                    Case 11 ' Phy IO
+                    Case StatReportTypes.PhyIOReport ' Phy IO
 
                         Dim PhyIO As New arPhyIO
                         PJReport = "PhyIO"
@@ -844,7 +844,7 @@ Module PrintJobModule
                             End If
                         End If
 
-                    Case 12 ' Tasks
+                    Case StatReportTypes.TasksReport ' Tasks
 
                         Dim tasks As New arTask
                         PJReport = "TaskReport"
@@ -876,7 +876,7 @@ Module PrintJobModule
                             End If
                         End If
 
-                    Case 13 ' Wasted Space
+                    Case StatReportTypes.WastedReport ' Wasted Space
 
                         Dim wasted As New arWasted
                         PJReport = "WastedSpaceReport"
@@ -907,7 +907,7 @@ Module PrintJobModule
                                 LoginDMS("Wasted Space Report - No Data")
                             End If
                         End If
-                    Case 14 ' 5.6 Audit Lock Stats
+                    Case StatReportTypes.AuditLockStatsReport ' 5.6 Audit Lock Stats
 
                         Dim AuditLock As New arAuditLockStats
                         PJReport = "AuditLockStats"
@@ -939,7 +939,7 @@ Module PrintJobModule
                             End If
                         End If
 
-                    Case 15 ' Structure Lock Stats
+                    Case StatReportTypes.StructLockStatsReport ' Structure Lock Stats
                         Dim StrLockStats As New arStructLockStats
                         PJReport = "StrLckStats"
                         StrLockStats.Run()
@@ -978,11 +978,11 @@ Module PrintJobModule
             ' Population subtypes are 0 compact detail, 1 limit error (needs growth data), 2
             ' percent full, 3 percent deleted, 4 population detail, 5 variable format, 6 direct
             ' detail, 7 ordered detail, 8 random detail, 9 I/S set and 10 I/R set.
-            Case 1 ' Population Reports
+            Case ReportTypes.PopReports ' Population Reports
                 RptLine = PopDbsline
                 Select Case ReportSubType
 
-                    Case 0 ' Compact Detail
+                    Case PopReportTypes.CompactDetReport ' Compact Detail
                         Dim compactdet As New arCompactDet
                         PJReport = "CompactDetailReport"
                         compactdet.Run()
@@ -1012,7 +1012,7 @@ Module PrintJobModule
                                 LoginDMS("Compact Detail Report - No Data")
                             End If
                         End If
-                    Case 1 ' Limit Error
+                    Case PopReportTypes.LimitErrorReport ' Limit Error
                         ' Popgrowth is read right after GetPopGrow, so GetPopGrow must run first.
                         ' When Popgrowth is False, the Limit Error report is not run.
                         GetPopGrow()
@@ -1061,7 +1061,7 @@ Module PrintJobModule
                             LoginDMS(LoadProgress)
                         End If
 
-                    Case 2 ' Percent Full
+                    Case PopReportTypes.PerFullReport ' Percent Full
                         Dim perfull As New arPerFull
                         PJReport = "PercentFullReport"
                         perfull.Run()
@@ -1091,7 +1091,7 @@ Module PrintJobModule
                                 LoginDMS("Percent Full Report - No Data")
                             End If
                         End If
-                    Case 3 ' Percent Deleted
+                    Case PopReportTypes.PerDeletedReport ' Percent Deleted
                         Dim perdeleted As New arPerDeleted
                         PJReport = "PercentDeleted"
                         perdeleted.Run()
@@ -1121,7 +1121,7 @@ Module PrintJobModule
                                 LoginDMS("Percent Deleted Report - No Data")
                             End If
                         End If
-                    Case 4 ' Population Detail
+                    Case PopReportTypes.PopDetReport ' Population Detail
                         Dim popdetail As New arPopDet
                         PJReport = "PopDetailReport"
                         popdetail.Run()
@@ -1151,7 +1151,7 @@ Module PrintJobModule
                                 LoginDMS("Population Detail Report - No Data")
                             End If
                         End If
-                    Case 5 ' Variable Format
+                    Case PopReportTypes.VFDetReport ' Variable Format
                         Dim vfdet As New arVFDet
                         PJReport = "VFDetailReport"
                         vfdet.Run()
@@ -1181,7 +1181,7 @@ Module PrintJobModule
                                 LoginDMS("Variable Format Detail Report - No Data")
                             End If
                         End If
-                    Case 6 ' Direct Detail
+                    Case PopReportTypes.DirectDetReport ' Direct Detail
                         Dim directdet As New arDirectDet
                         PJReport = "DirectDetailReport"
                         directdet.Run()
@@ -1211,7 +1211,7 @@ Module PrintJobModule
                                 LoginDMS("Direct Detail Report - No Data")
                             End If
                         End If
-                    Case 7 ' Ordered Detail
+                    Case PopReportTypes.OrderedDetReport ' Ordered Detail
                         Dim ordereddet As New arOrderedDet
                         PJReport = "OrderedDetailReport"
                         ordereddet.Run()
@@ -1241,7 +1241,7 @@ Module PrintJobModule
                                 LoginDMS("Ordered Dataset Detail Report - No Data")
                             End If
                         End If
-                    Case 8 ' Random Detail
+                    Case PopReportTypes.RandomDetReport ' Random Detail
                         Dim randdet As New arRandomDet
                         PJReport = "RandomDetailReport"
                         randdet.Run()
@@ -1336,10 +1336,10 @@ Module PrintJobModule
                 End Select
             ' Level subtypes are 0 level analysis (needs a population snapshot), 1 level detail
             ' and 2 max level.
-            Case 2 ' Level Reports
+            Case ReportTypes.Levelreports ' Level Reports
                 RptLine = LevelDbsline
                 Select Case ReportSubType
-                    Case 0
+                    Case LevelReportTypes.LevelAnalReport
                         ' PopsNbr is -1 when SetDefaultSnaps found no population snapshot for this
                         ' host and database. In that case Level Analysis is not run at all.
                         If PopsNbr <> -1 Then
@@ -1386,7 +1386,7 @@ Module PrintJobModule
                             LoadProgress += "Level Analysis Report Requires a Population Snapshot"
                             LoginDMS(LoadProgress)
                         End If
-                    Case 1 ' Level Detail
+                    Case LevelReportTypes.LevelDetReport ' Level Detail
                         Dim leveldet As New arLevelDet
                         PJReport = "LevelDetail"
                         leveldet.Run()
@@ -1416,7 +1416,7 @@ Module PrintJobModule
                                 LoginDMS("Level Detail Report - No Data")
                             End If
                         End If
-                    Case 2 ' Max Level
+                    Case LevelReportTypes.MaxLevelReport ' Max Level
                         Dim maxlevel As New arMaxLevel
                         PJReport = "MaxLevel"
                         maxlevel.Run()
@@ -1450,10 +1450,10 @@ Module PrintJobModule
                         LoginDMS("ERROR - Invalid Report in Print Job")
                 End Select
             ' Load subtypes are 0 set bias and 1 set loading.
-            Case 3 ' Load Reports
+            Case ReportTypes.LoadReports ' Load Reports
                 RptLine = LoadDbsline
                 Select Case ReportSubType
-                    Case 0 ' Set Bias
+                    Case LoadReportTypes.SetBiasReport ' Set Bias
                         Dim setbias As New arSetBias
                         PJReport = "SetBiasReport"
                         setbias.Run()
@@ -1483,7 +1483,7 @@ Module PrintJobModule
                                 LoginDMS("Set Bias Report - No Data")
                             End If
                         End If
-                    Case 1 ' Set Loading
+                    Case LoadReportTypes.SetLoadingReport ' Set Loading
                         Dim setloading As New arSetLoading
                         PJReport = "SetLoadingReport"
                         setloading.Run()
@@ -1518,10 +1518,10 @@ Module PrintJobModule
                 End Select
             ' Segment subtypes are 0 percent areas used, 1 disk segment usage, 2 set limit error
             ' (needs area growth), 3 segment limit error (needs segment growth) and 4 file size.
-            Case 4 ' Segment Reports
+            Case ReportTypes.Segreports ' Segment Reports
                 RptLine = SegDbsline
                 Select Case ReportSubType
-                    Case 0 ' Percent Areas Used
+                    Case SegReportTypes.PerAreasUsedReport ' Percent Areas Used
                         Dim perareasused As New arPerAreasUsed
                         PJReport = "PerAreasUsedReport"
                         perareasused.Run()
@@ -1551,7 +1551,7 @@ Module PrintJobModule
                                 LoginDMS("Percent Areas Used Report - No Data")
                             End If
                         End If
-                    Case 1 ' Disk Segment Usage
+                    Case SegReportTypes.DiskSegUseReport ' Disk Segment Usage
                         Dim disksegmentusage As New arDiskSegUse
                         PJReport = "DiskSegUseReport"
                         disksegmentusage.Run()
@@ -1581,7 +1581,7 @@ Module PrintJobModule
                                 LoginDMS("Disk Segment Usage Report - No Data")
                             End If
                         End If
-                    Case 2 ' Set Limit Error
+                    Case SegReportTypes.SetLimitErrorReport ' Set Limit Error
                         ' Areagrowth is read right after GetAreaGrow, so the call must stay first.
                         ' When Areagrowth is False, only the blank report and the log line below
                         ' are produced.
@@ -1629,7 +1629,7 @@ Module PrintJobModule
                             LoadProgress += "Set LimitError Report not Produced"
                             LoginDMS(LoadProgress)
                         End If
-                    Case 3 ' Segment Limit Error
+                    Case SegReportTypes.FileLimitErrorReport ' Segment Limit Error
                         ' SegGrowth is read right after GetSegGrow. When SegGrowth is False, the
                         ' report is skipped, as for the other growth-based reports.
                         GetSegGrow()
@@ -1676,7 +1676,7 @@ Module PrintJobModule
                             LoginDMS(LoadProgress)
                         End If
 
-                    Case 4 ' File Size 
+                    Case SegReportTypes.FileSizeReport ' File Size 
                         Dim filesize As New arFileSize
                         PJReport = "FileSizeReport"
                         filesize.Run()
@@ -1721,7 +1721,7 @@ Module PrintJobModule
                     Exit Sub ' All Repors have been done, No need to repeat
                 End If
                 Select Case ReportSubType
-                    Case 0 ' Multi DB Limit Error 
+                    Case MultiReportTypes.LimitError ' Multi DB Limit Error 
 
                         Dim limerrormulti As New arLimitErrorM
                         PJReport = "LimitErrorM"
@@ -1755,7 +1755,7 @@ Module PrintJobModule
                             End If
                         End If
 
-                    Case 1 ' Mulit DB Percent Full
+                    Case MultiReportTypes.PerFull ' Mulit DB Percent Full
 
                         Dim multipercentfull As New arPerFullM
                         PJReport = "PercentFullNulti"
@@ -1787,7 +1787,7 @@ Module PrintJobModule
                             End If
                         End If
 
-                    Case 2 ' Per Deleted Multi
+                    Case MultiReportTypes.PerDeleted ' Per Deleted Multi
 
                         Dim percdel As New arPerDeletedM
                         PJReport = "PerDeletedMulti"
@@ -1819,7 +1819,7 @@ Module PrintJobModule
                             End If
                         End If
 
-                    Case 3 ' Multi Set Limit Error
+                    Case MultiReportTypes.SetLimitError ' Multi Set Limit Error
                         ' GetMultiSetGrow runs every time this report is produced, even when a
                         ' recalc at job start has already called it.
                         GetMultiSetGrow()
@@ -1853,7 +1853,7 @@ Module PrintJobModule
                             End If
                         End If
 
-                    Case 4 ' Variable Format Detail Multi
+                    Case MultiReportTypes.VFDet ' Variable Format Detail Multi
 
                         Dim multivfdetail As New arVFDetM
                         PJReport = "VFDetailMulti"
@@ -1885,7 +1885,7 @@ Module PrintJobModule
                             End If
                         End If
 
-                    Case 5
+                    Case MultiReportTypes.CompactDet
                         Dim compactdetM As New arCompactDetM
                         PJReport = "CompactDetMulti"
                         compactdetM.Run()
@@ -1915,7 +1915,7 @@ Module PrintJobModule
                                 LoginDMS("Compact Detail Multi DB Report - No Data")
                             End If
                         End If
-                    Case 6 'DB Size
+                    Case MultiReportTypes.DBSize 'DB Size
                         Dim dbsize As New arDBSize
                         PJReport = "DBSizeMulti"
                         dbsize.Run()
@@ -1945,7 +1945,7 @@ Module PrintJobModule
                                 LoginDMS("Database Size Report - No Data")
                             End If
                         End If
-                    Case 7 ' PctAreasUsed
+                    Case MultiReportTypes.PerAreasUsed ' PctAreasUsed
                         Dim areasusedM As New arPerAreasUsedM
                         PJReport = "PerAreasUsedMulti"
                         areasusedM.Run()
@@ -1975,7 +1975,7 @@ Module PrintJobModule
                                 LoginDMS("Percent Areas Used Multi DB Report - No Data")
                             End If
                         End If
-                    Case 8 'Max Levels Multi
+                    Case MultiReportTypes.MaxLevel 'Max Levels Multi
                         Dim maxlvlMulti As New arMaxLevelM
                         PJReport = "MaxLevelsMulti"
                         maxlvlMulti.Run()
@@ -2005,7 +2005,7 @@ Module PrintJobModule
                                 LoginDMS("Max Levels Multi DB Report - No Data")
                             End If
                         End If
-                    Case 9 'File Limit Error Report
+                    Case MultiReportTypes.SegLimitError 'File Limit Error Report
                         ' GetMultiSegGrow runs immediately before Run each time this report is
                         ' produced.
                         GetMultiSegGrow()
@@ -2038,7 +2038,7 @@ Module PrintJobModule
                                 LoginDMS("File LimitError Multi DB Report - No Data")
                             End If
                         End If
-                    Case 10
+                    Case MultiReportTypes.FileSize
                         Dim filesizeM As New arFileSizeM
                         PJReport = "FileSizeMulti"
                         filesizeM.Run()
