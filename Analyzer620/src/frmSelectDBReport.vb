@@ -36,27 +36,27 @@ Public Class frmSelectDBReport
         lblIdx = 0
         If StatsNbr <> -1 Then
             lstTypes.Items.Add("Statistics Reports")
-            aryReportList(lblIdx) = 0
+            aryReportList(lblIdx) = ReportTypes.StatReports
             lblIdx += 1
         End If
         If PopsNbr <> -1 Then
             lstTypes.Items.Add("Population Reports")
-            aryReportList(lblIdx) = 1
+            aryReportList(lblIdx) = ReportTypes.PopReports
             lblIdx += 1
         End If
         If LevelsNbr <> -1 Then
             lstTypes.Items.Add("Set Level Reports")
-            aryReportList(lblIdx) = 2
+            aryReportList(lblIdx) = ReportTypes.Levelreports
             lblIdx += 1
         End If
         If LoadsNbr <> -1 Then
             lstTypes.Items.Add("Set Loading Reports")
-            aryReportList(lblIdx) = 3
+            aryReportList(lblIdx) = ReportTypes.LoadReports
             lblIdx += 1
         End If
         If SegsNbr <> -1 Then
             lstTypes.Items.Add("Segment Reports")
-            aryReportList(lblIdx) = 4
+            aryReportList(lblIdx) = ReportTypes.Segreports
             lblIdx += 1
         End If
 
@@ -81,12 +81,12 @@ Public Class frmSelectDBReport
         ' lock stats are absent or the population type is not ANALYZE. With a ReportNumber of 6
         ' that shows indices 0 to 3 instead of 0 to 5.
         ReportIdx = ReportNumber(ReportType) - 1
-        If ReportType = 0 Then
+        If ReportType = ReportTypes.StatReports Then
             If Not HasLockStats Then
                 ReportIdx = ReportIdx - 2
             End If
         End If
-        If ReportType = 1 Then
+        If ReportType = ReportTypes.PopReports Then
             If PopType <> "ANALYZE" Then
                 ReportIdx = ReportIdx - 2
             End If
@@ -188,8 +188,8 @@ Public Class frmSelectDBReport
                 ' The two recalculate links sit at the same position, so each case shows at most
                 ' one of them.
                 Select Case ATypeIdx
-                    Case 0
-                        ReportType = 0
+                    Case ReportTypes.StatReports
+                        ReportType = ReportTypes.StatReports
                         LoadReports()
                         Label7.Text = StatDate.ToString
                         cmdRecalculate.Visible = False
@@ -197,32 +197,32 @@ Public Class frmSelectDBReport
                         cmdRecalcSet.Visible = False
                         cmdRecalcSet.Enabled = False
 
-                    Case 1
-                        ReportType = 1
+                    Case ReportTypes.PopReports
+                        ReportType = ReportTypes.PopReports
                         LoadReports()
                         Label7.Text = PopDate.ToString
                         cmdRecalculate.Visible = True
                         cmdRecalculate.Enabled = True
                         cmdRecalcSet.Visible = False
                         cmdRecalcSet.Enabled = False
-                    Case 2
-                        ReportType = 2
+                    Case ReportTypes.Levelreports
+                        ReportType = ReportTypes.Levelreports
                         LoadReports()
                         Label7.Text = LevelDate.ToString
                         cmdRecalculate.Visible = False
                         cmdRecalculate.Enabled = False
                         cmdRecalcSet.Visible = False
                         cmdRecalcSet.Enabled = False
-                    Case 3
-                        ReportType = 3
+                    Case ReportTypes.LoadReports
+                        ReportType = ReportTypes.LoadReports
                         LoadReports()
                         Label7.Text = LoadDate.ToString
                         cmdRecalculate.Visible = False
                         cmdRecalculate.Enabled = False
                         cmdRecalcSet.Visible = False
                         cmdRecalcSet.Enabled = False
-                    Case 4
-                        ReportType = 4
+                    Case ReportTypes.Segreports
+                        ReportType = ReportTypes.Segreports
                         LoadReports()
                         Label7.Text = SegDate.ToString
                         cmdRecalculate.Visible = False
