@@ -63,7 +63,7 @@ Partial Public Class arFileSize
     Private Sub Detail_Format(sender As Object, e As EventArgs) Handles Detail.Format
         ' Remaining is the fixed count 268435455 minus the row's in-use count, so 1000 in use
         ' gives 268434455. A null in-use value makes CLng throw.
-        Field12.Value = 268435455 - CLng(Me.Fields("Seg_Inuse_Segments").Value)
+        Field12.Value = DM2MaxFileSize - CLng(Me.Fields("Seg_Inuse_Segments").Value)
     End Sub
 
     Private Sub PageFooter_Format(sender As Object, e As EventArgs) Handles PageFooter.Format

@@ -50,7 +50,7 @@ Public Class arSegLimitError
     Private Sub Detail_Format(sender As Object, e As EventArgs) Handles Detail.Format
         ' Remaining is the fixed limit minus segments in use, e.g. 1,000 in use leaves
         ' 268,434,455.
-        Me.Field12.Value = 268435455 - CLng(Me.Fields("Seg_Inuse_Segments").Value)
+        Me.Field12.Value = DM2MaxFileSize - CLng(Me.Fields("Seg_Inuse_Segments").Value)
     End Sub
 
     Private Sub PageFooter_Format(sender As Object, e As EventArgs) Handles PageFooter.Format

@@ -54,7 +54,7 @@ Public Class arSegLimitErrorM
 
         ' Field12 has no DataField, so Remaining is computed here as the fixed limit minus
         ' segments in use, e.g. 268435455 - 1000000 = 267435455.
-        Field12.Value = 268435455L - CLng(Fields("Seg_Inuse_Segments").Value)
+        Field12.Value = DM2MaxFileSize - CLng(Fields("Seg_Inuse_Segments").Value)
 
     End Sub
     Private Sub PageFooter_Format(ByVal sender As Object, ByVal e As System.EventArgs) Handles PageFooter.Format

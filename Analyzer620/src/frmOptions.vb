@@ -78,8 +78,8 @@ Public Class frmOptions
             MessageBox.Show("Each limit and day count must be a whole number.", "Invalid Value")
             Exit Sub
         End Try
-        If newFileLimit > 268435455 Then
-            MessageBox.Show("File Size must be less than " & Format$(268435455, "###,###,###"), "Invalid Value for File Size Limit")
+        If newFileLimit > DM2MaxFileSize Then
+            MessageBox.Show("File Size must be less than " & Format$(DM2MaxFileSize, "###,###,###"), "Invalid Value for File Size Limit")
             Exit Sub
         End If
         ' The load handler always selects an item in every combo box, so SelectedItem is not
