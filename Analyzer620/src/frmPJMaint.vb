@@ -748,7 +748,7 @@ Public Class frmPJMaint
         cboDB.Items.Clear()
         cboDB.Items.Add("All")
 
-        Dim ConCommand As SqlClient.SqlConnection
+        Dim Con As SqlClient.SqlConnection
         Dim CMD As SqlClient.SqlCommand
         Dim objReader As SqlDataReader
         Dim SelectedHost As String
@@ -763,9 +763,9 @@ Public Class frmPJMaint
             End If
         End If
 
-        ConCommand = New SqlConnection(DBConString)
-        ConCommand.Open()
-        CMD = New SqlClient.SqlCommand("HostDBUnion", ConCommand)
+        Con = New SqlConnection(DBConString)
+        Con.Open()
+        CMD = New SqlClient.SqlCommand("HostDBUnion", Con)
         objReader = Nothing
         With CMD
             .CommandType = CommandType.StoredProcedure
@@ -791,7 +791,7 @@ Public Class frmPJMaint
         End If
         objReader.Close()
         CMD = Nothing
-        ConCommand.Close()
+        Con.Close()
     End Sub
 
     Private Sub cmdBrowse_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles cmdBrowse.LinkClicked
