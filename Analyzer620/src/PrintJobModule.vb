@@ -77,7 +77,7 @@ Module PrintJobModule
         Try
             reader = command.ExecuteReader
         Catch ex As Exception
-            LoginDMS("ERROR - Print Job Find Exception - " & PrintJobName.ToString & " " & ex.ToString)
+            LoginDMS("ERROR - Print Job Find Exception - " & PrintJobName & " " & ex.ToString)
             LoginDMS("Print Job Terminated")
             If PrintJobRequest Then
                 ' Application.Exit only asks the message loops to close and then returns to this
@@ -102,7 +102,7 @@ Module PrintJobModule
             pjPrinter = reader.Item(3).ToString
             pjPDFdir = reader.Item(4).ToString
         Else
-            LoginDMS("ERROR - Print Job Find Exception - " & PrintJobName.ToString)
+            LoginDMS("ERROR - Print Job Find Exception - " & PrintJobName)
             LoginDMS("Print Job Terminated")
             ' An empty header result is handled like a failed lookup: the same log lines, then an
             ' exit in unattended runs or a message box otherwise.
@@ -179,7 +179,7 @@ Module PrintJobModule
             ' ("type,subtype") of each row, in table order.
             dtDetail.Load(reader)
         Catch ex As Exception
-            LoginDMS("ERROR - Print Job Find Detail Exception - " & PrintJobName.ToString & " " & ex.ToString)
+            LoginDMS("ERROR - Print Job Find Detail Exception - " & PrintJobName & " " & ex.ToString)
             LoginDMS("Print Job Terminated")
             ' A failed detail lookup ends the job the same way as a missing header. Nothing has
             ' been printed or written yet at this point.
@@ -218,7 +218,7 @@ Module PrintJobModule
         Try
             dbsRows = command.ExecuteNonQuery
         Catch ex As Exception
-            LoginDMS("ERROR - Print Job Find Multi Exception - " & PrintJobName.ToString & " " & ex.ToString)
+            LoginDMS("ERROR - Print Job Find Multi Exception - " & PrintJobName & " " & ex.ToString)
             LoginDMS("Print Job Terminated")
             ' The same handling applies when the multi DB count cannot be read. As with the other
             ' lookups, the connection is still open on this path when the procedure returns.
@@ -2322,7 +2322,7 @@ Module PrintJobModule
             ' columns 0 and 1 from the result.
             dtDatabases.Load(reader)
         Catch ex As Exception
-            LoginDMS("ERROR - Print Job Find Databases Exception - " & PrintJobName.ToString & " " & ex.ToString)
+            LoginDMS("ERROR - Print Job Find Databases Exception - " & PrintJobName & " " & ex.ToString)
             LoginDMS("Print Job Terminated")
         End Try
         reader.Close()

@@ -56,7 +56,7 @@ Partial Public Class arSetLimitErrorM
         Field11.Value = CLng(Me.Fields("Seg_Allocated_UserAreas").Value) + CLng(Me.Fields("Seg_Allocated_SystemAreas").Value)
         ' Remaining capacity is measured out of 1000, so user 300 and system 50 give a total of
         ' 350 and 650 remaining.
-        Field12.Value = CLng(1000) - CLng(Me.Fields("Seg_Allocated_UserAreas").Value) - CLng(Me.Fields("Seg_Allocated_SystemAreas").Value)
+        Field12.Value = 1000 - CLng(Me.Fields("Seg_Allocated_UserAreas").Value) - CLng(Me.Fields("Seg_Allocated_SystemAreas").Value)
     End Sub
 
     Private Sub PageFooter_Format(sender As Object, e As System.EventArgs) Handles PageFooter.Format
