@@ -74,8 +74,7 @@ Public Class arPerFull
         ' Ps_MaxPop replaces the DASDL population only when the row has a positive increment and
         ' the site enables increments. Both sides are always evaluated.
         If (CInt(Me.Fields("Ps_PopIncrVal").Value) > 0 And SiteInfo.UsePopIncr) Then
-            Dim MaxPop As Long = CLng(Me.Fields("Ps_MaxPop").Value)
-            Me.Field5.Value = MaxPop
+            Me.Field5.Value = CLng(Me.Fields("Ps_MaxPop").Value)
         Else
             Me.Field5.Value = CInt(Me.Fields("Pop_DASDL_Population").Value)
         End If

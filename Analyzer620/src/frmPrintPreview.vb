@@ -82,8 +82,7 @@ Public Class frmPrintPreview
     Private Sub mnuXLS_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuExcel.Click
         Dim XlsExp As New GrapeCity.ActiveReports.Export.Excel.Section.XlsExport
         Application.UseWaitCursor = True
-        Dim Saved As Boolean = SaveFile("xls")
-        If Saved = False Then
+        If SaveFile("xls") = False Then
             Application.UseWaitCursor = False
             Exit Sub
         End If
