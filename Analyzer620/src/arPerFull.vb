@@ -61,11 +61,11 @@ Public Class arPerFull
     End Sub
 
     Private Sub Detail_Format(sender As Object, e As EventArgs) Handles Detail.Format
-        Dim BlkCfg As Integer
+        Dim BlockingFactor As Integer
         Dim BlockSize As Integer
         Dim AreaSize As Integer
 
-        BlkCfg = CInt(Me.Fields("Ps_Blocking_Factor").Value)
+        BlockingFactor = CInt(Me.Fields("Ps_Blocking_Factor").Value)
         BlockSize = CInt(Me.Fields("Ps_Block_Size").Value)
         AreaSize = CInt(Me.Fields("Ps_Area_Size").Value)
         ' The stored values are percentages, so dividing by 100 turns 45 into 0.45.
