@@ -29,7 +29,7 @@ Public Class frmParameter02
 	End Sub
 
 	Private Sub btnContinue_Click(sender As Object, e As EventArgs) Handles btnContinue.Click
-        Dim Opions As String
+        Dim Options As String
         Dim Result As Boolean
 		Dim Answer As DialogResult
 
@@ -61,16 +61,16 @@ Public Class frmParameter02
             Dim DateString As String = "% Parameter File Created by Analyzer 62.0 on " + Format(Now(), "Long Date")
             ParamOutFile.WriteLine(DateString)
 
-            Opions = Build_Options()
+            Options = Build_Options()
 
             ' Each option adds a trailing space. For example, ALL and TRACE give "ALL TRACE " and
             ' then the line "OPTIONS = ALL TRACE". With nothing ticked the string is empty and no
             ' OPTIONS line is written.
-            Opions = Opions.TrimEnd(" "c)
+            Options = Options.TrimEnd(" "c)
 
-            If Opions.Length > 0 Then
-                Opions = "OPTIONS = " + Opions
-                ParamOutFile.WriteLine(Opions)
+            If Options.Length > 0 Then
+                Options = "OPTIONS = " + Options
+                ParamOutFile.WriteLine(Options)
             End If
 
             ParamFirst = True
