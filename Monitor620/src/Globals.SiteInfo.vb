@@ -73,12 +73,12 @@ Partial Module Globals
             r("PopPerLimit") = 90
             r("PopDelPerLimit") = 10
             r("LevelLimit") = 3
-            r("MegaByte") = CBool(True)
-            r("PopIncr") = CBool(False)
+            r("MegaByte") = True
+            r("PopIncr") = False
             r("PaperSize") = "US"
-            r("RemoveFiles") = CBool(False)
+            r("RemoveFiles") = False
             r("TransactionCount") = 1000
-            r("SiteInfoInit") = CBool(True)
+            r("SiteInfoInit") = True
             ' The default uses a local SQL Server Express instance, Windows integrated security
             ' and a 30-second connect timeout.
             r("DBConnectionString") = "Data Source=(local)\SQLEXPRESS;Initial Catalog=AnalyzerDB;Integrated Security=True;Connect Timeout=30"

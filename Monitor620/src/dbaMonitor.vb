@@ -960,7 +960,7 @@ Public Class dbaMONITOR
         ' With no children the upper bound is -1 and the loop does nothing.
         Dim myforms() As Form = MyBase.MdiChildren
         For frmCounter = 0 To myforms.GetUpperBound(0)
-            myform = CType(myforms(frmCounter), Form)
+            myform = myforms(frmCounter)
             ' The main menu is hidden rather than closed, because closing it closes the whole
             ' monitor.
             If myform.Name = "frmMainMenu" Then
@@ -978,7 +978,7 @@ Public Class dbaMONITOR
         Dim frmCounter As Integer
         Dim myforms() As Form = MyBase.MdiChildren
         For frmCounter = 0 To myforms.GetUpperBound(0)
-            myform = CType(myforms(frmCounter), Form)
+            myform = myforms(frmCounter)
             If myform.Name = "frmMainMenu" Then
                 myform.Hide()
             Else
