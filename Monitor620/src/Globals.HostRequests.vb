@@ -3722,8 +3722,7 @@ EndProcess:
                 EndOfProcess = ProcessStats(Message)
 
                 If EndOfProcess Then
-                    Dim x As String = Now.ToString
-                    ErrorLogger(x)
+                    ErrorLogger(Now.ToString)
                     Exit Sub
                 End If
 

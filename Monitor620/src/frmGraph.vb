@@ -49,9 +49,7 @@ Public Class frmGraph
     End Sub
 
     Friend Sub AddPoints()
-        Dim X As New Date
-        X = DateTime.Now
-        Graph_Record_Time = Format(X, "T")
+        Graph_Record_Time = Format(DateTime.Now, "T")
         Chart1.RealTime.BeginAddData(1, ChartFX.WinForms.RealTimeAction.Unchanged)
         Dim j As Integer
         For j = 0 To GraphItemCount - 1

@@ -87,8 +87,6 @@ Public Class frmSelectADM
     End Sub
 
     Private Sub btnStop_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles btnStop.LinkClicked
-        Dim f As dbaMONITOR
-        f = dbaMONITOR
 
         ' Stop clears every collection flag, including any pending change.
         admActive = False
@@ -99,7 +97,7 @@ Public Class frmSelectADM
         admMessages = False
         admDBStatus = False
         admRDBStatus = False
-        f.CloseAll()
+        dbaMONITOR.CloseAll()
 
     End Sub
 
