@@ -683,10 +683,10 @@ Public Class dbaMONITOR
                 If admPhysical Or admLogical Or admUsage Then
                     If admSelected Then
                         ' Only process selected structure items for this database
-                        ProcessStructRequests(2)
+                        ProcessStructRequests(RequestSelStructs)
                     Else
                         ' Process all items in a given resource request catagory
-                        ProcessStructRequests(1)
+                        ProcessStructRequests(RequestAllStructs)
                     End If
                 End If
 

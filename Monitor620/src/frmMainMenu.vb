@@ -230,7 +230,7 @@ Public Class frmMainMenu
                 StructUse.Show()
                 StatusFormCount = 3
                 Me.MdiParent.LayoutMdi(MdiLayout.Cascade)
-                ProcessStructRequests(1)
+                ProcessStructRequests(RequestAllStructs)
                 If FatalError Then
                     FatalErrorProcess()
                 End If
@@ -373,7 +373,7 @@ Public Class frmMainMenu
             StructUse.Show()
             StatusFormCount = 3
             Me.MdiParent.LayoutMdi(MdiLayout.Cascade)
-            ProcessStructRequests(2)
+            ProcessStructRequests(RequestSelStructs)
             If FatalError Then
                 FatalErrorProcess()
             End If
@@ -600,7 +600,7 @@ Public Class frmMainMenu
                     Msg = "Log On Failed, MCP Monitor Version " & _
                                     HostMajor & "." & HostMinor & _
                                     "." & HostPatch & vbCrLf & _
-                                    "Minimum Required Version is 13.1.11"
+                                    "Minimum Required Version is " & MinimumHostVersionStr
                     MessageBox.Show(Msg, "Log On Failed", MessageBoxButtons.OK, _
                                     MessageBoxIcon.Exclamation)
                     MyConnection.MCPClose()
@@ -647,7 +647,7 @@ Public Class frmMainMenu
         Dim RequiredVersion As Integer
 
         HostVersion = (CInt(HostMajor) * 100000) + (CInt(HostMinor) * 1000) + CInt(HostPatch)
-        RequiredVersion = 13 * 100000 + 1 * 1000 + 11
+        RequiredVersion = MinimumHostVersion
         If HostVersion < RequiredVersion Then
             Return False
         Else
@@ -1021,9 +1021,9 @@ Public Class frmMainMenu
                 End If
 
                 If admSelected Then
-                    ProcessStructRequests(2)
+                    ProcessStructRequests(RequestSelStructs)
                 Else
-                    ProcessStructRequests(1)
+                    ProcessStructRequests(RequestAllStructs)
                 End If
                 Me.MdiParent.LayoutMdi(MdiLayout.Cascade)
             End If
