@@ -7,12 +7,12 @@ Public Class frmAddAlert
         ' only accept text that is already one of their items.
         Set_Up_Lists()
         Select Case AlertAdd
-            Case 0
+            Case Proc.Add
                 btnAdd.Text = "Add"
                 Me.Text = "Adding Alert Entry"
                 TT.SetToolTip(btnAdd, "Click to Add Entry to Alerts")
                 TT.SetToolTip(btnCancel, "Click to Cancel Add and exit")
-            Case 1
+            Case Proc.Edit
                 Try
                     btnAdd.Text = "Save Changes"
                     Me.Text = "Editing Alert Entry"
@@ -110,7 +110,7 @@ Public Class frmAddAlert
         If EditError Then Exit Sub
         Dim currentRow As DataRow
         Select Case AlertAdd
-            Case 0
+            Case Proc.Add
                 MyRow = MyDataSet.Tables("Alerts").NewRow()
                 MyRow("Host") = SelectedHost.ToUpper
                 MyRow("UserName") = SelectedUsercode.ToUpper
@@ -166,7 +166,7 @@ Public Class frmAddAlert
                 ' AcceptChanges marks the new row as unchanged, so a later RejectChanges will not
                 ' remove it.
                 MyDataSet.Tables("Alerts").AcceptChanges()
-            Case 1
+            Case Proc.Edit
                 MyRow("Level") = cboLevel.Text
                 MyRow("Structure") = cboStructure.Text
                 MyRow("Element") = cboElement.Text

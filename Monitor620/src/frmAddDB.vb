@@ -7,12 +7,12 @@ Public Class frmAddDB
     Private Sub frmAddDB_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         Select Case DBAdd
-            Case 0
+            Case Proc.Add
                 btnAdd.Text = "Add"
                 Me.Text = "Adding Database Entry"
                 TT.SetToolTip(btnAdd, "Click to Add Entry to DB Directory")
                 TT.SetToolTip(btnCancel, "Click to Cancel Add and exit")
-            Case 1
+            Case Proc.Edit
                 btnAdd.Text = "Edit"
                 Me.Text = "Editing Database Entry"
                 ' In edit mode EditingRow must be a valid index into the Databases table. DBAdd is
@@ -74,7 +74,7 @@ Public Class frmAddDB
         ' one click. Only a truly empty box fails; spaces pass.
         If NError = True Then Exit Sub
         Select Case DBAdd
-            Case 0
+            Case Proc.Add
                 'Add the Database Information
                 MyRow = MyDataSet.Tables("Databases").NewRow()
                 MyRow.Item("DBHost") = txtHost.Text.ToUpper
@@ -103,7 +103,7 @@ Public Class frmAddDB
                     Exit Sub
                 End Try
 
-            Case 1
+            Case Proc.Edit
 
 
                 MyRow = MyDataSet.Tables("Databases").Rows(EditingRow)

@@ -14,7 +14,7 @@ Public Class frmAddGraph
         Call Set_Up_Lists()
 
         Select Case Globals.GraphAdd
-            Case Is = 0
+            Case Is = Proc.Add
                 Me.btnAdd.Text = "Add"
                 Me.Text = "Adding Graph Item"
                 Me.cboSeries.Text = "Primary"
@@ -30,7 +30,7 @@ Public Class frmAddGraph
                 Me.TT.SetToolTip(Me.btnAdd, "Click to Add Item to Graphs")
                 Me.TT.SetToolTip(Me.btnCancel, "Click to Cancel Add and exit")
 
-            Case Is = 1
+            Case Is = Proc.Edit
                 Try
                     'Edit
                     Me.btnAdd.Text = "Save Changes"
@@ -127,7 +127,7 @@ Public Class frmAddGraph
         If EditError = True Then Exit Sub
 
         Select Case Globals.GraphAdd
-            Case Is = 0
+            Case Is = Proc.Add
                 ' NewRow is detached, so the duplicate scan below never sees the item being added.
                 MyRow = MyDataSet.Tables("Graphs").NewRow
                 MyRow("Host") = SelectedHost.ToUpper
@@ -184,7 +184,7 @@ Public Class frmAddGraph
 
             ' The edit is written straight into the table row first, so the scan below compares
             ' the new values; RejectChanges restores the old ones on a clash.
-            Case Is = 1
+            Case Is = Proc.Edit
                 'Edit
                 MyRow("Level") = Me.cboLevel.Text
                 MyRow("Structure") = Me.cboStructure.Text

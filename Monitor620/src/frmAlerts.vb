@@ -87,7 +87,7 @@ Public Class frmAlerts
     Private Sub btnAdd_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles btnAdd.LinkClicked
         ' dbDirty is set even if the dialog is closed without changes.
         dbDirty = True
-        AlertAdd = 0
+        AlertAdd = Proc.Add
         AddAlert = New frmAddAlert
         AddAlert.ShowDialog(Me)
         AddAlert.Dispose()
@@ -102,7 +102,7 @@ Public Class frmAlerts
             MsgBox("You must select an item to Edit")
             Return
         End If
-        AlertAdd = 1
+        AlertAdd = Proc.Edit
         ' The hidden cell must hold integer text, or Parse throws.
         EditingRow = Int32.Parse(fg(iIndex, AlertColumn).ToString())
         AddAlert = New frmAddAlert
@@ -227,7 +227,7 @@ Public Class frmAlerts
             MsgBox("You must select an item to Delete")
             Return
         End If
-        AlertAdd = 2
+        AlertAdd = Proc.Delete
         EditingRow = Int32.Parse(fg(iIndex, AlertColumn).ToString())
         ' Rows.Find works only when the Alerts table has a primary key. The AlertID from the
         ' hidden grid column is the lookup value.

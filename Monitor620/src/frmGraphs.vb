@@ -97,7 +97,7 @@ Public Class frmGraphs
         ' Add, Edit and Delete mark the data changed even if the dialog is cancelled, so the next
         ' Start saves the dataset.
         dbDirty = True
-        GraphAdd = 0        ' Adding a record to the Graph dataset
+        GraphAdd = Proc.Add        ' Adding a record to the Graph dataset
         AddGraph = New frmAddGraph
         AddGraph.ShowDialog(Me)
         AddGraph.Dispose()
@@ -111,7 +111,7 @@ Public Class frmGraphs
         If SelRow < 1 Then
             MsgBox("You must select an item to Edit")
         Else
-            GraphAdd = 1        ' Editing an existing record
+            GraphAdd = Proc.Edit        ' Editing an existing record
             ' EditingRow holds the GraphID key, not the grid row number, because the grid shows
             ' only the filtered rows.
             EditingRow = Integer.Parse(fg(SelRow, GraphColumn).ToString)
@@ -242,7 +242,7 @@ Public Class frmGraphs
         If SelRow < 1 Then
             MsgBox("You must select an item to Delete")
         Else
-            AlertAdd = 2        ' Deleting an existing record
+            AlertAdd = Proc.Delete        ' Deleting an existing record
             EditingRow = Integer.Parse(fg(SelRow, GraphColumn).ToString)
             ' Rows.Find looks up by the table's primary key, so GraphID must be that key.
             MyRow = MyDataSet.Tables("Graphs").Rows.Find(EditingRow)
