@@ -194,9 +194,9 @@ Public Class frmMainMenu
             Case -1
                 RtnSelectDisplay = False
                 Me.Show()
-                If MyState = 0 Then
+                If MyState = FormWindowState.Normal Then
                     Me.Location = MyLoc
-                ElseIf MyState = 1 Then
+                ElseIf MyState = FormWindowState.Minimized Then
                     Me.WindowState = FormWindowState.Minimized
                 Else
                     Me.WindowState = FormWindowState.Maximized
@@ -286,9 +286,9 @@ Public Class frmMainMenu
         End If
         If Not RtnSelectDisplay Then
             Me.Show()
-            If MyState = 0 Then
+            If MyState = FormWindowState.Normal Then
                 Me.Location = MyLoc
-            ElseIf MyState = 1 Then
+            ElseIf MyState = FormWindowState.Minimized Then
                 Me.WindowState = FormWindowState.Minimized
             Else
                 Me.WindowState = FormWindowState.Maximized
@@ -315,9 +315,9 @@ Public Class frmMainMenu
         End If
         If Not RtnSelectDisplay Then
             Me.Show()
-            If MyState = 0 Then
+            If MyState = FormWindowState.Normal Then
                 Me.Location = MyLoc
-            ElseIf MyState = 1 Then
+            ElseIf MyState = FormWindowState.Minimized Then
                 Me.WindowState = FormWindowState.Minimized
             Else
                 Me.WindowState = FormWindowState.Maximized
@@ -344,9 +344,9 @@ Public Class frmMainMenu
                 admDBStatus = False
                 admMessages = False
                 admSelectionRequired = False
-                If MyState = 0 Then
+                If MyState = FormWindowState.Normal Then
                     Me.Location = MyLoc
-                ElseIf MyState = 1 Then
+                ElseIf MyState = FormWindowState.Minimized Then
                     Me.WindowState = FormWindowState.Minimized
                 Else
                     Me.WindowState = FormWindowState.Maximized
@@ -379,9 +379,9 @@ Public Class frmMainMenu
             End If
         ElseIf Not RtnSelectDisplay Then
             Me.Show()
-            If MyState = 0 Then
+            If MyState = FormWindowState.Normal Then
                 Me.Location = MyLoc
-            ElseIf MyState = 1 Then
+            ElseIf MyState = FormWindowState.Minimized Then
                 Me.WindowState = FormWindowState.Minimized
             Else
                 Me.WindowState = FormWindowState.Maximized
@@ -410,9 +410,9 @@ Public Class frmMainMenu
         If StatusFormCount < 1 Then
             If Not RtnSelectDisplay Then
                 Me.Show()
-                If MyState = 0 Then
+                If MyState = FormWindowState.Normal Then
                     Me.Location = MyLoc
-                ElseIf MyState = 1 Then
+                ElseIf MyState = FormWindowState.Minimized Then
                     Me.WindowState = FormWindowState.Minimized
                 Else
                     Me.WindowState = FormWindowState.Maximized
@@ -442,9 +442,9 @@ Public Class frmMainMenu
         If StatusFormCount < 1 Then
             If Not RtnSelectDisplay Then
                 Me.Show()
-                If MyState = 0 Then
+                If MyState = FormWindowState.Normal Then
                     Me.Location = MyLoc
-                ElseIf MyState = 1 Then
+                ElseIf MyState = FormWindowState.Minimized Then
                     Me.WindowState = FormWindowState.Minimized
                 Else
                     Me.WindowState = FormWindowState.Maximized
@@ -474,9 +474,9 @@ Public Class frmMainMenu
         If StatusFormCount < 1 Then
             If Not RtnSelectDisplay Then
                 Me.Show()
-                If MyState = 0 Then
+                If MyState = FormWindowState.Normal Then
                     Me.Location = MyLoc
-                ElseIf MyState = 1 Then
+                ElseIf MyState = FormWindowState.Minimized Then
                     Me.WindowState = FormWindowState.Minimized
                 Else
                     Me.WindowState = FormWindowState.Maximized
@@ -818,9 +818,9 @@ Public Class frmMainMenu
 
     Private Sub frmDBDirectory_Closing(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles DBDirectory.Closing
         Me.Show()
-        If MyState = 0 Then
+        If MyState = FormWindowState.Normal Then
             Me.Location = MyLoc
-        ElseIf MyState = 1 Then
+        ElseIf MyState = FormWindowState.Minimized Then
             Me.WindowState = FormWindowState.Minimized
         Else
             Me.WindowState = FormWindowState.Maximized
@@ -890,9 +890,9 @@ Public Class frmMainMenu
 
     Private Sub GetOptions_Closed(ByVal sender As Object, ByVal e As System.EventArgs) Handles GetOptions.Closed
         Me.Show()
-        If MyState = 0 Then
+        If MyState = FormWindowState.Normal Then
             Me.Location = MyLoc
-        ElseIf MyState = 1 Then
+        ElseIf MyState = FormWindowState.Minimized Then
             Me.WindowState = FormWindowState.Minimized
         Else
             Me.WindowState = FormWindowState.Maximized
@@ -1045,9 +1045,9 @@ Public Class frmMainMenu
 
     Private Sub VDBS00_Closed(ByVal sender As Object, ByVal e As System.EventArgs) Handles VDBS00.Closed
         Me.Show()
-        If MyState = 0 Then
+        If MyState = FormWindowState.Normal Then
             Me.Location = MyLoc
-        ElseIf MyState = 1 Then
+        ElseIf MyState = FormWindowState.Minimized Then
             Me.WindowState = FormWindowState.Minimized
         Else
             Me.WindowState = FormWindowState.Maximized
@@ -1065,9 +1065,9 @@ Public Class frmMainMenu
 
     Private Sub Alerts_Closed(ByVal sender As Object, ByVal e As System.EventArgs) Handles Alerts.Closed
         Me.Show()
-        If MyState = 0 Then
+        If MyState = FormWindowState.Normal Then
             Me.Location = MyLoc
-        ElseIf MyState = 1 Then
+        ElseIf MyState = FormWindowState.Minimized Then
             Me.WindowState = FormWindowState.Minimized
         Else
             Me.WindowState = FormWindowState.Maximized
@@ -1097,9 +1097,9 @@ Public Class frmMainMenu
         Else
             grphActive = False
             Me.Show()
-            If MyState = 0 Then
+            If MyState = FormWindowState.Normal Then
                 Me.Location = MyLoc
-            ElseIf MyState = 1 Then
+            ElseIf MyState = FormWindowState.Minimized Then
                 Me.WindowState = FormWindowState.Minimized
             Else
                 Me.WindowState = FormWindowState.Maximized
@@ -1118,9 +1118,9 @@ Public Class frmMainMenu
             Return
         End If
         Me.Show()
-        If MyState = 0 Then
+        If MyState = FormWindowState.Normal Then
             Me.Location = MyLoc
-        ElseIf MyState = 1 Then
+        ElseIf MyState = FormWindowState.Minimized Then
             Me.WindowState = FormWindowState.Minimized
         Else
             Me.WindowState = FormWindowState.Maximized
@@ -1169,9 +1169,9 @@ Public Class frmMainMenu
 
     Private Sub ProgStats_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles ProgStats.FormClosed
         Me.Show()
-        If MyState = 0 Then
+        If MyState = FormWindowState.Normal Then
             Me.Location = MyLoc
-        ElseIf MyState = 1 Then
+        ElseIf MyState = FormWindowState.Minimized Then
             Me.WindowState = FormWindowState.Minimized
         Else
             Me.WindowState = FormWindowState.Maximized
@@ -1196,9 +1196,9 @@ Public Class frmMainMenu
         grphActive = GCgrphActive
         psActive = GCpsActive
         Me.Show()
-        If MyState = 0 Then
+        If MyState = FormWindowState.Normal Then
             Me.Location = MyLoc
-        ElseIf MyState = 1 Then
+        ElseIf MyState = FormWindowState.Minimized Then
             Me.WindowState = FormWindowState.Minimized
         Else
             Me.WindowState = FormWindowState.Maximized
@@ -1214,9 +1214,9 @@ Public Class frmMainMenu
         grphActive = TungrphActive
         psActive = TunpsActive
         Me.Show()
-        If MyState = 0 Then
+        If MyState = FormWindowState.Normal Then
             Me.Location = MyLoc
-        ElseIf MyState = 1 Then
+        ElseIf MyState = FormWindowState.Minimized Then
             Me.WindowState = FormWindowState.Minimized
         Else
             Me.WindowState = FormWindowState.Maximized
@@ -1260,9 +1260,9 @@ Public Class frmMainMenu
             MonitorForm.Timer1.Start()
             alActive = ReorgalActive : admActive = ReorgadmActive : grphActive = ReorggrphActive : psActive = ReorgpsActive
             Me.Show()
-            If MyState = 0 Then
+            If MyState = FormWindowState.Normal Then
                 Me.Location = MyLoc
-            ElseIf MyState = 1 Then
+            ElseIf MyState = FormWindowState.Minimized Then
                 Me.WindowState = FormWindowState.Minimized
             Else
                 Me.WindowState = FormWindowState.Maximized
@@ -1277,9 +1277,9 @@ Public Class frmMainMenu
         grphActive = ReorggrphActive
         psActive = ReorgpsActive
         Me.Show()
-        If MyState = 0 Then
+        If MyState = FormWindowState.Normal Then
             Me.Location = MyLoc
-        ElseIf MyState = 1 Then
+        ElseIf MyState = FormWindowState.Minimized Then
             Me.WindowState = FormWindowState.Minimized
         Else
             Me.WindowState = FormWindowState.Maximized
