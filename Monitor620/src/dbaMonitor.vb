@@ -67,7 +67,7 @@ Public Class dbaMONITOR
             ' C:\App\Monitor.exe becomes C:\App\, so later names can be appended directly.
             Globals.AppPath = Globals.AppPath.Remove(Globals.AppPath.LastIndexOf("\") + 1, _
                 Globals.AppPath.Length - Globals.AppPath.LastIndexOf("\") - 1)
-            HP.HelpNamespace = Globals.AppPath & "Help Files\Monitor620.chm"
+            HP.HelpNamespace = Globals.AppPath & MonitorHelp
 
             ' F1 on this form opens the help file at its table of contents.
             HP.SetHelpNavigator(Me, HelpNavigator.TableOfContents)
@@ -81,7 +81,7 @@ Public Class dbaMONITOR
             Globals.SiteInfoDataSet = New DataSet
 
             ' Find out where the options file is located
-            Globals.DatabasesTitle = Globals.AppPath & "monitoroptions62.xml"
+            Globals.DatabasesTitle = Globals.AppPath & MonitorOptionsFile
 
             ' Handle the main options file
             Dim mytest As Boolean = My.Computer.FileSystem.FileExists(Globals.DatabasesTitle)
@@ -110,7 +110,7 @@ Public Class dbaMONITOR
             End If
 
             ' Find out where the siteinfo file is located
-            Globals.SiteInfoTitle = Globals.AppPath & "siteinfo62.xml"
+            Globals.SiteInfoTitle = Globals.AppPath & SiteInfoFileVersion
 
             ' Handle the main siteinfo file 
             mytest = My.Computer.FileSystem.FileExists(Globals.SiteInfoTitle)
@@ -1069,7 +1069,7 @@ Public Class dbaMONITOR
 
     Private Sub mnHelp_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnHelp.Click
         ' This uses the same path that was given to HP at load.
-        Help.ShowHelp(Me, Globals.AppPath & "Help Files\Monitor620.chm")
+        Help.ShowHelp(Me, Globals.AppPath & MonitorHelp)
     End Sub
 
     Private Sub mnbridaVexWeb_Click1(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnbridaVexWeb.Click
