@@ -1889,7 +1889,7 @@ EndProcess:
         Dim myMail As New MailMessage
         Dim SMTPSrv As SmtpClient
         Dim SMTPAuthenticate As System.Net.NetworkCredential
-        Dim ToEmail As MailAddress
+        Dim FromEmail As MailAddress
         Dim body As String
         Dim sub0 As String
 
@@ -1915,7 +1915,7 @@ EndProcess:
 
             Try
 
-                ToEmail = New MailAddress("alerts@mailhost.example")
+                FromEmail = New MailAddress("alerts@mailhost.example")
                 sub0 = "bridaVex Warning"
 
                 ' The e-mail body carries the same lines as the pop-up, joined with <br> tags for
@@ -1932,7 +1932,7 @@ EndProcess:
                 body = "<html><body>" & body & "</body></html>"
 
                 myMail.IsBodyHtml = True
-                myMail.From = ToEmail
+                myMail.From = FromEmail
                 ' The recipient depends only on alRDBActive, not on the level of the alert being
                 ' sent.
                 If alRDBActive Then

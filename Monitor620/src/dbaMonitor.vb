@@ -283,7 +283,7 @@ Public Class dbaMONITOR
         Dim MyElement As MonElement
         Dim index, myloc As Integer
         Dim myvartype As Integer
-        Dim myrelation, mytitle2 As String
+        Dim myrate, mycondition As String
         Dim Condition_Met As Boolean = False
         Dim RDBCondition_Met As Boolean = False
         ' Variables for graph processing
@@ -393,13 +393,13 @@ Public Class dbaMONITOR
                                 myvartype = MyElement.VarType
                                 r = Alert_DB_Return_Value(myloc)
                                 s = myrow.Item("TestValue")
-                                myrelation = myrow.Item("Rate").ToString
-                                mytitle2 = myrow.Item("Condition").ToString
+                                myrate = myrow.Item("Rate").ToString
+                                mycondition = myrow.Item("Condition").ToString
                                 ' Rate must be exactly "Value", "Per Hour" or "Delta". Any other
                                 ' text matches no case and the row is silently skipped.
-                                Select Case myrelation
+                                Select Case myrate
                                     Case "Value"
-                                        Condition_Met = Alert_Test(mytitle2, r, s)
+                                        Condition_Met = Alert_Test(mycondition, r, s)
                                         If Condition_Met Then
                                             ' The first time the condition is met, the alert shows
                                             ' at once. After that it repeats only when
@@ -433,7 +433,7 @@ Public Class dbaMONITOR
                                             ' milliseconds in an hour
                                             v = u / alElapseTime.TotalMilliseconds
                                             v = v * 3600000
-                                            Condition_Met = Alert_Test(mytitle2, v, s)
+                                            Condition_Met = Alert_Test(mycondition, v, s)
                                             If Condition_Met Then
                                                 If IsDBNull(myrow.Item("LastAlert")) Then
                                                     myrow.Item("LastAlert") = DateTime.Now
@@ -458,7 +458,7 @@ Public Class dbaMONITOR
                                             ' u = 600. A counter that drops gives a negative u.
                                             u = CType(r, Double) - t
                                             ' U represents the changes in values in the elapsed time since the last sample
-                                            Condition_Met = Alert_Test(mytitle2, u, s)
+                                            Condition_Met = Alert_Test(mycondition, u, s)
                                             If Condition_Met Then
                                                 If IsDBNull(myrow.Item("LastAlert")) Then
                                                     myrow.Item("LastAlert") = DateTime.Now
@@ -568,11 +568,11 @@ Public Class dbaMONITOR
                                         myvartype = MyElement.VarType       ' Get the variable order to be tested from MonElement
                                         r = Alert_RDB_Return_Value(myloc)
                                         s = myrow.Item("TestValue")
-                                        myrelation = myrow.Item("Rate").ToString
-                                        mytitle2 = myrow.Item("Condition").ToString
-                                        Select Case myrelation
+                                        myrate = myrow.Item("Rate").ToString
+                                        mycondition = myrow.Item("Condition").ToString
+                                        Select Case myrate
                                             Case "Value"
-                                                RDBCondition_Met = Alert_Test(mytitle2, r, s)
+                                                RDBCondition_Met = Alert_Test(mycondition, r, s)
                                                 If RDBCondition_Met Then
                                                     If IsDBNull(myrow.Item("LastAlert")) Then
                                                         myrow.Item("LastAlert") = DateTime.Now
@@ -596,7 +596,7 @@ Public Class dbaMONITOR
                                                     ' milliseconds in an hour
                                                     v = u / alElapseTime.TotalMilliseconds
                                                     v = v * 3600000
-                                                    RDBCondition_Met = Alert_Test(mytitle2, v, s)
+                                                    RDBCondition_Met = Alert_Test(mycondition, v, s)
                                                     If RDBCondition_Met Then
                                                         If IsDBNull(myrow.Item("LastAlert")) Then
                                                             myrow.Item("LastAlert") = DateTime.Now
@@ -617,7 +617,7 @@ Public Class dbaMONITOR
                                                     t = Double.Parse(myrow.Item("LastValue").ToString)
                                                     u = CType(r, Double) - t
                                                     ' U represents the changes in values in the elapsed time since the last sample
-                                                    RDBCondition_Met = Alert_Test(mytitle2, u, s)
+                                                    RDBCondition_Met = Alert_Test(mycondition, u, s)
                                                     If RDBCondition_Met Then
                                                         If IsDBNull(myrow.Item("LastAlert")) Then
                                                             myrow.Item("LastAlert") = DateTime.Now
@@ -769,7 +769,7 @@ Public Class dbaMONITOR
                                 myloc = MyElement.RecordLocation
                                 myvartype = MyElement.VarType
                                 r = Alert_DB_Return_Value(myloc)
-                                myrelation = myrow.Item("Rate").ToString
+                                myrate = myrow.Item("Rate").ToString
                                 ' GraphItemList maps a GraphID to its column in GraphItemValues
                                 ' and holds only active graph items. IDs not in the list are
                                 ' skipped. A non-numeric GraphID throws.
@@ -777,7 +777,7 @@ Public Class dbaMONITOR
                                 graphindex = GraphItemList.IndexOfKey(graphitem)
                                 If Not (graphindex = -1) Then
                                     graphcol = CInt(GraphItemList.GetByIndex(graphindex))
-                                    Select Case myrelation
+                                    Select Case myrate
                                         Case "Value"
                                             ' CType to Double throws if the element returns
                                             ' non-numeric text.
@@ -841,12 +841,12 @@ Public Class dbaMONITOR
                                     myloc = MyElement.RecordLocation    ' Get the desired element to be tested from the Mon Element
                                     myvartype = MyElement.VarType       ' Get the variable order to be tested from MonElement
                                     r = Alert_RDB_Return_Value(myloc)
-                                    myrelation = myrow.Item("Rate").ToString
+                                    myrate = myrow.Item("Rate").ToString
                                     graphitem = Integer.Parse(myrow.Item("GraphID").ToString)
                                     graphindex = GraphItemList.IndexOfKey(graphitem)
                                     If Not (graphindex = -1) Then
                                         graphcol = CInt(GraphItemList.GetByIndex(graphindex))
-                                        Select Case myrelation
+                                        Select Case myrate
                                             Case "Value"
                                                 ' Location 0 returns "Yes" or "No", charted as 1 and
                                                 ' 0, any other text as 2. The states at 25–29 come

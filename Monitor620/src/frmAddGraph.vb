@@ -328,7 +328,7 @@ Public Class frmAddGraph
             Me.cboRate.Items.Add("Value")
         ElseIf Me.cboLevel.Text = "Database" Then
             Dim x As Integer
-            Dim DB As MonElement
+            Dim MyElem As MonElement
             x = MonDB.IndexOfKey(Me.cboElement.Text)
             ' An element name not found in the list gets only "Value".
             If x = -1 Then
@@ -336,8 +336,8 @@ Public Class frmAddGraph
                 Me.cboRate.Items.Add("Value")
                 Exit Sub
             Else
-                DB = MonDB.GetByIndex(x)
-                If DB.ValueOnly = False Then
+                MyElem = MonDB.GetByIndex(x)
+                If MyElem.ValueOnly = False Then
                     Me.cboRate.Items.Clear()
                     Me.cboRate.Items.Add("Value")
                 Else
@@ -349,7 +349,7 @@ Public Class frmAddGraph
             End If
         Else
             Dim x As Integer
-            Dim DB As MonElement
+            Dim MyElem As MonElement
             Dim Elements As SortedList = If(Me.cboLevel.Text = "RDB", MonRDB, MonStruct)
             x = Elements.IndexOfKey(Me.cboElement.Text)
             If x = -1 Then
@@ -357,8 +357,8 @@ Public Class frmAddGraph
                 Me.cboRate.Items.Add("Value")
                 Exit Sub
             Else
-                DB = Elements.GetByIndex(x)
-                If DB.ValueOnly = False Then
+                MyElem = Elements.GetByIndex(x)
+                If MyElem.ValueOnly = False Then
                     Me.cboRate.Items.Clear()
                     Me.cboRate.Items.Add("Value")
                 Else
