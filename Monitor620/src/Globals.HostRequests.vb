@@ -4810,7 +4810,7 @@ EndProcess:
 
 #End Region
 
-#Region "Computer Based Training"
+#Region "Graph Recording"
 
     Friend GraphOpen As Boolean = False
     Friend Graph_Record As Boolean = False
