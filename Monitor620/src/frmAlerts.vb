@@ -36,8 +36,8 @@ Public Class frmAlerts
         fg.Cols(4).Width = 60
         fg.Cols(5).Width = 60
         fg.Cols(6).Width = 60
-        fg.Cols(7).Width = 0
-        fg.Cols(7).Format = "n"
+        fg.Cols(AlertColumn).Width = 0
+        fg.Cols(AlertColumn).Format = "n"
         ' The grid is first sized for every alert and then trimmed to the matches below. For
         ' example, 20 alerts with 3 matching gives 21 rows here and 4 after the loop.
         fg.Rows.Count = MyDataSet.Tables("Alerts").Rows.Count + 1
@@ -61,7 +61,7 @@ Public Class frmAlerts
                 fg(j + 1, 4) = MyRow(8).ToString()
                 fg(j + 1, 5) = MyRow(9).ToString()
                 fg(j + 1, 6) = MyRow(10).ToString()
-                fg(j + 1, 7) = MyRow(4).ToString()
+                fg(j + 1, AlertColumn) = MyRow(4).ToString()
 
                 j += 1
             End If

@@ -53,8 +53,8 @@ Public Class frmGraphs
         fg.Cols(6).Width = 0                            'MinValue
         fg.Cols(7).Width = 0                            'MaxValue
         fg.Cols(8).Width = 60                           'Series
-        fg.Cols(5).Width = 0                            'Hide the Graph ID
-        fg.Cols(5).Format = "n"
+        fg.Cols(GraphColumn).Width = 0                            'Hide the Graph ID
+        fg.Cols(GraphColumn).Format = "n"
 
         ' Sized first for every table row plus the header, then cut down to the matched rows.
         fg.Rows.Count = MyDataSet.Tables("Graphs").Rows.Count + 1
@@ -69,7 +69,7 @@ Public Class frmGraphs
                 fg(DisplayedRow + 1, 2) = MyRow.Item("Structure").ToString               'Item Structure
                 fg(DisplayedRow + 1, 3) = MyRow.Item("Element").ToString                 'Item Element
                 fg(DisplayedRow + 1, 4) = MyRow.Item("Rate").ToString                  'Calc Type
-                fg(DisplayedRow + 1, 5) = MyRow.Item("GraphID").ToString                 'GraphID
+                fg(DisplayedRow + 1, GraphColumn) = MyRow.Item("GraphID").ToString                 'GraphID
                 fg(DisplayedRow + 1, 6) = MyRow.Item("MinValue").ToString                  'MinValue
                 fg(DisplayedRow + 1, 7) = MyRow.Item("MaxValue").ToString                  'MaxValue
                 fg(DisplayedRow + 1, 8) = MyRow.Item("Series").ToString                  'Series
