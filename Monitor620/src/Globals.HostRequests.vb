@@ -14,8 +14,7 @@ Partial Module Globals
     Friend Const MinimumHostVersionStr As String = "13.1.11"
 
     ''' <summary>
-    ''' The array bounds of SelectedStructs and ReorgStructs are written as literals and are not
-    ''' taken from these constants. Keep them equal by hand.
+    ''' SelectedStructs and ReorgStructs take their array bounds from these constants.
     ''' </summary>
     Friend Const MaxSelectedStructs As Integer = 100
     Friend Const MaxReorgStructs As Integer = 4095
@@ -187,13 +186,13 @@ Partial Module Globals
     Friend DBMaxStructures As Integer = 0
 
     'Dynamic Data
-    Friend SelectedStructs(100) As Integer
+    Friend SelectedStructs(MaxSelectedStructs) As Integer
     ''' <summary>
     ''' VB array bounds are upper indexes. SelectedStructs(100) has 101 slots (0 to 100) and
     ''' ReorgStructs(4095) has 4096 (0 to 4095). ProcessStructRequests reads SelectedStructs(0)
     ''' through SelectedStructs(NbrSelectedStructs - 1).
     ''' </summary>
-    Friend ReorgStructs(4095) As Integer
+    Friend ReorgStructs(MaxReorgStructs) As Integer
 
     'Static Data
     Friend DB_OpenDateTime As DateTime
