@@ -357,7 +357,7 @@ Public Class frmTuning01
         'check to be sure the values will not be out of range
         Dim errVal As Long
         Dim errSingle As Single
-        Dim errInt As Double
+        Dim errDouble As Double
         If IsNumeric(txtAllowedCore.Text) Then
             ErrorProvider1.SetError(txtAllowedCore, "")
             ' Long is used because this limit is above the Integer maximum of 2,147,483,647.
@@ -384,8 +384,8 @@ Public Class frmTuning01
         If IsNumeric(txtSysBuffers.Text) Then
             ErrorProvider1.SetError(txtSysBuffers, "")
             ' Double is used so that text outside Integer range still reaches the range check.
-            errInt = CType(txtSysBuffers.Text, Double)
-            If errInt > 1048575 Or errInt < 0 Then
+            errDouble = CType(txtSysBuffers.Text, Double)
+            If errDouble > 1048575 Or errDouble < 0 Then
                 ErrorProvider1.SetError(txtSysBuffers, "System Buffers must be 0 to 1048575")
                 ErrorsDetected = True
             End If
@@ -395,8 +395,8 @@ Public Class frmTuning01
         End If
         If IsNumeric(txtRanBuffers.Text) Then
             ErrorProvider1.SetError(txtRanBuffers, "")
-            errInt = CType(txtRanBuffers.Text, Double)
-            If errInt > 254 Or errInt < 0 Then
+            errDouble = CType(txtRanBuffers.Text, Double)
+            If errDouble > 254 Or errDouble < 0 Then
                 ErrorProvider1.SetError(txtRanBuffers, "Random Buffers must be 0 to 254")
                 ErrorsDetected = True
             End If
@@ -406,8 +406,8 @@ Public Class frmTuning01
         End If
         If IsNumeric(txtSerBuffers.Text) Then
             ErrorProvider1.SetError(txtSerBuffers, "")
-            errInt = CType(txtSerBuffers.Text, Double)
-            If errInt > 254 Or errInt < 0 Then
+            errDouble = CType(txtSerBuffers.Text, Double)
+            If errDouble > 254 Or errDouble < 0 Then
                 ErrorProvider1.SetError(txtSerBuffers, "Serial Buffers must be 0 to 254")
                 ErrorsDetected = True
             End If
@@ -417,8 +417,8 @@ Public Class frmTuning01
         End If
         If IsNumeric(txtSyncPoints.Text) Then
             ErrorProvider1.SetError(txtSyncPoints, "")
-            errInt = CType(txtSyncPoints.Text, Double)
-            If errInt > 16777215 Or errInt < 0 Then
+            errDouble = CType(txtSyncPoints.Text, Double)
+            If errDouble > 16777215 Or errDouble < 0 Then
                 ErrorProvider1.SetError(txtSyncPoints, "SyncPoint must be 0 to 16777215")
                 ErrorsDetected = True
             End If
@@ -428,8 +428,8 @@ Public Class frmTuning01
         End If
         If IsNumeric(txtControlPoints.Text) Then
             ErrorProvider1.SetError(txtControlPoints, "")
-            errInt = CType(txtControlPoints.Text, Double)
-            If errInt > 4095 Or errInt < 0 Then
+            errDouble = CType(txtControlPoints.Text, Double)
+            If errDouble > 4095 Or errDouble < 0 Then
                 ErrorProvider1.SetError(txtControlPoints, "ControlPoint must be 0 to 4095")
                 ErrorsDetected = True
             End If
@@ -439,8 +439,8 @@ Public Class frmTuning01
         End If
         If IsNumeric(txtAuditBlockSize.Text) Then
             ErrorProvider1.SetError(txtAuditBlockSize, "")
-            errInt = CType(txtAuditBlockSize.Text, Double)
-            If errInt > 65460 Or errInt < 0 Then
+            errDouble = CType(txtAuditBlockSize.Text, Double)
+            If errDouble > 65460 Or errDouble < 0 Then
                 ErrorProvider1.SetError(txtAuditBlockSize, "AuditBlockSize must be 0 to 65460")
                 ErrorsDetected = True
             End If
