@@ -8,7 +8,7 @@ Public Class frmTuning
     Dim cn As SqlClient.SqlConnection
     Dim StatsNbr As Long
     Dim CurRowCount As Integer
-    Dim tmpSave As Long
+    Dim AllowedCorePool As Long
     Dim DBtoTune As String
     Dim NoAnalyzerDB As Boolean = False
     Dim MsgBlockDone As Boolean = False
@@ -125,10 +125,10 @@ Public Class frmTuning
 
             ' 70% of system memory is the pool split between databases. For example, 10,000,000
             ' words gives 7,000,000.
-            tmpSave = CType((Sys_Total * 0.7), Long)
+            AllowedCorePool = CType((Sys_Total * 0.7), Long)
             ErrMsg = "Tuning " & SelectedDBName & vbCrLf & "Total Memory on the System is " &
                      Format(Sys_Total, "###,###,###,###") & " Words" & vbCrLf & "By default 70% of this memory " _
-                     & Format(tmpSave, "###,###,###,###") & " words will be used for AllowedCore "
+                     & Format(AllowedCorePool, "###,###,###,###") & " words will be used for AllowedCore "
 
             Label3.Text = ErrMsg
 
@@ -178,10 +178,10 @@ Public Class frmTuning
             ' Suggested memory is the pool times this database's share. For example, 7,000,000 at
             ' 25% gives 1,750,000. The same formula is stored in RecmdAllowed below, so the grid
             ' and the item agree.
-            fg(i + 1, 4) = tmpSave * CSng(TmpDBItem.PercentAllowed / 100)
+            fg(i + 1, 4) = AllowedCorePool * CSng(TmpDBItem.PercentAllowed / 100)
             fg(i + 1, 3) = TmpDBItem.CurAllowed
             fg(i + 1, 5) = i
-            TmpDBItem.RecmdAllowed = tmpSave * CSng(TmpDBItem.PercentAllowed / 100)
+            TmpDBItem.RecmdAllowed = AllowedCorePool * CSng(TmpDBItem.PercentAllowed / 100)
         Next
 
         fg.Sort(C1.Win.C1FlexGrid.SortFlags.Ascending, 0, 0)
@@ -197,7 +197,7 @@ Public Class frmTuning
         Get_AuditBlockSize()
         CurTuningItem.AuditBlockSize = AuditBlockSize
         Dim TmpString As String = "Total Memory on the System is " & Format(Sys_Total, "#,###") & " Words" & vbCrLf & _
-                "   70% of this " & Format(tmpSave, "#,###") & " words can be used for AllowedCore " & _
+                "   70% of this " & Format(AllowedCorePool, "#,###") & " words can be used for AllowedCore " & _
                 vbCrLf & vbCrLf & "Current Allowedcore is " & Format(TmpDBItem.CurAllowed, "#,###") & _
                 vbCrLf & "   Recommended Allowedcore is " & Format(TmpDBItem.RecmdAllowed, "#,###") & _
                 vbCrLf & vbCrLf & "Current OverlayGoal is " & Format(TmpDBItem.CurOverlayGoal, "0.###") & _
@@ -355,7 +355,7 @@ Public Class frmTuning
     End Sub
 
     Private Sub GetAuditBlockSizeMessages()
-        Dim V01Statch As String
+        Dim MsgInLine As String
         Dim V01Msg As String
         Dim MsgComplete As Boolean = False
         Dim TotalMsg As String
@@ -371,15 +371,15 @@ Public Class frmTuning
 
             StatusComplete = False
             While Not StatusComplete
-                V01Statch = GetMessageVDBS(TotalMsg)
-                If V01Statch = "" Then
+                MsgInLine = GetMessageVDBS(TotalMsg)
+                If MsgInLine = "" Then
                     Exit While
                 End If
                 If InCompleteMsg = True Then
                     Exit While
                 End If
 
-                StatusComplete = ProcessResponse(V01Statch)
+                StatusComplete = ProcessResponse(MsgInLine)
 
                 If StatusComplete = True Then
                     Exit Sub
