@@ -319,7 +319,7 @@ Public Class frmTuning
                 ' 120,000 ops over "01:40:00" is 100 minutes, or 1,200 per minute, stored as
                 ' 72,000. CLng rounds the minutes, so less than half a minute elapsed gives 0
                 ' minutes and a rate of 0.
-                DBItem.HourRate = CSng(CSng(DBItem.TotalOps) / CSng(TmpTotalMinutes)) * 60
+                DBItem.HourRate = (CSng(DBItem.TotalOps) / CSng(TmpTotalMinutes)) * 60
             Else
                 DBItem.HourRate = 0
             End If
