@@ -19,7 +19,7 @@ Public Class frmSelectStructs
         ListView1.Clear()
         ListView1.Columns.AddRange(New ColumnHeader() {chStruct, chStructNbr, chType})
         chStruct.Text = "Structure"
-        chStruct.Width = 150
+        chStruct.Width = StrWidth
         chStructNbr.Text = "Str #"
         chStructNbr.Width = StrNbrWidth
         chStructNbr.TextAlign = HorizontalAlignment.Right
