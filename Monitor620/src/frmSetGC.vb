@@ -416,8 +416,8 @@ Public Class frmSetGC
 
         'First verify DB Level in AnalyzerDB
         Dim rdAnalyzerDB As SqlDataReader
-        Dim offline As SqlCommand
-        Dim retstring As String
+        Dim SiteInfoCmd As SqlCommand
+        Dim cmdstring As String
         Dim RCode As Integer
         Dim ReturnCode As Boolean = False
         Dim CreateOLGC As Boolean = False
@@ -442,14 +442,14 @@ Public Class frmSetGC
         Dim MasterLevel As Integer = ConvertDBLevel("13.0.0.31")
         Dim StructureLevel As Integer = ConvertDBLevel("13.0.0.31")
         Dim compLevel As Boolean
-        Dim tmperr As Integer
+        Dim DBLevelNbr As Integer
 
-        offline = New SqlCommand("GetSiteInfo", cn)
-        With offline
+        SiteInfoCmd = New SqlCommand("GetSiteInfo", cn)
+        With SiteInfoCmd
             .CommandType = CommandType.StoredProcedure
         End With
         Try
-            rdAnalyzerDB = offline.ExecuteReader()
+            rdAnalyzerDB = SiteInfoCmd.ExecuteReader()
             If rdAnalyzerDB.HasRows Then
                 dt.Load(rdAnalyzerDB)
                 ' The level string is read from the Si_SiteName column of the first row.
@@ -461,8 +461,8 @@ Public Class frmSetGC
             DBLevel = "12.1.0.0"
         End Try
         rdAnalyzerDB.Close()
-        tmperr = ConvertDBLevel(DBLevel)
-        If tmperr < MasterLevel Then
+        DBLevelNbr = ConvertDBLevel(DBLevel)
+        If DBLevelNbr < MasterLevel Then
             AnalyzerMinLevel = "AnalyzerDB Needs to be Updated to Version 13.0.0.31 Level" & ControlChars.CrLf & _
                 "Current Level is: " & DBLevel & " Minimum Required Level is: 13.0.0.31" & ControlChars.CrLf & _
                 "Run bridaVex Analyzer Version 60.0 client to update AnalyzerDB" & ControlChars.CrLf & _
@@ -479,10 +479,10 @@ Public Class frmSetGC
         ' Only OLGCMAST is tested. When it is missing, OLGCMAST, OLGCDETAIL and OLGCTEMP1 are all
         ' created, and an OLGCDETAIL or OLGCTEMP1 that already exists makes its CREATE fail and
         ' stops the setup.
-        retstring = "SELECT * FROM sys.objects WHERE object_id = OBJECT_ID(N'[dbo].[olgcmast]') AND type in (N'U')"
+        cmdstring = "SELECT * FROM sys.objects WHERE object_id = OBJECT_ID(N'[dbo].[olgcmast]') AND type in (N'U')"
 
         Try
-            cmd = New SqlCommand(retstring, cn)
+            cmd = New SqlCommand(cmdstring, cn)
             rdAnalyzerDB = cmd.ExecuteReader()
             If rdAnalyzerDB.HasRows = False Then
                 CreateOLGC = True
@@ -499,7 +499,7 @@ Public Class frmSetGC
             Try
                 'Create the OLGC Database structures if they do not exist 
                 MinorTitle = "Patch OLGC Update 1"
-                retstring = "CREATE TABLE [dbo].[OLGCMAST] " & _
+                cmdstring = "CREATE TABLE [dbo].[OLGCMAST] " & _
                     "([OlgcM_DBNbr] [bigint] IDENTITY(1,1) NOT NULL, " & _
                     "[OlgcM_Host] [varchar](18) NULL, " & _
                     "[OlgcM_DBName] [varchar](36) NULL, " & _
@@ -508,7 +508,7 @@ Public Class frmSetGC
                     "( [OlgcM_DBNbr] Asc )WITH (PAD_INDEX = OFF, STATISTICS_NORECOMPUTE = OFF, IGNORE_DUP_KEY = OFF, ALLOW_ROW_LOCKS = ON, ALLOW_PAGE_LOCKS = ON) " & _
                     "ON [PRIMARY] ) " & _
                     "ON [PRIMARY]"
-                cmd = New SqlCommand(retstring, cn)
+                cmd = New SqlCommand(cmdstring, cn)
                 With cmd
                     .CommandType = CommandType.Text
                 End With
@@ -517,14 +517,14 @@ Public Class frmSetGC
 
                 'Create OLGCDETAIL Table
                 MinorTitle = "Patch OLGC Update 2"
-                retstring = "CREATE TABLE [dbo].[OLGCDETAIL]( " & _
+                cmdstring = "CREATE TABLE [dbo].[OLGCDETAIL]( " & _
                                 "[OlgcD_DBNbr] [bigint] NOT NULL, " & _
                                 "[OlgcD_StrNbr] [int] NULL, " & _
                                 "[OlgcD_Str_Name] [char](18) NULL, " & _
                                 "[OlgcD_Date] [datetime] NULL, " & _
                                 "[OlgcD_Score] [int] NULL " & _
                                 ") ON [PRIMARY]"
-                cmd = New SqlCommand(retstring, cn)
+                cmd = New SqlCommand(cmdstring, cn)
                 With cmd
                     .CommandType = CommandType.Text
                 End With
@@ -533,13 +533,13 @@ Public Class frmSetGC
 
                 'Create OLGCTEMP1 Table
                 MinorTitle = "Patch OLGC Update 3"
-                retstring = "CREATE TABLE [dbo].[OLGCTEMP1]( " & _
+                cmdstring = "CREATE TABLE [dbo].[OLGCTEMP1]( " & _
                     "[OLGCT1_Str_Nbr] [int] NOT NULL, " & _
                     "[OLGCT1_Score] [int] NULL, " & _
                 "CONSTRAINT [PK_OLGCTEMP1] PRIMARY KEY CLUSTERED " & _
                 "( [OLGCT1_Str_Nbr] Asc ) WITH (PAD_INDEX = OFF, STATISTICS_NORECOMPUTE = OFF, IGNORE_DUP_KEY = OFF, ALLOW_ROW_LOCKS = ON, ALLOW_PAGE_LOCKS = ON) " & _
                 "ON [PRIMARY] ) ON [PRIMARY]"
-                cmd = New SqlCommand(retstring, cn)
+                cmd = New SqlCommand(cmdstring, cn)
                 With cmd
                     .CommandType = CommandType.Text
                 End With
@@ -562,8 +562,8 @@ Public Class frmSetGC
             cmd = Nothing
             ' Scoring inserts into OLGCTEMP1, whose key is the structure number, so it is emptied
             ' here once per form load, and again at the start of each Analyze.
-            retstring = "DELETE FROM OLGCTEMP1"
-            cmd = New SqlCommand(retstring, cn)
+            cmdstring = "DELETE FROM OLGCTEMP1"
+            cmd = New SqlCommand(cmdstring, cn)
             cmd.ExecuteNonQuery()
             cmd = Nothing
         Catch ex As Exception
