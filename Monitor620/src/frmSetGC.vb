@@ -439,8 +439,8 @@ Public Class frmSetGC
 
         Dim dt As DataTable = New DataTable
         Dim ErrLev As Boolean = False
-        Dim MasterLevel As Integer = ConvertDBLevel("13.0.0.31")
-        Dim StructureLevel As Integer = ConvertDBLevel("13.0.0.31")
+        Dim MasterLevel As Integer = ConvertDBLevel(DBBaseLevel)
+        Dim StructureLevel As Integer = ConvertDBLevel(DBCurrentLevel)
         Dim compLevel As Boolean
         Dim DBLevelNbr As Integer
 
