@@ -30,7 +30,7 @@ Public Class frmVDBS10
 
     Private Sub btnSend_LinkClicked(ByVal sender As Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles btnSend.LinkClicked
         Dim i As Integer
-        Dim StructName As String
+        Dim MyMsg As String
         Dim SendString As String
         Dim bCommaNeeded As Boolean
 
@@ -45,8 +45,8 @@ Public Class frmVDBS10
             If rbAll.Checked Then
                 ' Declining leaves the form open with no command sent; the option error was
                 ' already cleared above.
-                StructName = "This change will apply to all Sturtures in the database" & vbCrLf & "Is this what you want to do?"
-                Dim result As DialogResult = MessageBox.Show(StructName, "Selected All Structures", MessageBoxButtons.YesNo)
+                MyMsg = "This change will apply to all Sturtures in the database" & vbCrLf & "Is this what you want to do?"
+                Dim result As DialogResult = MessageBox.Show(MyMsg, "Selected All Structures", MessageBoxButtons.YesNo)
                 'Confirmation Result
                 If result = DialogResult.Yes Then
 
@@ -67,9 +67,9 @@ Public Class frmVDBS10
                 SelectISOnly = False
             End If
 
-            StructName = "STRUCTURE "
+            MyMsg = "STRUCTURE "
             If rbAll.Checked Then
-                StructName &= "*"
+                MyMsg &= "*"
             Else
                 ' Reset first so that a dialog closed without a choice leaves zero and fails the
                 ' check below.
@@ -90,31 +90,31 @@ Public Class frmVDBS10
                 ' Names are joined with ", ", e.g. "STRUCTURE A, B".
                 For i = 0 To NbrSelectedStructs - 1
                     If i > 0 Then
-                        StructName &= ", " & SelectedStructs(i)
+                        MyMsg &= ", " & SelectedStructs(i)
                     Else
-                        StructName &= SelectedStructs(i)
+                        MyMsg &= SelectedStructs(i)
                     End If
                 Next
             End If
-            StructName = StructName & " ("
+            MyMsg = MyMsg & " ("
             If ckLogAccess.Checked = True Then
-                StructName &= "LOGACCESS "
+                MyMsg &= "LOGACCESS "
                 ' Only index 2 ("Reset") sends RESET. The blank item, "Set" and no selection at
                 ' all (this list gets no default in Load) all send SET.
                 If cbLogAccess.SelectedIndex = 2 Then
-                    StructName &= "RESET "
+                    MyMsg &= "RESET "
                 Else
-                    StructName &= "SET "
+                    MyMsg &= "SET "
                 End If
                 bCommaNeeded = True
             End If
 
             If ckReBlock.Checked = True Then
-                StructName &= "REBLOCK "
+                MyMsg &= "REBLOCK "
                 If cbReblock.SelectedIndex = 2 Then
-                    StructName &= "RESET "
+                    MyMsg &= "RESET "
                 Else
-                    StructName &= "SET "
+                    MyMsg &= "SET "
                 End If
                 bCommaNeeded = True
             End If
@@ -133,9 +133,9 @@ Public Class frmVDBS10
                 End If
                 ' From here on, each option is preceded by ", " once an earlier option has been
                 ' written.
-                If bCommaNeeded Then StructName &= ", "
+                If bCommaNeeded Then MyMsg &= ", "
                 ' The converted whole number is appended, not the text as typed.
-                StructName &= "POPULATIONINCR = " & CInt(txtPopIncr.Text) & " "
+                MyMsg &= "POPULATIONINCR = " & CInt(txtPopIncr.Text) & " "
                 bCommaNeeded = True
             End If
 
@@ -151,18 +151,18 @@ Public Class frmVDBS10
                     EP.SetError(txtPopWarn, "Pop Warning must be numeric")
                     Exit Sub
                 End If
-                If bCommaNeeded Then StructName &= ", "
-                StructName &= "POPULATIONWARN = "
+                If bCommaNeeded Then MyMsg &= ", "
+                MyMsg &= "POPULATIONWARN = "
                 ' A warning of 0 is sent without a display option. Otherwise it reads, e.g.,
                 ' "POPULATIONWARN = 20 ( DISPLAY ) ".
                 If CInt(txtPopWarn.Text) = 0 Then
-                    StructName &= "0 "
+                    MyMsg &= "0 "
                 Else
-                    StructName &= CInt(txtPopWarn.Text) & " "
+                    MyMsg &= CInt(txtPopWarn.Text) & " "
                     If cbPopWarn.SelectedIndex = 0 Then
-                        StructName &= "( DISPLAY ) "
+                        MyMsg &= "( DISPLAY ) "
                     Else
-                        StructName &= "( NODISPLAY ) "
+                        MyMsg &= "( NODISPLAY ) "
                     End If
                 End If
                 bCommaNeeded = True
@@ -180,8 +180,8 @@ Public Class frmVDBS10
                     EP.SetError(txtReBlockFactor, "Reblock Factor must be numeric")
                     Exit Sub
                 End If
-                If bCommaNeeded Then StructName &= ", "
-                StructName &= "REBLOCKFACTOR = " & CInt(txtReBlockFactor.Text) & " "
+                If bCommaNeeded Then MyMsg &= ", "
+                MyMsg &= "REBLOCKFACTOR = " & CInt(txtReBlockFactor.Text) & " "
                 bCommaNeeded = True
             End If
 
@@ -219,35 +219,35 @@ Public Class frmVDBS10
                     EP.SetError(txtSerial, "Serial Buffers must be numeric")
                     Exit Sub
                 End If
-                If bCommaNeeded Then StructName &= ", "
+                If bCommaNeeded Then MyMsg &= ", "
                 ' Mirrors the "+" and "OR" labels between the three boxes, e.g. "BUFFERS = 10 + 2
                 ' OR 3 ".
-                StructName = StructName & "BUFFERS = " & CInt(txtSystem.Text) & " + " & CInt(txtRandom.Text) & " OR " & CInt(txtSerial.Text) & " "
+                MyMsg = MyMsg & "BUFFERS = " & CInt(txtSystem.Text) & " + " & CInt(txtRandom.Text) & " OR " & CInt(txtSerial.Text) & " "
                 bCommaNeeded = True
             End If
 
             If ckMemoryRes.Checked = True Then
-                If bCommaNeeded Then StructName &= ", "
-                StructName &= "MEMORY RESIDENT = "
+                If bCommaNeeded Then MyMsg &= ", "
+                MyMsg &= "MEMORY RESIDENT = "
                 ' Indices follow the item order added in Load: 0 Reset, 1 All, 2 Coarse.
                 ' Reordering the items changes what is sent.
                 If cbMemoryRes.SelectedIndex = 0 Then
-                    StructName &= "RESET "
+                    MyMsg &= "RESET "
                 End If
                 If cbMemoryRes.SelectedIndex = 1 Then
-                    StructName &= "ALL "
+                    MyMsg &= "ALL "
                 End If
                 If cbMemoryRes.SelectedIndex = 2 Then
-                    StructName &= "COARSE "
+                    MyMsg &= "COARSE "
                 End If
             End If
 
 
             ' The last option already ends in a space, so e.g. "STRUCTURE * (REBLOCK SET  )".
-            StructName &= " )"
+            MyMsg &= " )"
             ' The whole command is upper-cased, structure names included. The line is
             ' "7,0,frmVDBS," then the database id, a comma, the command and CRLF.
-            SendString = "7,0,frmVDBS," & DB_ID & "," & StructName.ToUpper() & vbCrLf
+            SendString = "7,0,frmVDBS," & DB_ID & "," & MyMsg.ToUpper() & vbCrLf
             MyConnection.MsgWrite(SendString)
             ' True only on this send path; Load and Cancel set it False.
             VDBSStatusShow = True
