@@ -5,10 +5,10 @@ Public Class frmTest
 
     Private Sub Button1_Click(sender As Object, e As EventArgs) Handles Button1.Click
         Dim Command As String
-        Dim RTNFlag = "STATUS"
+        Dim Cmd = "STATUS"
 
         ' Sends "7,0,frmVDBS,<DB_ID>,STATUS" ending in CR LF and then waits for the reply.
-        Command = "7,0,frmVDBS," & Globals.DB_ID & "," & UCase(RTNFlag) & vbCrLf
+        Command = "7,0,frmVDBS," & Globals.DB_ID & "," & UCase(Cmd) & vbCrLf
         MyConnection.MsgWrite(Command)
         GetMessages()
 
@@ -20,10 +20,10 @@ Public Class frmTest
 
     Private Sub Button2_Click(sender As Object, e As EventArgs) Handles Button2.Click
         Dim FullCommand As String
-        Dim RTNFlag = "STATUS STRUCTURE "
+        Dim Cmd = "STATUS STRUCTURE "
 
-        RTNFlag &= "*"
-        FullCommand = "7,0,frmVDBS," & Globals.DB_ID & "," & RTNFlag.ToUpper & vbCrLf
+        Cmd &= "*"
+        FullCommand = "7,0,frmVDBS," & Globals.DB_ID & "," & Cmd.ToUpper & vbCrLf
         MyConnection.MsgWrite(FullCommand)
         GetMessages()
 
