@@ -28,7 +28,6 @@ Public Class frmTuning01
         Me.Location = InitPoint
         Me.WindowState = FormWindowState.Maximized
 
-        Dim XistingInfo As String = CurTuningItem.DBName & " " & CurTuningItem.RecmdAllowed.ToString
         txtAllowedCore.Text = CurTuningItem.RecmdAllowed.ToString
         lblAllowedCore.Text = CurTuningItem.CurAllowed
 
