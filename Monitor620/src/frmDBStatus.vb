@@ -36,15 +36,15 @@ Public Class frmDBStatus
         lblAuditWrites.Text = Format(DB_AuditWrites, "#,###,##0")
         lblAuditWaitTime.Text = Format(DB_AuditWaitTime, "#,###,##0")
         lblTransactionCount.Text = Format(DB_TransactionCount, "#,###,##0")
-        Dim tcount As Double
+        Dim TransPerHour As Double
         ' Guard against dividing by zero elapsed hours. For example, 1,200 transactions over 2.5
         ' hours shows as 480.00.
         If DB_TransactionCount > 0 And DB_Elapse.TotalHours > 0 Then
-            tcount = Decimal.Divide(CDec(DB_TransactionCount), CDec(DB_Elapse.TotalHours))
+            TransPerHour = Decimal.Divide(CDec(DB_TransactionCount), CDec(DB_Elapse.TotalHours))
         Else
-            tcount = 0
+            TransPerHour = 0
         End If
-        lblTransactionsperHour.Text = Format(tcount, "Standard")
+        lblTransactionsperHour.Text = Format(TransPerHour, "Standard")
         lblSyncPoints.Text = Format(DB_SyncPoints, "#,###,##0")
         lblControlPoints.Text = Format(DB_ControlPoints, "#,###,##0")
         lblAuditBlockSize.Text = Format(DB_AuditBlockSize, "#,###,##0")
