@@ -53,7 +53,7 @@ Public Class frmDBDirectory
             MsgBox("You must select an item to Delete")
             Return
         End If
-        DBAdd = 2
+        DBAdd = Proc.Delete
         EditingRow = Integer.Parse(fg(myRowNumber, 7).ToString())
 
         MyRow = MyDataSet.Tables("Databases").Rows(EditingRow)
@@ -74,7 +74,7 @@ Public Class frmDBDirectory
             MsgBox("You must select an item to Edit")
             Return
         End If
-        DBAdd = 1
+        DBAdd = Proc.Edit
 
         EditingRow = Integer.Parse(fg(myRowNumber, 7).ToString())
 
@@ -91,7 +91,7 @@ Public Class frmDBDirectory
 
     Private Sub btnAdd_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles btnAdd.LinkClicked
         dbDirty = True
-        DBAdd = 0
+        DBAdd = Proc.Add
 
         AddDB = New frmAddDB
         AddDB.ShowDialog(Me)
