@@ -51,10 +51,10 @@ Public Class frmTuningMain
 
     Private Sub TuningEdit_FormClosed(sender As Object, e As FormClosedEventArgs) Handles TuningEdit.FormClosed
         Me.Show()
-        If MyState = 0 Then
+        If MyState = FormWindowState.Normal Then
             Location = MyLoc
 
-        ElseIf MyState = 1 Then
+        ElseIf MyState = FormWindowState.Minimized Then
             WindowState = FormWindowState.Minimized
         Else
             WindowState = FormWindowState.Maximized
@@ -67,10 +67,10 @@ Public Class frmTuningMain
         If ContinueTuning Then
         Else
             Me.Show()
-            If MyState = 0 Then
+            If MyState = FormWindowState.Normal Then
                 Location = MyLoc
 
-            ElseIf MyState = 1 Then
+            ElseIf MyState = FormWindowState.Minimized Then
                 WindowState = FormWindowState.Minimized
             Else
                 WindowState = FormWindowState.Maximized
@@ -81,10 +81,10 @@ Public Class frmTuningMain
 
     Private Sub Tuning01_FormClosed(sender As Object, e As FormClosedEventArgs) Handles Tuning01.FormClosed
         Me.Show()
-        If MyState = 0 Then
+        If MyState = FormWindowState.Normal Then
             Location = MyLoc
 
-        ElseIf MyState = 1 Then
+        ElseIf MyState = FormWindowState.Minimized Then
             WindowState = FormWindowState.Minimized
         Else
             WindowState = FormWindowState.Maximized

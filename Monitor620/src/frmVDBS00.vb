@@ -254,9 +254,9 @@ Public Class frmVDBS00
         ' MyState holds a FormWindowState as an Integer: 0 is Normal, 1 is Minimized, and anything
         ' else is treated as Maximized. Location is restored only in the Normal state, the only
         ' state where it applies.
-        If MyState = 0 Then
+        If MyState = FormWindowState.Normal Then
             Me.Location = MyLoc
-        ElseIf MyState = 1 Then
+        ElseIf MyState = FormWindowState.Minimized Then
             Me.WindowState = FormWindowState.Minimized
         Else
             Me.WindowState = FormWindowState.Maximized
@@ -277,9 +277,9 @@ Public Class frmVDBS00
             VDBSStatus.Show()
         Else
             Me.Show()
-            If MyState = 0 Then
+            If MyState = FormWindowState.Normal Then
                 Me.Location = MyLoc
-            ElseIf MyState = 1 Then
+            ElseIf MyState = FormWindowState.Minimized Then
                 Me.WindowState = FormWindowState.Minimized
             Else
                 Me.WindowState = FormWindowState.Maximized
