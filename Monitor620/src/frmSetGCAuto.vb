@@ -29,7 +29,7 @@ Public Class frmSetGCAuto
     Private tmpDate As Date
 
     '/*******************************************************/
-    Private Sub frmAutoSetGC_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmSetGCAuto_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         '   UPDATE THE INDICATOR TO CURRENTSTATE
         MonitorForm.StatusBarPanel1.Text = "Processing Garbage Collections"
         Me.Location = InitPoint
