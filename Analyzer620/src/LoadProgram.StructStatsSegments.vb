@@ -537,18 +537,18 @@ Partial Module LoadProgram
             End If
         End If
 
-        ' Counts above 268435455 are capped at that value. The test is done on the Long first
+        ' Counts above DM2MaxFileSize are capped at that value. The test is done on the Long first
         ' because CType to Integer would overflow above Integer.MaxValue. Only tokens 4 and 8 are
         ' capped, while tokens 5, 6, 7, 9 and 10 are converted directly.
         dasdlSegs = CLng(InputTokens(4))
-        If dasdlSegs > 268435455 Then
-            dasdlCount = 268435455
+        If dasdlSegs > DM2MaxFileSize Then
+            dasdlCount = DM2MaxFileSizeInt
         Else
             dasdlCount = CType(InputTokens(4), Integer)
         End If
         unallocSegs = CLng(InputTokens(8))
-        If unallocSegs > 268435455 Then
-            unallocCount = 268435455
+        If unallocSegs > DM2MaxFileSize Then
+            unallocCount = DM2MaxFileSizeInt
         Else
             unallocCount = CType(InputTokens(8), Integer)
         End If

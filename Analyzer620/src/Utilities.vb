@@ -28,7 +28,7 @@ Module Utilities
         End If
         ' AreaSize 1,000,000 gives 268.4, which CInt rounds to 268. AreaSize 100,000 gives 2,684,
         ' which the cap below cuts to 1000.
-        GoalMaps = CInt(268435455 / AreaSize)
+        GoalMaps = CInt(DM2MaxFileSize / AreaSize)
         If GoalMaps >= 1000 Then
             GoalMaps = 1000
         End If
