@@ -256,7 +256,11 @@ Skip1:
         End If
 
         'check section number
-        TempInt = CInt(InputTokens(3))
+        If FileSections = True Then
+            TempInt = CInt(InputTokens(3))
+        Else
+            TempInt = 0
+        End If
         If TempInt <> SnapStructSection Then
             LoginDMS("ERROR - Type_2_701 Structure Section Number out of sequence " & TempInt.ToString & " " & SnapStructSection.ToString)
             LoadError = True

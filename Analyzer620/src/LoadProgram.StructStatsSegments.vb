@@ -254,9 +254,11 @@ Partial Module LoadProgram
                 LoadError = True
                 Exit Sub
             End If
-            ' The section is read from token 3 whatever FileSections says, so 2.43 records must
-            ' always carry a section token.
-            stmt = CType(InputTokens(3), Integer)
+            If FileSections = True Then
+                stmt = CType(InputTokens(3), Integer)
+            Else
+                stmt = 0
+            End If
             If Not stmt = SnapStructSection Then
                 Utilities.LoginDMS("ERROR - Type_2_43 Structure Number out of sequence " & stmt.ToString & " " & SnapStructSection.ToString)
                 LoadError = True

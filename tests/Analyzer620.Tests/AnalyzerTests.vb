@@ -73,6 +73,16 @@ Public Class SnapshotTests
         Assert.Equal(1, Db.Count("LOADS", "Load_DBNbr = (SELECT Ldm_DBNbr FROM LOADMAST WHERE Ldm_HostName = 'HOSTBAD')"))
     End Sub
 
+    <Fact>
+    Public Sub SectionFieldIsNotReadInAFileWithoutSections()
+        ' The sample has no sections (header field 9 is 0); its lock lines and 2,701 line leave field 3 empty.
+        Dim rc = Db.LoadSample("HOSTNOSEC", Function(l) l.SelectMany(Function(x) If(x.StartsWith("2,4,1,"),
+            {x, "2,41,1,,1,2,3,4,5,6", "2,42,1,,7,8,9,10,11,12", "2,43,1,,13,14,15,16"}, {x.Replace("2,701,1,0,", "2,701,1,,")})).ToArray())
+        Assert.Equal(0, rc)
+        Assert.Equal(16L, CLng(Db.Scalar("SELECT Sl_TotPathLockWait FROM StructLock WHERE Sl_StrNbr = 1 AND Sl_DBNbr = (SELECT Mas_DBNbr FROM MASTER WHERE Mas_HostName = 'HOSTNOSEC')")))
+        Assert.Equal(5000, CInt(Db.Scalar("SELECT Pop_Inuse_Blocks FROM POP WHERE Pop_StrNbr = 1 AND Pop_DBNbr = (SELECT Pm_DBNbr FROM POPMAST WHERE Pm_HostName = 'HOSTNOSEC')")))
+    End Sub
+
     ''' <summary>Loads the sample as Host and points the program's snapshot numbers at it, as picking it on a screen does.</summary>
     Private Sub UseSnapshot(Host As String)
         Assert.Equal(0, Db.LoadSample(Host))
