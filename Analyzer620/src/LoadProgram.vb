@@ -39,6 +39,8 @@ Partial Module LoadProgram
     ''' </summary>
     Public Sub Type_1_1()
 
+        If Ignore_Stats = True Then Exit Sub
+
         Dim DateString As String
         Dim TimeString As String
         Dim LogDate As Date
@@ -216,6 +218,7 @@ Partial Module LoadProgram
     ''' Type_1_1. It updates the population warning and increment settings.
     ''' </summary>
     Public Sub Type_1_10()
+        If Ignore_Stats = True Then Exit Sub
         ' Updates for Safstore information
         Dim SqlConn1 As SqlConnection
         Dim SqlCmd1 As SqlCommand
@@ -262,7 +265,6 @@ Partial Module LoadProgram
             LoginDMS("MASTER Snapshot for # " & DBnumber & " created for " & SnapDate.ToString & " " & SnapHostName & " " & SnapDBName)
 
         End If
-        ' This step does not check Ignore_Stats. It runs whenever the method gets this far.
         SqlCmd1 = Nothing
         SqlCmd1 = New SqlCommand("UpdateMasterRecord1", SqlConn1)
 

@@ -83,6 +83,17 @@ Public Class SnapshotTests
         Assert.Equal(5000, CInt(Db.Scalar("SELECT Pop_Inuse_Blocks FROM POP WHERE Pop_StrNbr = 1 AND Pop_DBNbr = (SELECT Pm_DBNbr FROM POPMAST WHERE Pm_HostName = 'HOSTNOSEC')")))
     End Sub
 
+    <Fact>
+    Public Sub DuplicateSnapshotBeginningWith1_10LeavesTheDatabaseList()
+        ' The 1,10 line ahead of 1,1 finds the snapshot already loaded; the 1,1 line after it must not
+        ' write the old snapshot's date over the database's last snapshot.
+        Dim first As Func(Of String(), String()) = Function(l) l.SelectMany(Function(x) If(x.StartsWith("1,1,"), {"1,10,0,1,0,90,1,0,10", x}, {x})).ToArray()
+        Assert.Equal(0, Db.LoadSample("HOSTDUP10", first))
+        Assert.Equal(0, Db.LoadSample("HOSTDUP10", Function(l) WeekLater(first(l))))
+        Assert.Equal(4, Db.LoadSample("HOSTDUP10", first))
+        Assert.Equal(New Date(2024, 6, 22, 8, 30, 0), CDate(Db.Scalar("SELECT Db_Last_Snap FROM DATABASES WHERE Db_Host = 'HOSTDUP10'")))
+    End Sub
+
     ''' <summary>Loads the sample as Host and points the program's snapshot numbers at it, as picking it on a screen does.</summary>
     Private Sub UseSnapshot(Host As String)
         Assert.Equal(0, Db.LoadSample(Host))
