@@ -833,10 +833,14 @@ Public Class frmPJMaint
     End Sub
 
     Private Sub TreeView1_AfterCheck(ByVal sender As System.Object, ByVal e As System.Windows.Forms.TreeViewEventArgs) Handles TreeView1.AfterCheck
-        ' This is set on every check change, checked or unchecked, and nothing in this class sets
-        ' it back to False. The Add validation therefore tests that a check event happened, not
-        ' that a report is currently checked.
-        ReportsSelected = True
+        ' Set on every check change from the reports now checked under the categories, so the Add
+        ' validation sees a report that was checked and then unchecked as none.
+        ReportsSelected = False
+        For Each Child As TreeNode In TreeView1.Nodes(0).Nodes
+            For Each GChild As TreeNode In Child.Nodes
+                If GChild.Checked = True Then ReportsSelected = True
+            Next
+        Next
         ErrorProvider1.SetError(TreeView1, "")
     End Sub
 
