@@ -8,6 +8,7 @@ Public Class frmPJMaint
     Private Index1 As Integer
     Private HoldEditHost As String
     Private ReportsSelected As Boolean
+    Private DetailError As Boolean
     ''' <summary>
     ''' There is one flag per category under the root, indexes 0 to 5. A seventh category would make
     ''' CatChecked(Child.Index) throw IndexOutOfRangeException.
@@ -37,7 +38,8 @@ Public Class frmPJMaint
 
     ''' <summary>
     ''' Handles the Add, Edit and Delete modes chosen by the radio buttons. Each database step opens
-    ''' its own connection, and a failed header or delete step stops the steps after it.
+    ''' its own connection, and a failed header or delete step stops the steps after it. A failed
+    ''' detail row leaves out the screen reset and the success message.
     ''' </summary>
     Private Sub cmdCreate_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles cmdCreate.LinkClicked
         Dim Con As SqlConnection
@@ -165,9 +167,12 @@ Public Class frmPJMaint
 
             'Write out the detail
             SeqNbr = 0
+            DetailError = False
             ' SeqNbr was reset to 0 just above, so reports get @PJSeq 1, 2, 3 in tree order from
             ' the top.
             ProcessPJDetail(TreeView1.Nodes(0), stmt)
+            ' A failed detail row ends the Add as a failed header does: logged, no message.
+            If DetailError = True Then Exit Sub
 
             cboPJName.Items.Clear()
             cboPJName.Text = ""
@@ -261,7 +266,9 @@ Public Class frmPJMaint
             Con.Close()
 
             'Rewrite all detail
+            DetailError = False
             ProcessPJDetail(TreeView1.Nodes(0), stmt)
+            If DetailError = True Then Exit Sub
 
             'Reset the screen
             cboPJName.Items.Clear()
@@ -661,12 +668,14 @@ Public Class frmPJMaint
                 Catch ex As Exception
                     LoginDMS("ERROR - Add PJ Detail " & ex.ToString)
                     ' This returns only from this node, and the caller's loop goes on with the
-                    ' next report. A failed row is logged and skipped while the rest are still
-                    ' written.
+                    ' next report. A failed row is logged, marked in DetailError and skipped while
+                    ' the rest are still written.
+                    DetailError = True
                     Exit Sub
                 End Try
                 If CInt(CMD.Parameters("@Result").Value) <> 0 Then
                     LoginDMS("ERROR - Add PJ Detail " & Result.ToString)
+                    DetailError = True
                     Exit Sub
                 End If
                 CMD = Nothing

@@ -512,6 +512,33 @@ Public Class ScreenTests
         Assert.Equal(4, Db.Count("PJDETAIL", "PJD_Name = 'PJCAT'"))
     End Sub
 
+    ''' <summary>Fills the Add fields of a new file-output job for all hosts and databases.</summary>
+    Private Sub FillNewJob(f As frmPJMaint, name As String)
+        f.cboPJName.Text = name : Click(f, "cboPJName_LostFocus")
+        f.cboHost.Text = "All" : Click(f, "cboHost_LostFocus")
+        f.cboDB.Text = "All" : f.cboPrinter.Text = "TEXT" : f.txtPDFDirectory.Text = Db.DataDir
+    End Sub
+
+    <Fact>
+    Public Sub AddingAJobWithoutASavedReportIsNotReportedAsAdded()
+        Using f As New frmPJMaint
+            f.Show()
+            Dim audit = f.TreeView1.Nodes(0).Nodes(0).Nodes(3)
+            ' A report ticked and then unticked: the Add is refused, nothing is saved.
+            FillNewJob(f, "PJNONE")
+            audit.Checked = True : audit.Checked = False
+            Assert.Empty(AnsweringMessageBoxes(Sub() Click(f, "cmdCreate_LinkClicked")))
+            Assert.Equal(0, Db.Count("PJHEADER", "PJ_Name = 'PJNONE'"))
+            ' A detail row that cannot be written (a row left under the same name and number)
+            ' is not followed by "Print Job Added".
+            Db.Exec("AddPJDetail", "@PJName", "PJLEFT", "@PJSeq", 1, "@PJReport", "Level Detail", "@PJIndex1", 2, "@PJIndex2", 1, "@PJTag", "2,1")
+            FillNewJob(f, "PJLEFT")
+            audit.Checked = True
+            Assert.Empty(AnsweringMessageBoxes(Sub() Click(f, "cmdCreate_LinkClicked")))
+            Assert.Equal(1, Db.Count("PJHEADER", "PJ_Name = 'PJLEFT'"))
+        End Using
+    End Sub
+
     <Fact>
     Public Sub DatabaseGraphsAfterACalculatorLeftStructureViewDrawTheGraph()
         Assert.Equal(0, Db.LoadSample("HOSTCALC"))
