@@ -99,8 +99,8 @@ Public Class frmSetGCAuto
     '*************************************************************
     Private Sub OLGCTimer_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles OLGCTimer.Tick
         ' The timer is stopped for the whole tick because the reads below block until the analyzer
-        ' replies. It is started again at the end, unless processing has completed, so ticks never
-        ' overlap.
+        ' replies or the receive timeout passes. It is started again at the end, unless processing
+        ' has completed, so ticks never overlap.
         OLGCTimer.Stop()
         If FirstTime Then
             FirstTime = False
@@ -367,6 +367,7 @@ Public Class frmSetGCAuto
             MsgBlockLocation = 0
 
             tmp2 = MyConnection.MsgRead()
+            If tmp2 = "" Then Exit While        ' no reply in the receive timeout, or the line closed
             msgDun = False
             While Not msgDun                    ' break up into individual messages
                 tmp1 = GetMessage(tmp2)
@@ -428,6 +429,7 @@ Public Class frmSetGCAuto
             '  Reset MsgBlockLocation
             MsgBlockLocation = 0
             tmp2 = MyConnection.MsgRead()
+            If tmp2 = "" Then Exit While        ' no reply in the receive timeout, or the line closed
             msgDun = False
             While Not msgDun                    ' break up into individual messages
                 tmp1 = GetMessage(tmp2)

@@ -255,6 +255,37 @@ Public Class MonitorTests
     End Sub
 
     <Fact>
+    Public Sub GarbageCollectReadsEndWhenTheAnalyzerDoesNotAnswer()
+        LoadShippedOptions()                                                            ' receive timeout 1000 ms
+        Dim replies = {vbCrLf, "7,0,frmOLGC,1, GARBAGE COLLECT (0) ORDERS/ORDER-DATE-SET/4", Nothing}   ' an empty line, half a line, the line dropped
+        Dim l As New TcpListener(IPAddress.Loopback, 0)
+        l.Start()
+        Dim agent = Task.Run(Sub()
+                                 For Each reply In replies
+                                     Using c = l.AcceptTcpClient(), s = c.GetStream(), r As New StreamReader(s), w As New StreamWriter(s) With {.AutoFlush = True}
+                                         r.ReadLine()
+                                         If reply IsNot Nothing Then w.Write(reply) : r.ReadLine() ' then silent until the program closes
+                                     End Using
+                                 Next
+                                 l.Stop()
+                             End Sub)
+        Dim gc As New frmSetGCAuto
+        Dim t As New DataTable
+        t.Columns.Add("DBNbr") : t.Columns.Add("StrNbr")
+        For Each reply In replies
+            FatalError = False : MsgFirstPart = ""
+            MyConnection = New MCPConnection
+            Assert.True(MyConnection.EstablishConnection("MCPHOST", CType(l.LocalEndpoint, IPEndPoint).Port, "127.0.0.1"))
+            Dim read = Task.Run(Sub() If reply = vbCrLf Then CallPrivate(gc, "Start_GC", t.Rows.Add(1, 4)) Else CallPrivate(gc, "Read_Status"))
+            Assert.True(read.Wait(10000), "no end to the read after " & If(reply, "a closed line"))
+            MyConnection.MCPClose()
+        Next
+        Assert.Null(GetType(frmSetGCAuto).GetField("GCStatusMsg", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(gc))   ' no status taken from half a line
+        Assert.True(agent.Wait(5000))
+        FatalError = False : MsgFirstPart = ""
+    End Sub
+
+    <Fact>
     Public Sub AlertMailReachesTheSmtpServer()
         LoadShippedOptions()
         Options.AlertEmail = True : Options.AlertPopUp = False : Options.AlertSMTPAuthReq = True
