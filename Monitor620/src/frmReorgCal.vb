@@ -165,14 +165,15 @@ Public Class frmReorgCal
         tmpRecAllowedhld = Sys_Total * 0.33
         txtRecAllowed.Text = CStr(tmpRecAllowedhld)
 
-        ' Integer division gives the number of tasks that can each hold the largest dataset,
-        ' capped at 255. For example, 165,000 \ 20,000 = 8 tasks.
-        tmpRecTaskhld = CInt(tmpRecAllowedhld \ LargestRec)
+        ' Integer division gives the number of tasks that can each hold the largest dataset, kept
+        ' from 1 to 255 (255 when no dataset needs core). For example, 165,000 \ 20,000 = 8 tasks.
+        If LargestRec > 0 Then tmpRecTaskhld = CInt(tmpRecAllowedhld \ LargestRec) Else tmpRecTaskhld = 255
         If tmpRecTaskhld > 255 Then tmpRecTaskhld = 255
+        If tmpRecTaskhld < 1 Then tmpRecTaskhld = 1
         txtRecTask.Text = tmpRecTaskhld
         ' Allowed core is rounded down to a whole multiple of the largest need (20,000 * 8 =
-        ' 160,000), so core per task below works out to LargestRec. The percent field still shows
-        ' the starting 33%.
+        ' 160,000), or raised to one task's need when 33% holds none, so core per task below works
+        ' out to LargestRec. The percent field still shows the starting 33%.
         tmpRecAllowedhld = LargestRec * CInt(txtRecTask.Text)
         tmpRecPercenthld = 0.33
         txtPerSystem.Text = Format(tmpRecPercenthld, "percent")
