@@ -287,9 +287,10 @@ Public Class frmReorgCal
             'only change allowed core if the text is changed
             If CLng(txtRecAllowed.Text) <> tmpRecAllowedhld Then
                 tmpRecAllowedhld = CLng(txtRecAllowed.Text)
-                ' The task count is derived again from the typed allowed core. For example,
-                ' 300,000 \ 20,000 = 15 tasks, and 300,000 / 15 = 20,000 per task.
+                ' The task count is derived again from the typed allowed core, capped at 255. For
+                ' example, 300,000 \ 20,000 = 15 tasks, and 300,000 / 15 = 20,000 per task.
                 tmpRecTaskhld = CInt(tmpRecAllowedhld \ LargestRec)
+                If tmpRecTaskhld > 255 Then tmpRecTaskhld = 255
                 tmpTaskCorehld = CLng(tmpRecAllowedhld / tmpRecTaskhld)
                 tmpRecPercenthld = (tmpRecAllowedhld / Sys_Total)
                 txtRecTask.Text = CStr(tmpRecTaskhld)
