@@ -254,8 +254,9 @@ Public Class frmReorgCal
 
         If CInt(txtRecTask.Text) <> tmpRecTaskhld Then
             'recalculate and adjust all variables and screen fields
-            'don't excede max number of tasks
+            'don't excede max number of tasks nor go below one
             If CInt(txtRecTask.Text) > 255 Then txtRecTask.Text = "255"
+            If CInt(txtRecTask.Text) < 1 Then txtRecTask.Text = "1"
             ' Comparing each field with its held value shows which one the user edited. When both
             ' changed, both are taken as typed and only percent and core per task are derived.
             If CLng(txtRecAllowed.Text) <> tmpRecAllowedhld Then
@@ -287,10 +288,12 @@ Public Class frmReorgCal
             'only change allowed core if the text is changed
             If CLng(txtRecAllowed.Text) <> tmpRecAllowedhld Then
                 tmpRecAllowedhld = CLng(txtRecAllowed.Text)
-                ' The task count is derived again from the typed allowed core, capped at 255. For
-                ' example, 300,000 \ 20,000 = 15 tasks, and 300,000 / 15 = 20,000 per task.
-                tmpRecTaskhld = CInt(tmpRecAllowedhld \ LargestRec)
+                ' The task count is derived again from the typed allowed core, kept from 1 to 255
+                ' as at load. For example, 300,000 \ 20,000 = 15 tasks, and 300,000 / 15 = 20,000
+                ' per task.
+                If LargestRec > 0 Then tmpRecTaskhld = CInt(tmpRecAllowedhld \ LargestRec) Else tmpRecTaskhld = 255
                 If tmpRecTaskhld > 255 Then tmpRecTaskhld = 255
+                If tmpRecTaskhld < 1 Then tmpRecTaskhld = 1
                 tmpTaskCorehld = CLng(tmpRecAllowedhld / tmpRecTaskhld)
                 tmpRecPercenthld = (tmpRecAllowedhld / Sys_Total)
                 txtRecTask.Text = CStr(tmpRecTaskhld)

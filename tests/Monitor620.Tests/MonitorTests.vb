@@ -478,6 +478,46 @@ Public Class MonitorTests
     End Sub
 
     <Fact>
+    Public Sub ReorgCalculatorKeepsTheTaskCountFromOneTo255()
+        WithAnalyzerDB(Sub()
+            Using cn As New SqlClient.SqlConnection(DBConString)
+                cn.Open()
+                For Each q In {"ALTER TABLE POP ADD Pop_RecordCnt_Flag smallint NULL, Pop_RecordCnt bigint NULL",
+                               "INSERT INTO POPMAST (Pm_DateTime, Pm_HostName, Pm_DBName) VALUES (GETDATE(), 'MCPHOST', '(PROD)ORDERS')",
+                               "INSERT INTO POP (Pop_DBNbr, Pop_StrNbr, Pop_Section, Pop_Current_Population) VALUES (1, 3, 0, 300000), (1, 3, 1, 300000)"}
+                    Dim c As New SqlClient.SqlCommand(q, cn)
+                    c.ExecuteNonQuery()
+                Next
+            End Using
+            SelectedHost = "MCPHOST" : SelectedDBName = "(PROD)ORDERS" : Sys_Total = 1000000
+            DBStrNbr.Clear() : DBStrNbr.Add(3, New DBStructure(3, "ORDER")) : DBStrNbr.Add(4, New DBStructure(4, "ZONE"))
+            Dim f As frmReorgCal = Nothing, txt = Function(n As String) f.Controls.Find(n, True)(0).Text
+            Dim recal = Sub(box As String, v As String)
+                            f.Controls.Find(box, True)(0).Text = v
+                            CallPrivate(f, "btnRecal_LinkClicked", Nothing, Nothing)
+                        End Sub
+            ' ZONE alone has no POP rows: a largest need of 0 leaves every task count up to 255 possible
+            NbrReorgStructs = 1 : ReorgStructs(0) = 4
+            f = New frmReorgCal
+            CallPrivate(f, "frmReorgCal_Load", f, EventArgs.Empty)
+            Assert.Equal({"0", "255"}, {txt("lblLargest"), txt("txtRecTask")})
+            recal("txtRecAllowed", "1000")
+            Assert.Equal("255", txt("txtRecTask"))
+            ' ORDER needs 600,000, more than 33% of 1,000,000: one task still holds it
+            ReorgStructs(0) = 3
+            f = New frmReorgCal
+            CallPrivate(f, "frmReorgCal_Load", f, EventArgs.Empty)
+            Assert.Equal({"600,000", "1", "600,000"}, {txt("lblLargest"), txt("txtRecTask"), txt("txtTaskCore")})
+            recal("txtRecAllowed", "300000")                                 ' less than the largest need
+            Assert.Equal({"1", "300,000"}, {txt("txtRecTask"), txt("txtTaskCore")})
+            recal("txtRecAllowed", "180000000")                              ' room for 300 tasks
+            Assert.Equal({"255", "705,882"}, {txt("txtRecTask"), txt("txtTaskCore")})
+            recal("txtRecTask", "0")
+            Assert.Equal({"1", "600000", "600,000"}, {txt("txtRecTask"), txt("txtRecAllowed"), txt("txtTaskCore")})
+        End Sub)
+    End Sub
+
+    <Fact>
     Public Sub GraphsScreenKeepsTheRecordTick()
         Dim f = LoadShippedOptions()
         DatabasesTitle = f : SelectedHost = "NOHOST"
