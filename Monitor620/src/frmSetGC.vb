@@ -460,7 +460,7 @@ Public Class frmSetGC
         Catch ex As Exception
             DBLevel = "12.1.0.0"
         End Try
-        rdAnalyzerDB.Close()
+        If rdAnalyzerDB IsNot Nothing Then rdAnalyzerDB.Close()
         DBLevelNbr = ConvertDBLevel(DBLevel)
         If DBLevelNbr < MasterLevel Then
             AnalyzerMinLevel = "AnalyzerDB Needs to be Updated to Version 13.0.0.31 Level" & ControlChars.CrLf & _
@@ -622,7 +622,7 @@ Public Class frmSetGC
             ErrorLogger("Error on Segment Access on " & HostName)
             ErrorLogger(ex.ToString)
             MessageBox.Show(ex.ToString)
-            dr.Close()
+            If dr IsNot Nothing Then dr.Close()
             Return -1
         End Try
         If dr.HasRows Then
@@ -860,7 +860,7 @@ Public Class frmSetGC
         Catch ex As Exception
             ErrorLogger("No Level snapshot for " & DBName)
             ErrorLogger(ex.ToString)
-            dr.Close()
+            If dr IsNot Nothing Then dr.Close()
             RcCodeGLEV = -1
             Return RcCodeGLEV
         End Try

@@ -583,6 +583,31 @@ Public Class MonitorTests
     End Sub
 
     <Fact>
+    Public Sub GarbageCollectGoesOnWhenASnapshotProcedureFails()
+        LoadShippedOptions()
+        myForms.Clear() : MonitorForm = New dbaMONITOR : myForms.Add(MonitorForm, "dbamonitor")
+        WithAnalyzerDB(Sub()
+            Dim cn As New SqlClient.SqlConnection(DBConString)
+            cn.Open()
+            For Each c In {"CREATE TABLE OLGCTEMP1 (OLGCT1_Str_Nbr int NOT NULL PRIMARY KEY, OLGCT1_Score int NULL)",
+                           "DROP PROCEDURE GetSiteInfo", "DROP PROCEDURE GetNewestDBNbrfromSegmast", "DROP PROCEDURE GetNewestDBNbrfromLevmast",
+                           "INSERT INTO POPMAST (Pm_DateTime, Pm_HostName, Pm_DBName) VALUES (GETDATE(), 'MCPHOST', '(PROD)ORDERS')",
+                           "INSERT INTO LOADMAST (Ldm_Date, Ldm_HostName, Ldm_DBName) VALUES (GETDATE(), 'MCPHOST', '(PROD)ORDERS')"}
+                Call New SqlClient.SqlCommand(c, cn).ExecuteNonQuery()
+            Next
+            SelectedHost = "MCPHOST" : SelectedDBName = "(PROD)ORDERS"
+            Dim f As New frmSetGC
+            Dim shown = AnsweringMessageBoxes(Sub() CallPrivate(f, "frmSetGC_Load", f, EventArgs.Empty))      ' read as level 12.1.0.0
+            Assert.Equal({"Fatal Error Terminating OLGC", ""}, shown)
+            Assert.False(f.btnAnalyze.Enabled)
+            f = New frmSetGC                                          ' Analyze with no segment or level snapshot procedure
+            GetType(frmSetGC).GetField("cn", BindingFlags.NonPublic Or BindingFlags.Instance).SetValue(f, cn)
+            AnsweringMessageBoxes(Sub() CallPrivate(f, "btnAnalyze_LinkClicked", Nothing, Nothing))
+            Assert.Equal({"Analyze Completed ", "0"}, {f.lblStatusMsg.Text, f.lblNbrPrGC.Text})
+        End Sub)
+    End Sub
+
+    <Fact>
     Public Sub TuningShowsEachDatabasesTransactionsPerHour()
         OpenOrders()
         WithAnalyzerDB(Sub()
