@@ -730,6 +730,7 @@ Public Class frmSetGC
         Else
             ErrorLogger("No Matching Load Records " & DBName)
             RcCodeGS = -1
+            dr.Close()
             Return RcCodeGS
         End If
         dr.Close()
