@@ -943,7 +943,7 @@ Public Class frmSetGC
         Dim rc As Integer
         Dim dRow As DataRow
         Dim tmpStrNbr As Integer
-        Dim Levels As Long
+        Dim Levels As Double
         Dim points As Long
 
         Dim rNbr As Integer = dtSetLevel.Rows.Count
@@ -953,12 +953,12 @@ Public Class frmSetGC
             dRow = dtSetLevel.Rows.Item(x)
             tmpStrNbr = dRow(1)
             ' Estimates how many levels a section needs: log(population) / (log(blocking factor) *
-            ' 0.97) + 0.415, rounded by CLng. Column 7 is the summed population and column 5 the
-            ' blocking factor. For example, a population of 1,000,000 with blocking factor 100
+            ' 0.97) + 0.415, rounded by Math.Round. Column 7 is the summed population and column 5
+            ' the blocking factor. For example, a population of 1,000,000 with blocking factor 100
             ' gives 13.816 / 4.467 + 0.415 = 3.51, which rounds to 4, so a section now at 5 levels
-            ' scores. A blocking factor of 1 makes the divisor zero, and a population of 0 makes
-            ' the log negative infinity; either way CLng throws OverflowException.
-            Levels = CLng(Math.Log(dRow(7)) / (Math.Log(dRow(5)) * 0.97) + 0.415)
+            ' scores. A population of 0 makes the estimate negative infinity, so the section scores;
+            ' a blocking factor of 1 makes the divisor zero and the estimate unbounded, so it does not.
+            Levels = Math.Round(Math.Log(dRow(7)) / (Math.Log(dRow(5)) * 0.97) + 0.415)
             points = dRow(3)
             If (Levels < points) Then
                 cmdstring = "Select * from OLGCTEMP1 where OLGCT1_Str_Nbr = " & tmpStrNbr

@@ -583,6 +583,32 @@ Public Class MonitorTests
     End Sub
 
     <Fact>
+    Public Sub GarbageCollectAnalyzeScoresLevelsWithoutALoadSnapshot()
+        LoadShippedOptions()                                      ' more than 3 levels
+        WithAnalyzerDB(Sub()
+            Dim cn As New SqlClient.SqlConnection(DBConString)
+            cn.Open()
+            ' population and level snapshots only: set 4 of the empty data set 2, set 6 of data set 3 with blocking factor 1, both at 5 levels
+            Dim q = {"CREATE TABLE OLGCTEMP1 (OLGCT1_Str_Nbr int NOT NULL PRIMARY KEY, OLGCT1_Score int NULL)",
+                     "INSERT INTO POPMAST (Pm_DateTime, Pm_HostName, Pm_DBName) VALUES (@d, 'MCPHOST', '(PROD)ORDERS')",
+                     "INSERT INTO LEVMAST (Lm_Date, Lm_HostName, Lm_DBName) VALUES (@d, 'MCPHOST', '(PROD)ORDERS')",
+                     "INSERT INTO POP (Pop_DBNbr, Pop_StrNbr, Pop_Section, Pop_Current_Population) VALUES (1, 2, 0, 0), (1, 3, 0, 500)",
+                     "INSERT INTO LEVSTR (Ls_DBNbr, Ls_StrNbr, Ls_Section, Ls_StrName, Ls_Blocking_Factor, Ls_Family_Number) VALUES (1, 4, 0, 'EMPTY-SET', 20, 2), (1, 6, 0, 'FLAT-SET', 1, 3)",
+                     "INSERT INTO LEVELS (Lev_DBNbr, Lev_StrNbr, Lev_Section, Lev_Current_Levels) VALUES (1, 4, 0, 5), (1, 6, 0, 5)"}
+            For Each c In q
+                Dim cmd As New SqlClient.SqlCommand(c, cn)
+                cmd.Parameters.AddWithValue("@d", Now)
+                cmd.ExecuteNonQuery()
+            Next
+            SelectedHost = "MCPHOST" : SelectedDBName = "(PROD)ORDERS"
+            Dim f As New frmSetGC
+            GetType(frmSetGC).GetField("cn", BindingFlags.NonPublic Or BindingFlags.Instance).SetValue(f, cn)
+            AnsweringMessageBoxes(Sub() CallPrivate(f, "btnAnalyze_LinkClicked", Nothing, Nothing))     ' no segment snapshot
+            Assert.Equal({"1", "1"}, {f.lblNbrPrGC.Text, f.lblNbrLow.Text})                           ' the empty set needs no levels
+        End Sub)
+    End Sub
+
+    <Fact>
     Public Sub GarbageCollectGoesOnWhenASnapshotProcedureFails()
         LoadShippedOptions()
         myForms.Clear() : MonitorForm = New dbaMONITOR : myForms.Add(MonitorForm, "dbamonitor")
