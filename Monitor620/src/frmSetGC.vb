@@ -105,6 +105,7 @@ Public Class frmSetGC
         Else
             ErrorLogger("No Master snapshot for " & DBName)
             MessageBox.Show("Master notfound, Unable to do GC on " & DBName)
+            dr.Close()
             Exit Sub
         End If
         dr.Close()

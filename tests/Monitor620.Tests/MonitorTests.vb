@@ -634,6 +634,23 @@ Public Class MonitorTests
     End Sub
 
     <Fact>
+    Public Sub GarbageCollectAnalyzesADatabaseWithoutAMasterSnapshot()
+        LoadShippedOptions()
+        myForms.Clear() : MonitorForm = New dbaMONITOR : myForms.Add(MonitorForm, "dbamonitor")
+        WithAnalyzerDB(Sub()
+            Using cn As New SqlClient.SqlConnection(DBConString)      ' an AnalyzerDB at 13.0 with no snapshot of (PROD)ORDERS
+                cn.Open()
+                Call New SqlClient.SqlCommand("UPDATE SITEINFO SET Si_SiteName = '13.0.0.37' WHERE Si_RecordNbr = 1", cn).ExecuteNonQuery()
+            End Using
+            SelectedHost = "MCPHOST" : SelectedDBName = "(PROD)ORDERS"
+            Dim f As New frmSetGC
+            Assert.Equal({""}, AnsweringMessageBoxes(Sub() CallPrivate(f, "frmSetGC_Load", f, EventArgs.Empty)))   ' Master notfound
+            AnsweringMessageBoxes(Sub() CallPrivate(f, "btnAnalyze_LinkClicked", Nothing, Nothing))
+            Assert.Equal("Analyze Completed ", f.lblStatusMsg.Text)
+        End Sub)
+    End Sub
+
+    <Fact>
     Public Sub TuningShowsEachDatabasesTransactionsPerHour()
         OpenOrders()
         WithAnalyzerDB(Sub()
