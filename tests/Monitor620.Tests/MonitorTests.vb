@@ -556,25 +556,31 @@ Public Class MonitorTests
         End Try
     End Sub
 
+    ''' <summary>Runs Statements (@d is now) on an AnalyzerDB connection and gives a frmSetGC for (PROD)ORDERS on MCPHOST that uses it.</summary>
+    Private Shared Function SetGCOver(ParamArray Statements() As String) As frmSetGC
+        Dim cn As New SqlClient.SqlConnection(DBConString)
+        cn.Open()
+        For Each c In Statements
+            Dim cmd As New SqlClient.SqlCommand(c, cn)
+            cmd.Parameters.AddWithValue("@d", Now)
+            cmd.ExecuteNonQuery()
+        Next
+        SelectedHost = "MCPHOST" : SelectedDBName = "(PROD)ORDERS"
+        Dim f As New frmSetGC
+        GetType(frmSetGC).GetField("cn", BindingFlags.NonPublic Or BindingFlags.Instance).SetValue(f, cn)
+        Return f
+    End Function
+
     <Fact>
     Public Sub GarbageCollectAnalyzeScoresEachSetOnce()
         LoadShippedOptions()                                      ' load under 65%, over 10 tables
         WithAnalyzerDB(Sub()
-            Dim cn As New SqlClient.SqlConnection(DBConString)
-            cn.Open()
             ' a segment snapshot with no limit errors, a load snapshot with five under-loaded sections of set 4
             Dim q = {"CREATE TABLE OLGCTEMP1 (OLGCT1_Str_Nbr int NOT NULL PRIMARY KEY, OLGCT1_Score int NULL)",
                      "INSERT INTO SEGMAST (Sg_Date, Sg_HostName, Sg_DBName) VALUES (@d, 'MCPHOST', '(PROD)ORDERS')",
                      "INSERT INTO LOADMAST (Ldm_Date, Ldm_HostName, Ldm_DBName) VALUES (@d, 'MCPHOST', '(PROD)ORDERS')"}.ToList()
             q.AddRange(Enumerable.Range(0, 5).Select(Function(n) $"INSERT INTO LOADS (Load_DBNbr, Load_StrNbr, Load_Section, Load_Overall_Loading, Load_Fine_Tables, Load_Coarse_Tables) VALUES (1, 4, {n}, 40, 20, 0)"))
-            For Each c In q
-                Dim cmd As New SqlClient.SqlCommand(c, cn)
-                cmd.Parameters.AddWithValue("@d", Now)
-                cmd.ExecuteNonQuery()
-            Next
-            SelectedHost = "MCPHOST" : SelectedDBName = "(PROD)ORDERS"
-            Dim f As New frmSetGC
-            GetType(frmSetGC).GetField("cn", BindingFlags.NonPublic Or BindingFlags.Instance).SetValue(f, cn)
+            Dim f = SetGCOver(q.ToArray())
             For i = 1 To 2                                        ' analysed again, as after changing the options
                 CallPrivate(f, "btnAnalyze_LinkClicked", Nothing, Nothing)
                 Assert.Equal({"1", "0", "1"}, {f.lblNbrPrGC.Text, f.lblNbrHigh.Text, f.lblNbrMed.Text})   ' 5 x 10 = 50
@@ -586,8 +592,6 @@ Public Class MonitorTests
     Public Sub GarbageCollectAnalyzeScoresLevelsWithoutALoadSnapshot()
         LoadShippedOptions()                                      ' more than 3 levels
         WithAnalyzerDB(Sub()
-            Dim cn As New SqlClient.SqlConnection(DBConString)
-            cn.Open()
             ' population and level snapshots only: set 4 of the empty data set 2, set 6 of data set 3 with blocking factor 1, both at 5 levels
             Dim q = {"CREATE TABLE OLGCTEMP1 (OLGCT1_Str_Nbr int NOT NULL PRIMARY KEY, OLGCT1_Score int NULL)",
                      "INSERT INTO POPMAST (Pm_DateTime, Pm_HostName, Pm_DBName) VALUES (@d, 'MCPHOST', '(PROD)ORDERS')",
@@ -595,14 +599,7 @@ Public Class MonitorTests
                      "INSERT INTO POP (Pop_DBNbr, Pop_StrNbr, Pop_Section, Pop_Current_Population) VALUES (1, 2, 0, 0), (1, 3, 0, 500)",
                      "INSERT INTO LEVSTR (Ls_DBNbr, Ls_StrNbr, Ls_Section, Ls_StrName, Ls_Blocking_Factor, Ls_Family_Number) VALUES (1, 4, 0, 'EMPTY-SET', 20, 2), (1, 6, 0, 'FLAT-SET', 1, 3)",
                      "INSERT INTO LEVELS (Lev_DBNbr, Lev_StrNbr, Lev_Section, Lev_Current_Levels) VALUES (1, 4, 0, 5), (1, 6, 0, 5)"}
-            For Each c In q
-                Dim cmd As New SqlClient.SqlCommand(c, cn)
-                cmd.Parameters.AddWithValue("@d", Now)
-                cmd.ExecuteNonQuery()
-            Next
-            SelectedHost = "MCPHOST" : SelectedDBName = "(PROD)ORDERS"
-            Dim f As New frmSetGC
-            GetType(frmSetGC).GetField("cn", BindingFlags.NonPublic Or BindingFlags.Instance).SetValue(f, cn)
+            Dim f = SetGCOver(q)
             AnsweringMessageBoxes(Sub() CallPrivate(f, "btnAnalyze_LinkClicked", Nothing, Nothing))     ' no segment snapshot
             Assert.Equal({"1", "1"}, {f.lblNbrPrGC.Text, f.lblNbrLow.Text})                           ' the empty set needs no levels
         End Sub)
@@ -613,21 +610,15 @@ Public Class MonitorTests
         LoadShippedOptions()
         myForms.Clear() : MonitorForm = New dbaMONITOR : myForms.Add(MonitorForm, "dbamonitor")
         WithAnalyzerDB(Sub()
-            Dim cn As New SqlClient.SqlConnection(DBConString)
-            cn.Open()
-            For Each c In {"CREATE TABLE OLGCTEMP1 (OLGCT1_Str_Nbr int NOT NULL PRIMARY KEY, OLGCT1_Score int NULL)",
+            Dim analyzing = SetGCOver("CREATE TABLE OLGCTEMP1 (OLGCT1_Str_Nbr int NOT NULL PRIMARY KEY, OLGCT1_Score int NULL)",
                            "DROP PROCEDURE GetSiteInfo", "DROP PROCEDURE GetNewestDBNbrfromSegmast", "DROP PROCEDURE GetNewestDBNbrfromLevmast",
-                           "INSERT INTO POPMAST (Pm_DateTime, Pm_HostName, Pm_DBName) VALUES (GETDATE(), 'MCPHOST', '(PROD)ORDERS')",
-                           "INSERT INTO LOADMAST (Ldm_Date, Ldm_HostName, Ldm_DBName) VALUES (GETDATE(), 'MCPHOST', '(PROD)ORDERS')"}
-                Call New SqlClient.SqlCommand(c, cn).ExecuteNonQuery()
-            Next
-            SelectedHost = "MCPHOST" : SelectedDBName = "(PROD)ORDERS"
+                           "INSERT INTO POPMAST (Pm_DateTime, Pm_HostName, Pm_DBName) VALUES (@d, 'MCPHOST', '(PROD)ORDERS')",
+                           "INSERT INTO LOADMAST (Ldm_Date, Ldm_HostName, Ldm_DBName) VALUES (@d, 'MCPHOST', '(PROD)ORDERS')")
             Dim f As New frmSetGC
             Dim shown = AnsweringMessageBoxes(Sub() CallPrivate(f, "frmSetGC_Load", f, EventArgs.Empty))      ' read as level 12.1.0.0
             Assert.Equal({"Fatal Error Terminating OLGC", ""}, shown)
             Assert.False(f.btnAnalyze.Enabled)
-            f = New frmSetGC                                          ' Analyze with no segment or level snapshot procedure
-            GetType(frmSetGC).GetField("cn", BindingFlags.NonPublic Or BindingFlags.Instance).SetValue(f, cn)
+            f = analyzing                                             ' Analyze with no segment or level snapshot procedure
             AnsweringMessageBoxes(Sub() CallPrivate(f, "btnAnalyze_LinkClicked", Nothing, Nothing))
             Assert.Equal({"Analyze Completed ", "0"}, {f.lblStatusMsg.Text, f.lblNbrPrGC.Text})
         End Sub)
